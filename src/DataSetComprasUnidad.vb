@@ -1,0 +1,2 @@
+Partial Class DataSetComprasUnidad
+End Class

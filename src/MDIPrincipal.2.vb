@@ -1,0 +1,201 @@
+Partial Class MDIPrincipal
+    Inherits System.Windows.Forms.Form
+
+    Private Sub ShowNewForm(ByVal sender As Object, ByVal e As EventArgs) Handles LoginEntrada.Click
+        FrmLogin.Show()
+    End Sub 'ShowNewForm
+
+    Private Sub OpenFile(ByVal sender As Object, ByVal e As EventArgs) Handles OpenToolStripMenuItem.Click
+        Dim OpenFileDialog1 As OpenFileDialog = New OpenFileDialog
+        OpenFileDialog1.InitialDirectory = My.Computer.FileSystem.SpecialDirectories.MyDocuments
+        OpenFileDialog1.Filter = "Archivos de texto (*.txt)|*.txt|Todos los archivos (*.*)|*.*"
+
+        If (OpenFileDialog1.ShowDialog(Me) = System.Windows.Forms.DialogResult.OK) Then
+            Dim FileName As String = OpenFileDialog1.FileName
+        End If
+    End Sub 'OpenFile
+    Private Sub SaveAsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        Dim SaveFileDialog1 As SaveFileDialog = New SaveFileDialog
+        SaveFileDialog1.InitialDirectory = My.Computer.FileSystem.SpecialDirectories.MyDocuments
+        SaveFileDialog1.Filter = "Archivos de texto (*.txt)|*.txt|Todos los archivos (*.*)|*.*"
+
+        If (SaveFileDialog1.ShowDialog(Me) = System.Windows.Forms.DialogResult.OK) Then
+            Dim FileName As String
+            FileName = SaveFileDialog1.FileName
+        End If
+    End Sub
+    Private Sub ExitToolsStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExitToolStripMenuItem.Click
+        Me.Close()
+    End Sub
+    ''' <summary>
+    ''' Fills DgvOts with the open work orders and refreshes the mileage alert button. An empty cad
+    ''' builds the default query; any other cad is run exactly as passed.
+    ''' </summary>
+    Public Sub VEROTS(ByVal cad As String)
+        Dim Bd As New clsBd()
+        If cad = "" Then
+            ' With no location set, the method returns before either the grid or the alert count
+            ' is loaded.
+            If xloc_id = 0 Then Exit Sub
+            ' Users at these three locations see open orders from every workshop, while everyone
+            ' else sees only their own. ToUpper makes the match case-insensitive.
+            If xlocal.ToUpper = "OPERACIONES" Or xlocal.ToUpper = "SISTEMAS" Or xlocal.ToUpper = "LOGISTICA" Then
+                cad = "Select  NroOt,FechaIng,TipoMan,bus_id,Bus,Placa,Comentario,Diagnostico,Modelo,Km,taller,estado From V_Ot Where Estado<>'OT Concluida' ORDER BY NroOt DESC"
+            Else
+                ' Each single quote in the workshop name is doubled so the name stays one SQL
+                ' string literal, e.g. D'Or becomes D''Or.
+                cad = "Select  NroOt,FechaIng,TipoMan,bus_id,Bus,Placa,Comentario,Diagnostico,Modelo,Km,taller,estado From V_Ot Where Estado<>'OT Concluida' and taller='" & xlocal.Replace("'", "''") & "' ORDER BY NroOt DESC"
+            End If
+
+        End If
+        ' A failure in either query ends the method here without an error message, leaving the
+        ' alert button text as it was.
+        Try
+            If DgvOts.Rows.Count > 0 Then
+                Bd.LLenarGridview(DgvOts, cad)
+            Else
+                Bd.LLenarGridview(DgvOts, cad)
+            End If
+            Dim cantalertas As Integer
+            cad = "SELECT  count(bus_id) FROM V_AlertasKM  where valorsemaforo > 1"
+            ' Val turns an empty or non-numeric result into 0, so the count is 0 rather than an
+            ' exception. A result of "12" gives 12.
+            cantalertas = CInt(Val(Bd.buscarDato(cad)))
+
+            BtnAlertas.Text = "Control Mantenimiento Alertas:(" & CStr(cantalertas) & ")"
+            ' Only counts above 1 turn the button red. Nothing in this method sets the colour
+            ' back, so it stays red after later refreshes with fewer alerts.
+            If cantalertas > 1 Then
+                BtnAlertas.BackColor = Color.Red
+            End If
+        Catch ex As Exception
+        End Try
+    End Sub
+    ''' <summary>
+    ''' Hides the main action buttons; nothing in this class shows them again.
+    ''' </summary>
+    Private Sub apargarbotones()
+        btnots.Visible = False
+        BtnPedidos.Visible = False
+        BtnOrdDirecta.Visible = False
+        BtnProyecciones.Visible = False
+        BtnAlertas.Visible = False
+        BtnVerAdicionales.Visible = False
+    End Sub
+    ''' <summary>
+    ''' The buttons are hidden before the modal splash, so they stay hidden while it runs.
+    ''' ActualizarTC runs only after the splash closes.
+    ''' </summary>
+    Private Sub MDIPrincipal_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        apargarbotones()
+
+        Splash1.ShowDialog()
+
+        ActualizarTC()
+
+    End Sub
+
+
+    Private Sub ComponentesDeUnidadToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ComponentesDeUnidadToolStripMenuItem.Click
+        FrmRegUnidades.Show()
+    End Sub
+
+    Private Sub RegistroDeComprasToolStripMenuItem_Click(sender As Object, e As EventArgs)
+        FrmRegOC.Show()
+    End Sub
+
+    Private Sub RegistroDePedidosToolStripMenuItem_Click(sender As Object, e As EventArgs)
+        FrmRegPedidos.Show()
+    End Sub
+
+    Private Sub ControlD2Menu_Click(sender As Object, e As EventArgs)
+        frmControlD2.Show()
+    End Sub
+
+    ''' <summary>
+    ''' ShowDialog blocks until the form closes. Disposing the default instance afterwards means the
+    ''' next click gets a freshly created form rather than the old state.
+    ''' </summary>
+    Private Sub ArticulosToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ArticulosToolStripMenuItem.Click
+        FrmRegistraArticulos.ShowDialog()
+        FrmRegistraArticulos.Dispose()
+    End Sub
+
+    Private Sub ProveedoresMenuItem_Click(sender As Object, e As EventArgs) Handles ProveedoresMenuItem.Click
+        FrmProveedor.ShowDialog()
+        FrmProveedor.Dispose()
+    End Sub
+
+    Private Sub ConsultaDeOCToolStripMenuItem_Click(sender As Object, e As EventArgs)
+        FrmConsultaOC.ShowDialog()
+        FrmConsultaOC.Dispose()
+    End Sub
+
+    Private Sub DestinosMenuItem_Click(sender As Object, e As EventArgs) Handles DestinosMenuItem.Click
+        ' A new instance opens on each click, so several windows can be open at once, all hosted
+        ' inside this MDI window.
+        Dim frmd As New frmdestinos
+        frmd.MdiParent = Me
+        frmd.Show()
+    End Sub
+
+    Private Sub TramosRutaMenuItem_Click(sender As Object, e As EventArgs) Handles TramosRutaMenuItem.Click
+        Dim FrmR As New FrmRutas()
+        FrmR.MdiParent = Me
+        FrmR.Show()
+    End Sub
+
+    Private Sub IngresoProductosToolStripMenuItem_Click(sender As Object, e As EventArgs)
+        FrmIngAlmacen.Show()
+    End Sub
+
+    Private Sub PrgSalidasMenuItem_Click(sender As Object, e As EventArgs)
+        frmHojaruta.Show()
+    End Sub
+
+    Private Sub RegistroPedidosToolStripMenuItem_Click(sender As Object, e As EventArgs)
+        FrmRegPedidos.Show()
+    End Sub
+
+    Private Sub RecepcionComprasToolStripMenuItem_Click(sender As Object, e As EventArgs)
+        FrmIngAlmacen.Show()
+    End Sub
+
+    Private Sub GenerarOCToolStripMenuItem1_Click(sender As Object, e As EventArgs) Handles GenerarOCToolStripMenuItem1.Click
+        ' Only users at level 5 or 10 get the form. For any other level the click does nothing.
+        If xnivel = 5 Or xnivel = 10 Then FrmRegOC2.Show()
+    End Sub
+
+    Private Sub RegFacturasToolStripMenuItem_Click(sender As Object, e As EventArgs)
+        ' These flags are set on the shared default instance, so they persist when FrmIngAlmacen
+        ' is later shown from the other menu items until that instance is disposed.
+        FrmIngAlmacen.BtnIngAlmacen.Visible = False
+        FrmIngAlmacen.BtnIngFacturacion.Visible = True
+        FrmIngAlmacen.Show()
+    End Sub
+
+    Private Sub CentrosDeCostosMenuItem_Click(sender As Object, e As EventArgs) Handles CentrosDeCostosMenuItem.Click
+        FrmCCosto.Show()
+    End Sub
+
+    Private Sub EstadosDeOrdenesToolStripMenuItem_Click(sender As Object, e As EventArgs)
+        FrmEstadoOrden.Show()
+    End Sub
+
+    Private Sub EmpleadosToolStripMenuItem_Click(sender As Object, e As EventArgs)
+        frmEmpleados.Show()
+    End Sub
+
+    Private Sub RegistrarOTsMenuItem_Click(sender As Object, e As EventArgs)
+        FrmGeneraOT.Show()
+    End Sub
+
+    Private Sub btnAperturarOT_Click(sender As Object, e As EventArgs)
+        FrmGeneraOT.Show()
+    End Sub
+
+    Private Sub btnAperturarOT_Click_1(sender As Object, e As EventArgs) Handles btnAperturarOT.Click
+        FrmGeneraOT.Show()
+    End Sub
+
+End Class

@@ -1,0 +1,53 @@
+Partial Class MDIPrincipal
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents btnEditarOT As System.Windows.Forms.Button
+    Friend WithEvents TallerToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ControlD2Menu As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents UnidadesMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TrasladoDeRepuestosToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents RegistroCombustibleToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents UtilesToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ListadoActividadesSRLToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ProgramacionPlanMantenimientoToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BtnPedidos As System.Windows.Forms.Button
+    Friend WithEvents DespachoInternoToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DevolucionesVueltosToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents RecursosHumanosToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BtnProyecciones As System.Windows.Forms.Button
+    Friend WithEvents TxtPlaca As System.Windows.Forms.TextBox
+    Friend WithEvents ControlMMToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BtnAlertas As System.Windows.Forms.Button
+    Friend WithEvents HistoricoDeUnidadToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ChkVer As System.Windows.Forms.CheckBox
+    Friend WithEvents BtnVer As System.Windows.Forms.Button
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents GrpDiagnostico As System.Windows.Forms.GroupBox
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents BtnCancelar As System.Windows.Forms.Button
+    Friend WithEvents BtnActualizar As System.Windows.Forms.Button
+    Friend WithEvents TxtDiagnostico As System.Windows.Forms.TextBox
+    Friend WithEvents HojaDeRutaToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ProgramarMantenimientoToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BtnOrdDirecta As System.Windows.Forms.Button
+    Friend WithEvents ChkConcluida As System.Windows.Forms.CheckBox
+    Friend WithEvents HistoricoToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AlmacenToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CrearInventarioToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BtnVerAdicionales As System.Windows.Forms.Button
+    Friend WithEvents ImportarKMsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BtnAlertaPrev As System.Windows.Forms.Button
+    Friend WithEvents RegistroDePersonalToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AsistenciaToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ActividadesPendientesToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents UtilesToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ControlDeHerramientasToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ReportesToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SalidaDeRepuestosToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents NroOT As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents FechaApertura As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents TipoMante As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents bus_id As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Unidad As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Placa As System.Windows.Forms.DataGridViewTextBoxColumn
+End Class
