@@ -88,15 +88,6 @@ Partial Public Class FrmRegOC2
     Friend WithEvents TxtVerPed As TextBox
 
     Dim cad As String
-    ''' <summary>
-    ''' All three flags start False and keep their value between events, since they are form fields
-    ''' rather than locals.
-    ''' </summary>
-    Dim xnew, asigna, buscaunica As Boolean
-    ''' <summary>
-    ''' Nothing until assigned, and kept across events like the other form fields.
-    ''' </summary>
-    Dim estunico As String
-    Dim xboton As String
+    Dim xnew, asigna As Boolean
 
 End Class

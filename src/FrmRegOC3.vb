@@ -82,20 +82,4 @@ Partial Public Class FrmRegOC3
     ''' </summary>
     Dim xnew As Boolean
     Dim asigna As Boolean
-    ''' <summary>
-    ''' This starts at 0, so code that reads it before it is assigned sees 0 rather than a real
-    ''' number.
-    ''' </summary>
-    Dim pedunico As Integer
-    ''' <summary>
-    ''' Like the other String fields, this starts as Nothing, and comparing it with "" through =
-    ''' returns True before any value is set.
-    ''' </summary>
-    Dim estunico As String
-    Dim xboton As String
-    ''' <summary>
-    ''' This starts at 0 until it is assigned, so any amount multiplied by it before then comes out
-    ''' as zero.
-    ''' </summary>
-    Dim igv As Double
 End Class

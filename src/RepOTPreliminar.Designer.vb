@@ -72,7 +72,7 @@ Partial Class RepOTPreliminar
         Me.ReportViewer1.LocalReport.DataSources.Add(ReportDataSource1)
         Me.ReportViewer1.LocalReport.DataSources.Add(ReportDataSource2)
         Me.ReportViewer1.LocalReport.DataSources.Add(ReportDataSource3)
-        Me.ReportViewer1.LocalReport.ReportEmbeddedResource = "Renta_Soft.RepOTPreliminar.rdlc"
+        Me.ReportViewer1.LocalReport.ReportEmbeddedResource = "MeltaRel.RepOTPreliminar.rdlc"
         Me.ReportViewer1.Location = New System.Drawing.Point(0, 0)
         Me.ReportViewer1.Name = "ReportViewer1"
         Me.ReportViewer1.Size = New System.Drawing.Size(682, 261)

@@ -48,7 +48,7 @@ Partial Class frmRepOC
         ReportDataSource1.Name = "DataSet1"
         ReportDataSource1.Value = Me.V_DTPedidosBindingSource
         Me.ReportViewer1.LocalReport.DataSources.Add(ReportDataSource1)
-        Me.ReportViewer1.LocalReport.ReportEmbeddedResource = "Renta_Soft.Report2.rdlc"
+        Me.ReportViewer1.LocalReport.ReportEmbeddedResource = "MeltaRel.Report2.rdlc"
         Me.ReportViewer1.Location = New System.Drawing.Point(0, 0)
         Me.ReportViewer1.Name = "ReportViewer1"
         Me.ReportViewer1.Size = New System.Drawing.Size(778, 586)
