@@ -90,7 +90,7 @@ Public Class FrmLogin
     Private Sub optlocal_CheckedChanged(sender As Object, e As EventArgs) Handles optlocal.CheckedChanged
         Dim sqlLocAUtos As String
         Try
-            cadenasql = "Data Source=sqlserver.example,1433;Initial Catalog=" & baseDatos & "; User Id=sa; Password=YOUR_DB_PASSWORD"
+            cadenasql = "Data Source=" & Configuration.ConfigurationManager.AppSettings("ServidorBD") & ";Initial Catalog=" & baseDatos & "; User Id=sa; Password=YOUR_DB_PASSWORD"
             sqlLocAUtos = "Select loc_id,loc_tipoarea,Loc_Nombre from Locales " &
             "Where (loc_tipoArea='Taller' or loc_tipoArea='Todos') and loc_estado='Activo'"
             clasegen.LlenarArea(cbolocal, sqlLocAUtos)
@@ -101,7 +101,7 @@ Public Class FrmLogin
 
     Private Sub optremoto_CheckedChanged(sender As Object, e As EventArgs) Handles optremoto.CheckedChanged
         Dim sqlLocAUtos As String
-        cadenasql = "Data Source=sqlserver.example,1433;Initial Catalog=" & baseDatos & "; User Id=sa; Password=YOUR_DB_PASSWORD"
+        cadenasql = "Data Source=" & Configuration.ConfigurationManager.AppSettings("ServidorBD") & ";Initial Catalog=" & baseDatos & "; User Id=sa; Password=YOUR_DB_PASSWORD"
         sqlLocAUtos = "Select loc_id,loc_tipoarea,Loc_Nombre from Locales " &
             "Where (loc_tipoArea='Taller' or loc_tipoArea='Todos') and loc_estado='Activo'  order by 3"
         Try

@@ -20,7 +20,7 @@ Public Class FrmTipoCambio
 
         Dim oClient = New System.Net.WebClient()
 
-        Dim result = oClient.DownloadString("https://api.apis.net.pe/v1/tipo-cambio-sunat?fecha=" & fecGet)
+        Dim result = oClient.DownloadString(Configuration.ConfigurationManager.AppSettings("UrlTipoCambio") & "?fecha=" & fecGet)
 
         Dim resultObject As Newtonsoft.Json.Linq.JObject = Newtonsoft.Json.Linq.JObject.Parse(result)
 

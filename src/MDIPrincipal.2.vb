@@ -86,7 +86,7 @@ Partial Class MDIPrincipal
     ''' The buttons are hidden before the modal splash, so they stay hidden while it runs.
     ''' ActualizarTC runs only after the splash closes.
     ''' </summary>
-    Private Sub MDIPrincipal_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub MDIPrincipal_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         apargarbotones()
 
         Splash1.ShowDialog()

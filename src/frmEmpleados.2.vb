@@ -1,8 +1,9 @@
 Partial Public Class frmEmpleados
     Inherits System.Windows.Forms.Form
 
-    Private ctrl As clsBd
+    Private ctrl As New clsBd
     Private xnew As Boolean
+    Private Cn As New SqlClient.SqlConnection(cadenasql)
 
     Private Sub VerDatosUbicacion()
         Dim Sql As String

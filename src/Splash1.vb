@@ -1,0 +1,6 @@
+Public Class Splash1
+
+    Private Sub Splash1_Shown(sender As Object, e As EventArgs) Handles MyBase.Shown
+        FrmLogin.Show(Me)
+    End Sub
+End Class

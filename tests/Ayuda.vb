@@ -1,0 +1,36 @@
+Imports System.Reflection
+
+' Test helpers: message boxes are answered and recorded so that no test blocks on a modal window.
+Public Module Ayuda
+    ''' <summary>Runs accion; each message box that opens meanwhile is recorded and answered with respuesta.</summary>
+    Public Function ConMensajes(accion As Action, Optional respuesta As DialogResult = DialogResult.OK) As List(Of String)
+        Dim vistos As New List(Of String)
+        Using t As New Timer With {.Interval = 50}
+            AddHandler t.Tick, Sub()
+                                   For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+                                       If f.GetType().Name = "MessageBoxForm" AndAlso f.Visible Then
+                                           vistos.Add(f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f))
+                                           f.DialogResult = respuesta
+                                       End If
+                                   Next
+                               End Sub
+            t.Start()
+            accion()
+        End Using
+        Return vistos
+    End Function
+
+    ''' <summary>Runs accion and, while its modal windows are open, calls alAbrir once with the first visible form of type T.</summary>
+    Public Sub ConDialogo(Of T As Form)(accion As Action, alAbrir As Action(Of T))
+        Dim hecho As Boolean
+        Using tm As New Timer With {.Interval = 50}
+            AddHandler tm.Tick, Sub()
+                                    Dim f = Application.OpenForms.OfType(Of T).FirstOrDefault(Function(x) x.Visible)
+                                    If f IsNot Nothing AndAlso Not hecho Then hecho = True : alAbrir(f)
+                                End Sub
+            tm.Start()
+            accion()
+        End Using
+        Assert.True(hecho, "no se abrió " & GetType(T).Name)
+    End Sub
+End Module
