@@ -140,7 +140,7 @@ Partial Class MDIPrincipal
     End Sub
 
     Private Sub TramosRutaMenuItem_Click(sender As Object, e As EventArgs) Handles TramosRutaMenuItem.Click
-        Dim FrmR As New FrmRutas()
+        Dim FrmR As New frmRutatramos()
         FrmR.MdiParent = Me
         FrmR.Show()
     End Sub
