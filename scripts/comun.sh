@@ -18,16 +18,29 @@ iniciar_sqlserver() {
     dotnet "$dll" --port 1433 --db "$1" \
         --script "$RAIZ/src/Database/BDTallerTemp.sql" > "$DATOS/sqlserver.log" 2>&1 &
     PID_SQL=$!
+    esperar "$DATOS/sqlserver.log" $PID_SQL
+}
+
+# iniciar_servicios: starts the web services' stand-in on 127.0.0.1:8088 and waits for it.
+iniciar_servicios() {
+    construir stubs/Servicios/Servicios.vbproj
+    dotnet "$RAIZ/stubs/Servicios/bin/Debug/Servicios.dll" --port 8088 > "$DATOS/servicios.log" 2>&1 &
+    PID_WEB=$!
+    esperar "$DATOS/servicios.log" $PID_WEB
+}
+
+esperar() {
     for _ in $(seq 1 100); do
-        grep -q "^listo" "$DATOS/sqlserver.log" 2>/dev/null && return 0
-        kill -0 $PID_SQL 2>/dev/null || { cat "$DATOS/sqlserver.log"; return 1; }
+        grep -q "^listo" "$1" 2>/dev/null && return 0
+        kill -0 $2 2>/dev/null || { cat "$1"; return 1; }
         sleep 0.3
     done
-    echo "el servidor SQL no respondió"; return 1
+    echo "sin respuesta: $1"; return 1
 }
 
 detener() {
     [ -n "$PID_SQL" ] && kill $PID_SQL 2>/dev/null || true
+    [ -n "$PID_WEB" ] && kill $PID_WEB 2>/dev/null || true
 }
 trap detener EXIT
 

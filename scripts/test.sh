@@ -3,7 +3,13 @@
 . "$(dirname "$0")/comun.sh"
 construir tests/MeltaRel.Tests.vbproj
 rm -f "$DATOS/prueba.sqlite"
+iniciar_servicios
 iniciar_sqlserver "$DATOS/prueba.sqlite"
 CONSOLA="$(ls -d "${NUGET_PACKAGES:-$HOME/.nuget/packages}"/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe)"
 cd "$RAIZ/tests/bin/Debug"
-con_pantalla mono "$CONSOLA" MeltaRel.Tests.dll -noshadow -parallel none "$@"
+set +e
+con_pantalla mono "$CONSOLA" MeltaRel.Tests.dll -noshadow -parallel none "$@" | tee "$DATOS/pruebas.log"
+rc=${PIPESTATUS[0]}
+sed -n 's/.*Total: \([0-9]*\), Errors: \([0-9]*\), Failed: \([0-9]*\), Skipped: \([0-9]*\).*/\1 \2 \3 \4/p' "$DATOS/pruebas.log" |
+    awk '{ printf "%d passed, %d failed, %d skipped\n", $1-$2-$3-$4, $2+$3, $4 }'
+exit $rc

@@ -2,6 +2,13 @@ Imports System.Reflection
 
 ' Test helpers: message boxes are answered and recorded so that no test blocks on a modal window.
 Public Module Ayuda
+    ''' <summary>The program's default form instances (My.Forms of MeltaRel).</summary>
+    Friend ReadOnly Property Formas As Global.MeltaRel.My.MyProject.MyForms
+        Get
+            Return Global.MeltaRel.My.MyProject.Forms
+        End Get
+    End Property
+
     ''' <summary>Runs accion; each message box that opens meanwhile is recorded and answered with respuesta.</summary>
     Public Function ConMensajes(accion As Action, Optional respuesta As DialogResult = DialogResult.OK) As List(Of String)
         Dim vistos As New List(Of String)
