@@ -1,7 +1,7 @@
 Partial Public Class FrmRegOC
     Inherits System.Windows.Forms.Form
 
-    Private Sub FrmRegCompra_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub FrmRegCompra_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         cad = "Select prov_nombre from Proveedores where prov_estado='Activo'"
         cls.LlenarCBO(CboProveedor, cad)
         cad = "Select forma_nombre from FormaPago"

@@ -1,7 +1,7 @@
 Partial Public Class FrmRegPedidos
     Inherits System.Windows.Forms.Form
 
-    Private Sub FrmRegPedidos_Load(sender As Object, e As EventArgs)
+    Private Sub FrmRegPedidos_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         cad = "Select cc_nombre from CCostos where cc_estado='Activo' order by cc_nombre"
         cls.LlenarCBO(CboCostos, cad)
         cad = "select Unidad From v_buses order by unidad"

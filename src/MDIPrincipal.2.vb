@@ -100,15 +100,15 @@ Partial Class MDIPrincipal
         FrmRegUnidades.Show()
     End Sub
 
-    Private Sub RegistroDeComprasToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub RegistroDeComprasToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles RegistrarComprasToolStripMenuItem.Click
         FrmRegOC.Show()
     End Sub
 
-    Private Sub RegistroDePedidosToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub RegistroDePedidosToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles BtnPedidos.Click
         FrmRegPedidos.Show()
     End Sub
 
-    Private Sub ControlD2Menu_Click(sender As Object, e As EventArgs)
+    Private Sub ControlD2Menu_Click(sender As Object, e As EventArgs) Handles ControlD2Menu.Click
         frmControlD2.Show()
     End Sub
 
@@ -126,7 +126,7 @@ Partial Class MDIPrincipal
         FrmProveedor.Dispose()
     End Sub
 
-    Private Sub ConsultaDeOCToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub ConsultaDeOCToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ConsultasToolStripMenuItem.Click
         FrmConsultaOC.ShowDialog()
         FrmConsultaOC.Dispose()
     End Sub
@@ -149,15 +149,15 @@ Partial Class MDIPrincipal
         FrmIngAlmacen.Show()
     End Sub
 
-    Private Sub PrgSalidasMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub PrgSalidasMenuItem_Click(sender As Object, e As EventArgs) Handles PrgSalidasMenuItem.Click, HojaDeRutaToolStripMenuItem.Click
         frmHojaruta.Show()
     End Sub
 
-    Private Sub RegistroPedidosToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub RegistroPedidosToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles RegistroPedidosToolStripMenuItem.Click
         FrmRegPedidos.Show()
     End Sub
 
-    Private Sub RecepcionComprasToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub RecepcionComprasToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles RecepcionComprasToolStripMenuItem.Click
         FrmIngAlmacen.Show()
     End Sub
 
@@ -178,15 +178,15 @@ Partial Class MDIPrincipal
         FrmCCosto.Show()
     End Sub
 
-    Private Sub EstadosDeOrdenesToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub EstadosDeOrdenesToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles EstadosDeOrdenesToolStripMenuItem.Click
         FrmEstadoOrden.Show()
     End Sub
 
-    Private Sub EmpleadosToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub EmpleadosToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles RegistroDePersonalToolStripMenuItem.Click
         frmEmpleados.Show()
     End Sub
 
-    Private Sub RegistrarOTsMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub RegistrarOTsMenuItem_Click(sender As Object, e As EventArgs) Handles RegistrarOTsMenuItem.Click
         FrmGeneraOT.Show()
     End Sub
 
@@ -196,6 +196,211 @@ Partial Class MDIPrincipal
 
     Private Sub btnAperturarOT_Click_1(sender As Object, e As EventArgs) Handles btnAperturarOT.Click
         FrmGeneraOT.Show()
+    End Sub
+
+    Private Sub btnots_Click(sender As Object, e As EventArgs) Handles btnots.Click
+        Grouptaller1.Visible = True
+        GroupTaller2.Visible = True
+        VEROTS("")
+    End Sub
+
+    ''' <summary>
+    ''' Refreshes the OT grid by plate (unless Ver Todos) and by concluded state, with VEROTS' workshop rule.
+    ''' </summary>
+    Private Sub FiltrarOts(sender As Object, e As EventArgs) Handles BtnVer.Click, TxtPlaca.TextChanged, ChkConcluida.CheckedChanged
+        Dim filtro As String = IIf(ChkConcluida.Checked, "Estado='OT Concluida'", "Estado<>'OT Concluida'")
+        If TxtPlaca.Text <> "" And Not ChkVer.Checked Then filtro &= " and Placa like '%" & TxtPlaca.Text.Replace("'", "''") & "%'"
+        If Not ChkConcluida.Checked And (TxtPlaca.Text = "" Or ChkVer.Checked) Or xloc_id = 0 Then
+            VEROTS("")
+            Exit Sub
+        End If
+        If Not (xlocal.ToUpper = "OPERACIONES" Or xlocal.ToUpper = "SISTEMAS" Or xlocal.ToUpper = "LOGISTICA") Then
+            filtro &= " and taller='" & xlocal.Replace("'", "''") & "'"
+        End If
+        VEROTS("Select  NroOt,FechaIng,TipoMan,bus_id,Bus,Placa,Comentario,Diagnostico,Modelo,Km,taller,estado From V_Ot Where " & filtro & " ORDER BY NroOt DESC")
+    End Sub
+
+    Private Sub DgvOts_DoubleClick(sender As Object, e As EventArgs) Handles DgvOts.DoubleClick
+        If DgvOts.CurrentRow Is Nothing Then Exit Sub
+        TxtDiagnostico.Text = DgvOts.CurrentRow.Cells("Diagnostico").Value.ToString
+        TxtDiagnostico.Tag = DgvOts.CurrentRow.Cells(0).Value
+        GrpDiagnostico.Left = Math.Min(GrpDiagnostico.Left, ClientSize.Width - GrpDiagnostico.Width)
+        GrpDiagnostico.Visible = True
+        GrpDiagnostico.BringToFront()
+    End Sub
+
+    Private Sub BtnActualizar_Click(sender As Object, e As EventArgs) Handles BtnActualizar.Click
+        EjecutarSql("Update OrdenTrabajo Set ot_Diagnostico=@diag Where ot_id=@id", "@diag", TxtDiagnostico.Text, "@id", TxtDiagnostico.Tag)
+        GrpDiagnostico.Visible = False
+        VEROTS("")
+    End Sub
+
+    Private Sub BtnCancelar_Click(sender As Object, e As EventArgs) Handles BtnCancelar.Click
+        TxtDiagnostico.Text = ""
+        GrpDiagnostico.Visible = False
+    End Sub
+
+    Private Sub DgvOts_CellContentClick(sender As Object, e As DataGridViewCellEventArgs) Handles DgvOts.CellContentClick
+    End Sub
+
+    Private Sub mnuconsultaope_Click(sender As Object, e As EventArgs) Handles mnuconsultaope.Click
+    End Sub
+
+    Private Sub BtnAlertas_Click(sender As Object, e As EventArgs) Handles BtnAlertas.Click, ControlMMToolStripMenuItem.Click
+        FrmControlMante.Show()
+    End Sub
+
+    Private Sub BtnAlertaPrev_Click(sender As Object, e As EventArgs) Handles BtnAlertaPrev.Click
+        FrmAlertaProgramada.Show()
+    End Sub
+
+    Private Sub BtnOrdDirecta_Click(sender As Object, e As EventArgs) Handles BtnOrdDirecta.Click
+        FrmRegOC3.Show()
+    End Sub
+
+    Private Sub ConceptosToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ConceptosToolStripMenuItem.Click, ListadoActividadesSRLToolStripMenuItem.Click
+        frmConceptos.Show()
+    End Sub
+
+    Private Sub MarcasToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles MarcasToolStripMenuItem.Click
+        FrmMarca.Show()
+    End Sub
+
+    Private Sub TipoDeCambioToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles TipoDeCambioToolStripMenuItem.Click
+        FrmTipoCambio.Show()
+    End Sub
+
+    Private Sub ModelosDeUnidadToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ModelosDeUnidadToolStripMenuItem.Click
+        FrmModelo.Show()
+    End Sub
+
+    Private Sub ClientesToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ClientesToolStripMenuItem.Click
+        FrmClienteNew.Show()
+    End Sub
+
+    Private Sub RegistrosDeGastosToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles RegistrosDeGastosToolStripMenuItem.Click
+        FrmEgresos.Show()
+    End Sub
+
+    Private Sub ToleranciaCeroToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ToleranciaCeroToolStripMenuItem.Click
+        FrmVencimientosUnidades.Show()
+    End Sub
+
+    Private Sub RegLiquidacionesAgenciaToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles RegLiquidacionesAgenciaToolStripMenuItem.Click
+        FrmLiquidaciones.Show()
+    End Sub
+
+    Private Sub AsistenciaToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles AsistenciaToolStripMenuItem.Click
+        FrmAsistencia.Show()
+    End Sub
+
+    Private Sub ProgramacionPlanMantenimientoToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ProgramacionPlanMantenimientoToolStripMenuItem.Click
+        FrmConsultaVencimientosvb.Show()
+    End Sub
+
+    Private Sub MovimientoInventarioToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles MovimientoInventarioToolStripMenuItem.Click
+        FrmMovInventario.Show()
+    End Sub
+
+    Private Sub TrasladoDeRepuestosToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles TrasladoDeRepuestosToolStripMenuItem.Click
+        FrmGuiaTraslado.Show()
+    End Sub
+
+    Private Sub RegistroCombustibleToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles RegistroCombustibleToolStripMenuItem.Click
+        FrmRptCombustible.Show()
+    End Sub
+
+    Private Sub ProgramarMantenimientoToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ProgramarMantenimientoToolStripMenuItem.Click
+        FrmProgMant.Show()
+    End Sub
+
+    Private Sub ImportarKMsToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ImportarKMsToolStripMenuItem.Click
+        FrmRegistroKM.Show()
+    End Sub
+
+    Private Sub Tolerancia0ToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles Tolerancia0ToolStripMenuItem.Click
+        FrmConsultaMTC.Show()
+    End Sub
+
+    Private Sub KardexPromedioToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles KardexPromedioToolStripMenuItem.Click
+        FrmKardex.Show()
+    End Sub
+
+    Private Sub CostosToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles CostosToolStripMenuItem.Click
+        FrmReportCC.Show()
+    End Sub
+
+    Private Sub KardexSaldosToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles KardexSaldosToolStripMenuItem.Click
+        FrmKardexSaldos.Show()
+    End Sub
+
+    Private Sub KardexCostoDeVentaToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles KardexCostoDeVentaToolStripMenuItem.Click
+        FrmKardexCostoVenta.Show()
+    End Sub
+
+    Private Sub CuentasSistContableToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles CuentasSistContableToolStripMenuItem.Click
+        frmCargaSistcont.Show()
+    End Sub
+
+    Private Sub UnidadesMenuItem_Click(sender As Object, e As EventArgs) Handles UnidadesMenuItem.Click
+        frmconsultaUnidad.Show()
+    End Sub
+
+    Private Sub HistoricoDeUnidadToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles HistoricoDeUnidadToolStripMenuItem.Click
+        frmHistoricoBus.Show()
+    End Sub
+
+    Private Sub ActividadesPendientesToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ActividadesPendientesToolStripMenuItem.Click
+        FrmActividadPendiente.Show()
+    End Sub
+
+    Private Sub HistoricoToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles HistoricoToolStripMenuItem.Click
+        FrmHistorico.Show()
+    End Sub
+
+    Private Sub ReporteDeGatosToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ReporteDeGatosToolStripMenuItem.Click
+        FrmConsultaGastos.Show()
+    End Sub
+
+    Private Sub ReporteDeComprasTallerToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ReporteDeComprasTallerToolStripMenuItem.Click
+        frmCCompras.Show()
+    End Sub
+
+    Private Sub SalidaDeRepuestoEnGeneralToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles SalidaDeRepuestoEnGeneralToolStripMenuItem.Click, GastosMensualesXUnidadToolStripMenuItem.Click
+        FrmConsultaDespacho.Show()
+    End Sub
+
+    Private Sub SalidaDeRepuestosToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles SalidaDeRepuestosToolStripMenuItem.Click
+        FrmSalidarepuestos.Show()
+    End Sub
+
+    Private Sub ComprasPorUnidadToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ComprasPorUnidadToolStripMenuItem.Click
+        FrmComprasUnidad.Show()
+    End Sub
+
+    Private Sub CostoDeMantenimientoToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles CostoDeMantenimientoToolStripMenuItem.Click
+        frmReporteSalidaAlmacen.Show()
+    End Sub
+
+    Private Sub LocalesToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles LocalesToolStripMenuItem.Click
+        FrmConsultaLocales.Show()
+    End Sub
+
+    Private Sub DevolucionesVueltosToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles DevolucionesVueltosToolStripMenuItem.Click
+        FrmDevolucion.Show()
+    End Sub
+
+    Private Sub ClasesDeArticuloToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ClasesDeArticuloToolStripMenuItem.Click
+        FrmClaseArticulos.ShowDialog()
+        FrmClaseArticulos.Dispose()
+    End Sub
+
+    Private Sub DespachoInternoToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles DespachoInternoToolStripMenuItem.Click
+        Dim cls As New clsBd
+        FrmAsignacionArticulos.lbtitulo.Text = "SALIDA DE EXISTENCIAS"
+        cls.LlenarCBO(FrmAsignacionArticulos.CboMovimiento, "SELECT TipoInv_Nombre From TipoInventario WHERE TIPOINV_MOV=2 and tipoinv_codSunat <>10")
+        FrmAsignacionArticulos.ShowDialog()
+        FrmAsignacionArticulos.Dispose()
     End Sub
 
 End Class

@@ -36,7 +36,7 @@ Partial Public Class frmEmpleados
     Friend WithEvents Label56 As System.Windows.Forms.Label
     Friend WithEvents ChkEstado As System.Windows.Forms.CheckBox
 
-    Private Sub frmEmpleados_Load(sender As Object, e As EventArgs)
+    Private Sub frmEmpleados_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         picCopia.Visible = False
         ' 01/01/1900 serves as the "no date" value on this form. The grid loader uses it too when
         ' a birth date is null.
