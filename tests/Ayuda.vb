@@ -40,4 +40,15 @@ Public Module Ayuda
         End Using
         Assert.True(hecho, "no se abrió " & GetType(T).Name)
     End Sub
+
+    ''' <summary>Logs in through FrmLogin as a user does (remote connection, user, password, site, Aceptar).</summary>
+    Public Function Entrar(Optional usuario As String = "Admin", Optional clave As String = "123456789", Optional local As String = "Sistemas") As List(Of String)
+        Dim f = Formas.FrmLogin
+        f.Show()
+        f.optremoto.Checked = True
+        f.txtusuario.Text = usuario
+        f.txtclave.Text = clave
+        f.cbolocal.Text = local
+        Return ConMensajes(Sub() f.btnAceptar.PerformClick())
+    End Function
 End Module
