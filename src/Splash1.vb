@@ -1,6 +1,6 @@
 Public Class Splash1
 
     Private Sub Splash1_Shown(sender As Object, e As EventArgs) Handles MyBase.Shown
-        FrmLogin.Show(Me)
+        FrmLogin.ShowDialog(Me)
     End Sub
 End Class
