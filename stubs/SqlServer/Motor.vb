@@ -140,6 +140,7 @@ Public Class Motor
         For Each p In If(parametros, New List(Of Parametro))
             Dim t = TipoDeNombre(p.Tipo), v = AAlmacen(p.Valor)
             If t.Tipo = "" Then t = New ColDef With {.Tipo = If(TypeOf p.Valor Is DateTime, "datetime", If(TypeOf v Is Long, "bigint", If(TypeOf v Is Double, "float", If(TypeOf v Is Byte(), "varbinary", "nvarchar"))))}
+            If t.Tipo = "decimal" AndAlso TypeOf p.Valor Is Decimal Then t = New ColDef With {.Tipo = "decimal", .Prec = 38, .Escala = (Decimal.GetBits(p.Valor)(3) >> 16) And &HFF}
             ctx.Vars(Arroba(p.Nombre)) = New Variable With {.Tipo = t, .Valor = v}
         Next
         Return Proteger(ctx, Sub()
