@@ -1141,7 +1141,8 @@ LEFT JOIN Locales l ON l.loc_id = i.inv_alm_id
 GO
 CREATE VIEW V_Kardex AS
 SELECT k.kard_id, k.kard_prod_id AS art_id, k.kard_loc_id AS Loc_id, l.loc_nombre AS Almacen, k.kard_fecha AS Fecha, k.kard_tpdoc AS tpdocSunat,
-       k.kard_numdoc AS Documento, t.TipoInv_CodSunat AS tpOperacion, CASE WHEN t.TipoInv_Mov = 1 THEN 'Compras' ELSE 'Ventas' END AS Descripcion,
+       k.kard_numdoc AS Documento, t.TipoInv_CodSunat AS tpOperacion,
+       CASE WHEN k.kard_tipoInv_id = 16 THEN t.TipoInv_Nombre WHEN t.TipoInv_Mov = 1 THEN 'Compras' ELSE 'Ventas' END AS Descripcion,
        CASE WHEN t.TipoInv_Mov = 1 THEN k.kard_cantidad ELSE 0 END AS CantE,
        CAST(CASE WHEN t.TipoInv_Mov = 1 THEN k.kard_precio ELSE 0 END AS decimal(18,2)) AS PrecioUe,
        CAST(CASE WHEN t.TipoInv_Mov = 1 THEN k.kard_cantidad * k.kard_precio ELSE 0 END AS decimal(18,2)) AS TotalEnt,

@@ -1,5 +1,5 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()>
-Partial Class FrmMarca
+Partial Class FrmCatalogo
     Inherits System.Windows.Forms.Form
 
     <System.Diagnostics.DebuggerNonUserCode()>
@@ -20,6 +20,8 @@ Partial Class FrmMarca
         Me.LblId = New Label()
         Me.Label2 = New Label()
         Me.TxtNombre = New TextBox()
+        Me.Label3 = New Label()
+        Me.CboEstado = New ComboBox()
         Me.BtnNuevo = New Button()
         Me.BtnGuardar = New Button()
         Me.BtnCerrar = New Button()
@@ -31,8 +33,8 @@ Partial Class FrmMarca
         Me.DgvDatos.RowHeadersVisible = False
         Me.DgvDatos.SelectionMode = DataGridViewSelectionMode.FullRowSelect
         Me.DgvDatos.AutoSizeColumnsMode = DataGridViewAutoSizeColumnsMode.Fill
-        Me.DgvDatos.Location = New Point(12, 110)
-        Me.DgvDatos.Size = New Size(396, 260)
+        Me.DgvDatos.Location = New Point(12, 136)
+        Me.DgvDatos.Size = New Size(396, 234)
         Me.DgvDatos.Name = "DgvDatos"
         Me.DgvDatos.TabIndex = 6
         Me.Label1.AutoSize = True
@@ -51,19 +53,29 @@ Partial Class FrmMarca
         Me.TxtNombre.Size = New Size(328, 20)
         Me.TxtNombre.Name = "TxtNombre"
         Me.TxtNombre.TabIndex = 0
-        Me.BtnNuevo.Location = New Point(80, 72)
+        Me.Label3.AutoSize = True
+        Me.Label3.Location = New Point(12, 71)
+        Me.Label3.Name = "Label3"
+        Me.Label3.Text = "Estado"
+        Me.CboEstado.DropDownStyle = ComboBoxStyle.DropDownList
+        Me.CboEstado.Items.AddRange(New Object() {"Activo", "Inactivo"})
+        Me.CboEstado.Location = New Point(80, 68)
+        Me.CboEstado.Size = New Size(120, 21)
+        Me.CboEstado.Name = "CboEstado"
+        Me.CboEstado.TabIndex = 1
+        Me.BtnNuevo.Location = New Point(80, 98)
         Me.BtnNuevo.Size = New Size(90, 29)
         Me.BtnNuevo.Name = "BtnNuevo"
         Me.BtnNuevo.TabIndex = 2
         Me.BtnNuevo.Text = "&Nuevo"
         Me.BtnNuevo.UseVisualStyleBackColor = True
-        Me.BtnGuardar.Location = New Point(175, 72)
+        Me.BtnGuardar.Location = New Point(175, 98)
         Me.BtnGuardar.Size = New Size(90, 29)
         Me.BtnGuardar.Name = "BtnGuardar"
         Me.BtnGuardar.TabIndex = 3
         Me.BtnGuardar.Text = "&Guardar"
         Me.BtnGuardar.UseVisualStyleBackColor = True
-        Me.BtnCerrar.Location = New Point(270, 72)
+        Me.BtnCerrar.Location = New Point(270, 98)
         Me.BtnCerrar.Size = New Size(90, 29)
         Me.BtnCerrar.Name = "BtnCerrar"
         Me.BtnCerrar.TabIndex = 4
@@ -75,6 +87,8 @@ Partial Class FrmMarca
         Me.Controls.Add(Me.BtnCerrar)
         Me.Controls.Add(Me.BtnGuardar)
         Me.Controls.Add(Me.BtnNuevo)
+        Me.Controls.Add(Me.CboEstado)
+        Me.Controls.Add(Me.Label3)
         Me.Controls.Add(Me.TxtNombre)
         Me.Controls.Add(Me.Label2)
         Me.Controls.Add(Me.LblId)
@@ -82,9 +96,8 @@ Partial Class FrmMarca
         Me.Controls.Add(Me.DgvDatos)
         Me.FormBorderStyle = FormBorderStyle.FixedSingle
         Me.MaximizeBox = False
-        Me.Name = "FrmMarca"
+        Me.Name = "FrmCatalogo"
         Me.StartPosition = FormStartPosition.CenterScreen
-        Me.Text = "Marcas"
         CType(Me.DgvDatos, System.ComponentModel.ISupportInitialize).EndInit()
         Me.ResumeLayout(False)
         Me.PerformLayout()
@@ -95,6 +108,8 @@ Partial Class FrmMarca
     Friend WithEvents LblId As Label
     Friend WithEvents Label2 As Label
     Friend WithEvents TxtNombre As TextBox
+    Friend WithEvents Label3 As Label
+    Friend WithEvents CboEstado As ComboBox
     Friend WithEvents BtnNuevo As Button
     Friend WithEvents BtnGuardar As Button
     Friend WithEvents BtnCerrar As Button
