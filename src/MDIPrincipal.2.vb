@@ -403,4 +403,8 @@ Partial Class MDIPrincipal
         FrmAsignacionArticulos.Dispose()
     End Sub
 
+    Private Sub UsuariosToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles UsuariosToolStripMenuItem.Click
+        FrmUsuarios.Show()
+    End Sub
+
 End Class

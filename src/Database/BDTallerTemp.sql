@@ -1697,7 +1697,7 @@ SELECT c.NroPedido, c.fechasol AS Fechasol, p.ped_fechaautoriza AS FechaAutoriza
 FROM V_Compras c INNER JOIN PedidosTaller p ON p.ped_id = c.NroPedido
 GO
 CREATE VIEW V_ComprasMov AS
-SELECT NroPedido, Correlativo, DocSerie AS Serie, NroOrden, fechasol, FechaOrden, FechaAutoriza, FechaAbono, CCostos AS ccostos, Unidad AS unidad,
+SELECT NroPedido, Correlativo, CASE WHEN RIGHT(DocSerie, 1) = '-' THEN LEFT(DocSerie, LEN(DocSerie) - 1) ELSE DocSerie END AS Serie, NroOrden, fechasol, FechaOrden, FechaAutoriza, FechaAbono, CCostos AS ccostos, Unidad AS unidad,
        Placa AS placa, Proveedor, RucProv, NomTaller AS nomtaller, FormaPago, DTFormapago, NroCuotas, Nrocotiza AS LocalAutoriza, Estado AS estado,
        Monto, TC, locallog AS LocalLog, importancia, Tipomoneda, Factura, Guia, Caja, UsuarioAutoriza, usuarioLog AS usuariolog, Oc_id
 FROM V_Compras
