@@ -1067,7 +1067,7 @@ BEGIN
         SELECT i.inv_id, i.inv_alm_id, i.inv_tipoinv_id, t.TipoInv_Mov, i.inv_doc_id, i.inv_fecha, i.inv_cantidad,
                ISNULL(i.inv_precio, 0) * CASE WHEN i.inv_tpmoneda = 1 THEN ISNULL(i.inv_tc, 1) ELSE 1 END, i.inv_bus_id
         FROM Inventario i INNER JOIN TipoInventario t ON t.TipoInv_id = i.inv_tipoinv_id
-        WHERE i.inv_art_id = @art_id AND i.inv_fecha >= @desde AND NOT EXISTS (SELECT 1 FROM Kardex k WHERE k.kard_id = i.inv_kard_id)
+        WHERE i.inv_art_id = @art_id AND NOT EXISTS (SELECT 1 FROM Kardex k WHERE k.kard_id = i.inv_kard_id)
         ORDER BY i.inv_fecha, i.inv_id
     OPEN cur
     FETCH NEXT FROM cur INTO @inv, @loc, @tipo, @mov, @doc, @fec, @cant, @precio, @bus
@@ -1091,7 +1091,7 @@ BEGIN
             SELECT @num = movinv_numdoc, @tpdoc = '00' FROM MovInventario WHERE movinv_id = @doc
         INSERT INTO Kardex (kard_prod_id, kard_loc_id, kard_tipoInv_id, kard_docES_id, kard_tpdoc, kard_numdoc, kard_fecha, kard_cantidad, kard_precio,
             kard_saldo, kard_ultimocoto, kard_costopromedio, kard_bus_id)
-        VALUES (@art_id, @loc, @tipo, @doc, @tpdoc, @num, @fec, @cant, @precio, @saldo, @ult, @prom, @bus)
+        VALUES (@art_id, @loc, @tipo, CASE WHEN @tipo = 1 THEN @doc END, @tpdoc, @num, @fec, @cant, @precio, @saldo, @ult, @prom, @bus)
         UPDATE Inventario SET inv_kard_id = SCOPE_IDENTITY() WHERE inv_id = @inv
         FETCH NEXT FROM cur INTO @inv, @loc, @tipo, @mov, @doc, @fec, @cant, @precio, @bus
     END
@@ -1428,37 +1428,7 @@ CREATE TABLE Compras (
     oc_tipopedido nvarchar(20) NULL
 )
 GO
-CREATE TABLE TmpCompras (
-    oc_id int NOT NULL,
-    oc_ped_id int NULL,
-    oc_prov_id int NULL,
-    oc_cc_id int NULL,
-    oc_formapago_id int NULL,
-    oc_tipodocumento int NULL,
-    oc_empautoriza_id int NULL,
-    oc_dependecia int NULL,
-    oc_correlativo int NULL,
-    oc_nropagos int NULL,
-    oc_tc decimal(18,4) NULL,
-    oc_monto decimal(18,2) NULL,
-    oc_fechaorden datetime NULL,
-    oc_fechaautoriza datetime NULL,
-    oc_fechacompra datetime NULL,
-    oc_fechaabono datetime NULL,
-    oc_serie nvarchar(20) NULL,
-    oc_tipomoneda nvarchar(10) NULL,
-    oc_estado nvarchar(20) NULL,
-    oc_estadopago nvarchar(20) NULL,
-    oc_usuarioautoriza nvarchar(50) NULL,
-    oc_usuariolog nvarchar(500) NULL,
-    oc_locallog nvarchar(100) NULL,
-    oc_localsol nvarchar(100) NULL,
-    oc_dtformapago nvarchar(200) NULL,
-    oc_nrocotprov nvarchar(50) NULL,
-    oc_factura nvarchar(50) NULL,
-    oc_guia nvarchar(50) NULL,
-    oc_tipopedido nvarchar(20) NULL
-)
+SELECT * INTO TmpCompras FROM Compras WHERE 1 = 0
 GO
 CREATE PROCEDURE spPedidoCompra_insert @ped_id int, @prov_id int, @moneda nvarchar(10), @serie nvarchar(20), @estado nvarchar(20) = 'Cotizacion'
 AS
@@ -1985,7 +1955,7 @@ INSERT INTO ControlKM (ckm_bus_id, ckm_fecha, ckm_km, ckm_us_id) VALUES (1, '202
     (3, '20240601 08:20', 64000, 1)
 INSERT INTO MonitorMante (mmant_bus_id, mmant_pm_id, mmant_sem_id, mmant_km, mmant_fecha) VALUES (1, 1, 1, 114000, '20240115'),
     (1, 2, 1, 112000, '20231120'), (2, 1, 1, 80400, '20240301'), (3, 1, 1, 63500, '20240520')
-INSERT INTO Docs_Buses VALUES (1, 1, 1, '20240101', '20240101', '20241231', 250, '', 'Activo'), (2, 2, 1, '20230501', '20230501', '20240430', 240, '', 'Activo')
+INSERT INTO Docs_Buses VALUES (1, 1, 1, '20240101', '20240101', '20301231', 250, '', 'Activo'), (2, 2, 1, '20230501', '20230501', '20240430', 240, '', 'Activo')
 INSERT INTO Conceptos VALUES (1, 'Cambio de aceite de motor', 1, 1, '', 'Activo', 2, 'PM'), (2, 'Cambio de filtros', 1, 1, '', 'Activo', 1, 'PM'),
     (3, 'Revision de frenos', 1, 2, '', 'Activo', 2, 'MC'), (4, 'Cambio de pastillas de freno', 1, 2, '', 'Activo', 3, 'MCP'),
     (5, 'Revision de sistema electrico', 2, 4, '', 'Activo', 2, 'MC')
