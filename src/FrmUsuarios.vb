@@ -28,6 +28,8 @@ Public Class FrmUsuarios
         LblId.Text = ""
         TxtUsuario.Text = ""
         TxtClave.Text = ""
+        CboLocal.SelectedIndex = -1
+        CboNivel.SelectedIndex = -1
         CboEstado.Text = "Activo"
         TxtUsuario.Focus()
     End Sub

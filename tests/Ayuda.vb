@@ -51,4 +51,46 @@ Public Module Ayuda
         f.cbolocal.Text = local
         Return ConMensajes(Sub() f.btnAceptar.PerformClick())
     End Function
+
+    ''' <summary>
+    ''' Starts the main window as the program does (Load, splash, login) and answers the login with these data;
+    ''' a refused login is then cancelled and the splash closed. Returns the message boxes seen.
+    ''' </summary>
+    Public Function Arrancar(usuario As String, clave As String, local As String) As List(Of String)
+        Dim mensajes As New List(Of String), tecleado As Boolean
+        Formas.Splash1 = Nothing
+        Using t As New Timer With {.Interval = 50}
+            AddHandler t.Tick, Sub()
+                                   Dim abiertas = Application.OpenForms.Cast(Of Form).Where(Function(x) x.Visible).ToList()
+                                   Dim caja = abiertas.FirstOrDefault(Function(x) x.GetType().Name = "MessageBoxForm")
+                                   Dim login = abiertas.OfType(Of FrmLogin).FirstOrDefault()
+                                   If caja IsNot Nothing Then
+                                       mensajes.Add(caja.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(caja))
+                                       caja.DialogResult = DialogResult.OK
+                                   ElseIf login IsNot Nothing And Not tecleado Then
+                                       tecleado = True
+                                       login.optremoto.Checked = True
+                                       login.txtusuario.Text = usuario
+                                       login.txtclave.Text = clave
+                                       login.cbolocal.Text = local
+                                       login.BeginInvoke(New Action(Sub() login.btnAceptar.PerformClick()))
+                                   ElseIf login IsNot Nothing And mensajes.Count > 0 Then
+                                       login.Close()
+                                       Formas.Splash1.Close()
+                                   End If
+                               End Sub
+            t.Start()
+            Dim mdi = Formas.MDIPrincipal
+            Try
+                mdi.Show()
+            Catch ex As ObjectDisposedException When mdi.IsDisposed
+            End Try
+        End Using
+        Return mensajes
+    End Function
+
+    ''' <summary>Raises a control's event as a user's action does (e.g. "OnDoubleClick").</summary>
+    Public Sub Disparar(control As Control, metodo As String, e As EventArgs)
+        control.GetType().GetMethod(metodo, BindingFlags.NonPublic Or BindingFlags.Instance, Nothing, {e.GetType()}, Nothing).Invoke(control, {e})
+    End Sub
 End Module

@@ -15,5 +15,13 @@ Namespace My
         Protected Overrides Sub OnCreateMainForm()
             Me.MainForm = Global.MeltaRel.MDIPrincipal
         End Sub
+
+        ' A main form closed during its own Load (FrmLogin's version check) ends the program quietly.
+        Protected Overrides Sub OnRun()
+            Try
+                MyBase.OnRun()
+            Catch ex As ObjectDisposedException When Me.MainForm.IsDisposed
+            End Try
+        End Sub
     End Class
 End Namespace
