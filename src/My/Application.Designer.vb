@@ -20,7 +20,8 @@ Namespace My
         Protected Overrides Sub OnRun()
             Try
                 MyBase.OnRun()
-            Catch ex As ObjectDisposedException When Me.MainForm.IsDisposed
+            Catch ex As ObjectDisposedException When Me.MainForm Is Nothing OrElse Me.MainForm.IsDisposed
+                Global.MeltaRel.My.MyProject.Forms.FrmLogin = Nothing
             End Try
         End Sub
     End Class
