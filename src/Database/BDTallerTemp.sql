@@ -410,7 +410,7 @@ CREATE TABLE CCBUS (
 GO
 CREATE VIEW V_BusCCostos AS
 SELECT x.ccbus_id AS id, x.ccbus_bus_id AS busid, x.ccbus_cc_id AS cc_id, c.clicorp_nombre AS CCosto, b.bus_nro AS Unidad,
-       b.bus_placa AS Placa, x.ccbus_fecingreso AS Fec_Ingreso, x.ccbus_fecsalida AS Fec_Salida, x.ccbus_estado AS Estado, c.Loc_Nombre AS Sede
+       b.bus_placa AS Placa, x.ccbus_fecingreso AS Fec_Ingreso, x.ccbus_fecsalida AS Fec_Salida, x.ccbus_estado AS Estado, c.Loc_Terminal AS Sede
 FROM CCBUS x
 INNER JOIN T_Buses b ON b.bus_id = x.ccbus_bus_id
 LEFT JOIN V_CcostoClicorp c ON c.ccclicorp_id = x.ccbus_cc_id
@@ -478,9 +478,11 @@ CREATE VIEW V_ControlKM AS
 SELECT k.ckm_id, k.ckm_bus_id AS bus_id, b.bus_nro AS Unidad, b.bus_placa AS Placa, k.ckm_km AS Medida, k.ckm_fecha AS Fecha, k.ckm_us_id AS usid
 FROM ControlKM k INNER JOIN T_Buses b ON b.bus_id = k.ckm_bus_id
 GO
+-- NomLocal: the workshop (V_Taller) of the unit's latest OT, as V_AlertasKM's Sede.
 CREATE VIEW V_Kilometraje AS
 SELECT k.Fecha, k.Unidad, k.Placa, k.Medida AS Km,
-       (SELECT TOP 1 c.Sede FROM V_BusCCostos c WHERE c.busid = k.bus_id ORDER BY c.Fec_Ingreso DESC, c.id DESC) AS NomLocal
+       (SELECT TOP 1 l.loc_nombre FROM OrdenTrabajo o INNER JOIN Locales l ON l.loc_id = o.ot_loc_id
+        WHERE o.ot_bus_id = k.bus_id ORDER BY o.ot_fechaIngreso DESC) AS NomLocal
 FROM V_ControlKM k
 GO
 CREATE TABLE Docs_Buses (
@@ -1076,15 +1078,20 @@ BEGIN
         SELECT @saldo = 0, @prom = 0, @ult = 0, @num = NULL, @tpdoc = NULL
         SELECT TOP 1 @saldo = kard_saldo, @prom = kard_costopromedio, @ult = kard_ultimocoto FROM Kardex
         WHERE kard_prod_id = @art_id AND kard_loc_id = @loc AND kard_fecha <= @fec ORDER BY kard_fecha DESC, kard_id DESC
+        -- kard_ultimocoto is the average unit cost, kard_costopromedio the value of the balance
         IF @tipo = 16
-            SELECT @saldo = @cant, @prom = @precio, @ult = @precio
+            SELECT @saldo = @cant, @ult = @precio, @prom = @cant * @precio
         ELSE IF @mov = 1
         BEGIN
-            IF @saldo + @cant <> 0 SET @prom = (@saldo * @prom + @cant * @precio) / (@saldo + @cant)
-            SELECT @saldo = @saldo + @cant, @ult = @precio
+            SET @saldo = @saldo + @cant
+            SET @prom = @prom + @cant * @precio
+            IF @saldo <> 0 SET @ult = @prom / @saldo
         END
         ELSE
-            SELECT @saldo = @saldo - @cant, @precio = @prom
+        BEGIN
+            SET @saldo = @saldo - @cant
+            SELECT @precio = @ult, @prom = @saldo * @ult
+        END
         IF @tipo = 1
             SELECT @num = oc_factura, @tpdoc = RIGHT('0' + CAST(oc_tipodocumento AS varchar(2)), 2) FROM Compras WHERE oc_id = @doc
         ELSE
@@ -1149,8 +1156,8 @@ SELECT k.kard_id, k.kard_prod_id AS art_id, k.kard_loc_id AS Loc_id, l.loc_nombr
        CASE WHEN t.TipoInv_Mov = 2 THEN k.kard_cantidad ELSE 0 END AS CantSal,
        CAST(CASE WHEN t.TipoInv_Mov = 2 THEN k.kard_precio ELSE 0 END AS decimal(18,2)) AS PrecioSal,
        CAST(CASE WHEN t.TipoInv_Mov = 2 THEN k.kard_cantidad * k.kard_precio ELSE 0 END AS decimal(18,2)) AS TotalSal,
-       k.kard_saldo AS CantTotal, CAST(k.kard_costopromedio AS decimal(18,2)) AS PrecioProm,
-       CAST(k.kard_saldo * k.kard_costopromedio AS decimal(18,2)) AS TotalProm, t.TipoInv_Mov AS TipoMov, a.art_codigo AS CodArt,
+       k.kard_saldo AS CantTotal, CAST(k.kard_ultimocoto AS decimal(18,2)) AS PrecioProm,
+       CAST(k.kard_costopromedio AS decimal(18,2)) AS TotalProm, t.TipoInv_Mov AS TipoMov, a.art_codigo AS CodArt,
        a.art_nombre AS Articulo, CASE WHEN t.TipoInv_Mov = 2 THEN b.bus_placa END AS Placa, k.kard_bus_id AS bus_id
 FROM Kardex k
 INNER JOIN TipoInventario t ON t.TipoInv_id = k.kard_tipoInv_id
@@ -1172,8 +1179,8 @@ AS
 BEGIN
     SET NOCOUNT ON
     SELECT ROW_NUMBER() OVER (ORDER BY a.art_nombre) AS row, a.art_codigo AS CodArt, a.art_nombre AS ARTICULO, u.um_nombre AS UMedida,
-           k.kard_saldo AS CantTotal, CAST(k.kard_costopromedio AS decimal(18,2)) AS C_Unit,
-           CAST(k.kard_saldo * k.kard_costopromedio AS decimal(18,2)) AS CostoTotal
+           k.kard_saldo AS CantTotal, CAST(k.kard_ultimocoto AS decimal(18,2)) AS C_Unit,
+           CAST(k.kard_costopromedio AS decimal(18,2)) AS CostoTotal
     FROM Kardex k
     INNER JOIN Articulos a ON a.art_id = k.kard_prod_id
     LEFT JOIN UnidadMedida u ON u.um_id = a.art_um_id
@@ -1195,7 +1202,7 @@ BEGIN
     FROM (SELECT a.art_codigo AS CodArt, c.clas_ctaDebe AS codCont, a.art_nombre AS ARTICULO,
                  ISNULL((SELECT TOP 1 k.kard_saldo FROM Kardex k WHERE k.kard_prod_id = a.art_id AND k.kard_loc_id = @loc_id AND k.kard_fecha < @desde
                          ORDER BY k.kard_fecha DESC, k.kard_id DESC), 0) AS CantidadINV,
-                 ISNULL((SELECT TOP 1 CAST(k.kard_saldo * k.kard_costopromedio AS decimal(18,2)) FROM Kardex k WHERE k.kard_prod_id = a.art_id
+                 ISNULL((SELECT TOP 1 CAST(k.kard_costopromedio AS decimal(18,2)) FROM Kardex k WHERE k.kard_prod_id = a.art_id
                          AND k.kard_loc_id = @loc_id AND k.kard_fecha < @desde ORDER BY k.kard_fecha DESC, k.kard_id DESC), 0) AS TotalInv,
                  ISNULL((SELECT SUM(v.CantE) FROM V_Kardex v WHERE v.art_id = a.art_id AND v.Loc_id = @loc_id AND v.Fecha >= @desde AND v.Fecha < @fin), 0) AS CantEnt,
                  ISNULL((SELECT SUM(v.TotalEnt) FROM V_Kardex v WHERE v.art_id = a.art_id AND v.Loc_id = @loc_id AND v.Fecha >= @desde AND v.Fecha < @fin), 0) AS TotEnt,
@@ -1640,7 +1647,7 @@ SELECT c.oc_id AS Oc_id, c.oc_ped_id AS NroPedido, c.oc_fechacompra AS FechaComp
         WHERE i.inv_doc_id = c.oc_id AND i.inv_tipoinv_id = 1) AS locAlmacen,
        l.loc_nombre AS NomTaller, c.oc_nrocotprov AS Nrocotiza, c.oc_guia AS Guia, c.oc_factura AS Factura,
        c.oc_serie + CAST(c.oc_correlativo AS varchar(10)) AS CorrelativoOC, c.oc_correlativo AS Correlativo, c.oc_serie AS DocSerie,
-       c.oc_serie + CAST(c.oc_correlativo AS varchar(10)) AS NroOrden, td.tipodoc_nombre AS TIPODOCUMENTO, pr.prov_nombre AS Proveedor,
+       c.oc_id AS NroOrden, td.tipodoc_nombre AS TIPODOCUMENTO, pr.prov_nombre AS Proveedor,
        pr.prov_doc AS RucProv, c.oc_tipomoneda AS Tipomoneda, c.oc_tc AS TC, f.forma_nombre AS FormaPago, c.oc_dtformapago AS DTFormapago,
        c.oc_monto AS Monto, CAST(c.oc_monto * CASE WHEN c.oc_tipomoneda = 'DOLAR' THEN c.oc_tc ELSE 1 END AS decimal(18,2)) AS MontoSoles,
        CASE WHEN c.oc_tipomoneda = 'DOLAR' THEN c.oc_monto ELSE 0 END AS MontoDolares,
@@ -1680,7 +1687,7 @@ LEFT JOIN Articulos a ON a.art_id = d.dtp_art_id
 GO
 CREATE VIEW V_ComprasProv AS
 SELECT Oc_id, NroPedido, RucProv, Proveedor, Tipomoneda, FechaAutoriza, FechaOrden, CCostos, NomTaller, EmpSol, Placa, Unidad,
-       Nrocotiza AS LocalAutoriza, Correlativo, FormaPago, Sede, DocSerie AS Serie, NroOt
+       Nrocotiza AS LocalAutoriza, Correlativo, FormaPago, Sede, CASE WHEN RIGHT(DocSerie, 1) = '-' THEN LEFT(DocSerie, LEN(DocSerie) - 1) ELSE DocSerie END AS Serie, NroOt
 FROM V_Compras
 GO
 CREATE VIEW V_ComprasEnc AS
@@ -1892,7 +1899,7 @@ INSERT INTO TipoCarroceria VALUES (1, 'Marcopolo Paradiso', 'Activo'), (2, 'Iriz
 INSERT INTO CLASESERVICIO VALUES (1, 'Interprovincial', 'Activo'), (2, 'Personal', 'Activo'), (3, 'Turismo', 'Activo')
 INSERT INTO EstadoUnidad VALUES (1, 'OPERATIVO'), (2, 'INOPERATIVO'), (3, 'INACTIVO')
 INSERT INTO CCostos VALUES (1, 'GENERAL', 'Activo'), (2, 'Operaciones Lima', 'Activo'), (3, 'Taller-Lurin', 'Activo'), (4, 'Taller-PtePiedra', 'Activo'),
-    (5, 'Administracion', 'Activo')
+    (5, 'Administracion', 'Activo'), (6, 'Minera Norte', 'Activo'), (7, 'Ruta Lima-Huacho', 'Activo')
 INSERT INTO AreasTaller VALUES (1, 'Mecanica', 'ACTIVO'), (2, 'Electricidad', 'ACTIVO'), (3, 'Planchado y Pintura', 'ACTIVO')
 INSERT INTO BusSistemas VALUES (1, 'Motor'), (2, 'Frenos'), (3, 'Suspension'), (4, 'Electrico'), (5, 'Transmision')
 INSERT INTO FamiliaArt VALUES (1, 'REPUESTOS'), (2, 'LUBRICANTES'), (3, 'SERVICIOS'), (4, 'NEUMATICOS')
@@ -1983,6 +1990,17 @@ INSERT INTO HojaRuta VALUES (1, 'HR-0001', '20240602', '20240602 06:00', '202406
 INSERT INTO Combustible VALUES (1, '20240601 07:30', 1, 'Ticket', 'T-1001', 60, 15.5, 3, 'Admin', 2, 119900), (2, '20240605 07:45', 1, 'Ticket', 'T-1042', 58, 15.5, 3, 'Admin', 2, 120300),
     (3, '20240603 06:50', 2, 'Ticket', 'T-1020', 55, 15.5, 3, 'Admin', 3, 84800)
 INSERT INTO TipoCambio VALUES ('20240610', 3.7400, 3.7500)
+-- December 2026: refuellings and trips of the buses whose GPS readings the tracking service holds (Control D2)
+INSERT INTO Combustible VALUES (4, '20261201 05:00', 1, 'Ticket', 'T-2001', 70, 16.2, 3, 'Admin', 2, 184230), (5, '20261207 23:00', 1, 'Ticket', 'T-2040', 175.5, 16.2, 3, 'Admin', 2, 185902),
+    (6, '20261203 05:00', 2, 'Ticket', 'T-2010', 60, 16.2, 3, 'Admin', 3, 97706), (7, '20261213 23:00', 2, 'Ticket', 'T-2077', 260, 16.2, 3, 'Admin', 3, 100075),
+    (8, '20261205 05:00', 3, 'Ticket', 'T-2021', 65, 16.2, 3, 'Admin', 2, 251929), (9, '20261211 23:00', 3, 'Ticket', 'T-2066', 150, 16.2, 3, 'Admin', 2, 253772)
+INSERT INTO HojaRuta VALUES (2, 'HR-0101', '20261201', '20261201 06:00', '20261201 22:00', 1, 1, 1, 2, 1, 'Ida', '', 1, 9, 'Finalizado', '20261201 22:00'),
+    (3, 'HR-0102', '20261203', '20261203 06:00', '20261203 22:00', 1, 1, 2, 2, 1, 'Vuelta', '', 1, 9, 'Finalizado', '20261203 22:00'),
+    (4, 'HR-0103', '20261205', '20261205 06:00', '20261205 22:00', 1, 1, 1, 2, 1, 'Ida', '', 1, 9, 'Finalizado', '20261205 22:00'),
+    (5, 'HR-0201', '20261203', '20261203 06:00', '20261203 22:00', 2, 1, 1, 3, 1, 'Ida', '', 1, 9, 'Finalizado', '20261203 22:00'),
+    (6, 'HR-0202', '20261209', '20261209 06:00', '20261209 22:00', 2, 1, 2, 3, 1, 'Vuelta', '', 1, 9, 'Finalizado', '20261209 22:00'),
+    (7, 'HR-0301', '20261207', '20261207 06:00', '20261207 22:00', 3, 2, 1, 2, 1, 'Ida', '', 1, 9, 'Finalizado', '20261207 22:00'),
+    (8, 'HR-0302', '20261213', '20261213 06:00', '20261213 22:00', 3, 2, 2, 2, 1, 'Vuelta', '', 1, 9, 'Finalizado', '20261213 22:00')
 GO
 EXEC spInventario_Insert 8, 0, '20240101', 16, 1, 20, 45, 0, 0
 EXEC spInventario_Insert 8, 0, '20240101', 16, 2, 10, 120, 0, 0
