@@ -5,6 +5,8 @@ Public Class FrmComprasUnidad
         ' Inactive units are left out of the selector.
         query = "select Unidad From v_buses Where  Estado<>'INACTIVO' Order  by unidad"
         CLS.LlenarCBO(CboUnidad, query)
+        ' Mono's BindingSource drops the DataMember the designer sets while its source initialises.
+        VComprasUnidadBindingSource.DataMember = "V_ComprasUnidad"
     End Sub
 
     Private Sub btnMostrarinf_Click(sender As Object, e As EventArgs) Handles btnMostrarinf.Click

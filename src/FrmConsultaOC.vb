@@ -163,7 +163,7 @@ Public Class FrmConsultaOC
         Dim fecha As String = Format(Now.Date, "yyyyMMdd")
         Dim oz As Long
         Dim nropedido = CLng(Val(TxtNroPedido.Text))
-        Dim oser As String = "P-" & nropedido
+        Dim oser As String = nropedido
         Dim idproveedor As Long
         Dim formapago As Integer = 0
         Dim obs As String = ""
@@ -181,7 +181,7 @@ Public Class FrmConsultaOC
         obs = dtsv.Rows(0).Item(3)
         cad = "Select ISNULL(Max(prov_id),0) from ProvisionPagos"
         idp = cls.generarCodigo(cad)
-        cad = "INSERT ProvisionPagos vALUES (" & idp & " , '" & fecha & "' , " & oz & " , '" & oser & "' , " & idproveedor & " , " & formapago & " ,'', '" & Replace(obs, "'", "''") & "' , '" & fverch & "' , '" & Replace(moneda, "'", "''") & "' , " & monto & ", '" & tipo & "' , " & analitico & " ,'" & canalitico & "','" & "PENDIENTE" & "')"
+        cad = "INSERT ProvisionPagos vALUES (" & idp & " , '" & fecha & "' , " & oz & " , '" & oser & "' , " & idproveedor & " , " & formapago & " ,'', '" & Replace(obs, "'", "''") & "' , '" & fverch & "' , '" & Replace(moneda, "'", "''") & "' , " & monto & ", '" & tipo & "' , " & analitico & " ,'" & canalitico & "','" & "PENDIENTE" & "',0,'','',0)"
         cls.actualizaDato(cad)
 
 

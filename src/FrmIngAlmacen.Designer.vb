@@ -45,7 +45,6 @@ Partial Class FrmIngAlmacen
         Me.BtnIngFacturacion.TabIndex = 2
         Me.BtnIngFacturacion.Text = "Registrar &Factura"
         Me.BtnIngFacturacion.UseVisualStyleBackColor = True
-        Me.BtnIngFacturacion.Visible = False
         Me.BtnSustentar.Location = New Point(284, 420)
         Me.BtnSustentar.Size = New Size(130, 30)
         Me.BtnSustentar.Name = "BtnSustentar"

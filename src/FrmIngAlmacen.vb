@@ -25,6 +25,10 @@ Public Class FrmIngAlmacen
 
     Private Sub Abrir(frm As Form)
         frm.ShowDialog()
+        ' Forms the dialog opened as its own (FrmIngFact's new list) go with it, as on Windows.
+        For Each propia As Form In frm.OwnedForms
+            propia.Dispose()
+        Next
         frm.Dispose()
         VerPedido(est1, est2, est3)
     End Sub

@@ -105,7 +105,7 @@ Public Class FrmIngFact
     Function calculartotal()
         Dim totsuma As Double
         For i As Integer = 0 To DgvDetPedidos.RowCount - 1
-            totsuma = totsuma + Val(DgvDetPedidos.Rows(i).Cells("Importe").Value)
+            totsuma = totsuma + CDbl(DgvDetPedidos.Rows(i).Cells("Importe").Value)
         Next
         Return totsuma
     End Function

@@ -68,8 +68,8 @@ Public Class FrmIngGuia
         ' The yyyyMMdd pattern keeps the date text free of regional separators.
         fecha = Format(Now.Date, "yyyyMMdd")
         campos = 1
-        xcant = 1
-        validados = 1
+        xcant = 0
+        validados = 0
 
         For ii As Integer = 0 To DgvDetPedidos.RowCount - 1
 

@@ -68,12 +68,12 @@ Public Class FrmMovInventario
             ' Val("" & ...) turns an empty or null cell into 0 rather than throwing. Index 0 is
             ' the movinv_id column.
             Dim movimientoId As Long = Val("" & DgvGuiaSalida.Item(0, DgvGuiaSalida.CurrentCell.RowIndex).Value)
-            Dim fechaDespacho As String = DgvGuiaSalida.Item("fecha", DgvGuiaSalida.CurrentCell.RowIndex).Value
+            Dim fechaDespacho As String = DgvGuiaSalida.Item("Fecha", DgvGuiaSalida.CurrentCell.RowIndex).Value
             ' Columns are read by position as well as by name. Indexes 2, 5 and 6 are the Motivo,
             ' CCosto and Observa columns in the designer's order, so adding or moving a designer
             ' column shifts them.
             Dim Tipomov As String = DgvGuiaSalida.Item(2, DgvGuiaSalida.CurrentCell.RowIndex).Value
-            Dim NroDoc As String = DgvGuiaSalida.Item("Numdoc", DgvGuiaSalida.CurrentCell.RowIndex).Value
+            Dim NroDoc As String = DgvGuiaSalida.Item("NumDoc", DgvGuiaSalida.CurrentCell.RowIndex).Value
             Dim CCostos As String = DgvGuiaSalida.Item(5, DgvGuiaSalida.CurrentCell.RowIndex).Value
             Dim TipoInvId As String = DgvGuiaSalida.Item("TipoInvId", DgvGuiaSalida.CurrentCell.RowIndex).Value
             Dim Solicitante As String = DgvGuiaSalida.Item(6, DgvGuiaSalida.CurrentCell.RowIndex).Value
@@ -91,6 +91,7 @@ Public Class FrmMovInventario
             FrmAsignacionArticulos.ShowDialog()
             FrmAsignacionArticulos.Dispose()
         Catch ex As Exception
+            MsgBox(ex.ToString)
 
         End Try
     End Sub

@@ -39,8 +39,8 @@ Public Class FrmNuevoCompra
         Else
             txtIdNroCompra.Text = "" & EjecutarSql("Insert Into Compras (oc_id,oc_ped_id,oc_fechacompra,oc_tipopedido,oc_cc_id,oc_nrocotprov,oc_guia," &
                 "oc_correlativo,oc_prov_id,oc_tipomoneda,oc_tc,oc_formapago_id,oc_tipodocumento,oc_factura,oc_monto,oc_estado,oc_estadopago,oc_serie," &
-                "oc_usuariolog,oc_locallog) Output inserted.oc_id Select isnull(max(oc_id),0)+1,@ped,@fec,@tped,@cc,@coti,@guia,@corr,@prov,@mon,@tc," &
-                "@fp,@td,@fac,@monto,@est,'Pendiente',@serie,@us,@loc From Compras", pares)
+                "oc_usuariolog,oc_locallog) Select isnull(max(oc_id),0)+1,@ped,@fec,@tped,@cc,@coti,@guia,@corr,@prov,@mon,@tc," &
+                "@fp,@td,@fac,@monto,@est,'Pendiente',@serie,@us,@loc From Compras; Select max(oc_id) From Compras", pares)
         End If
         MsgBox("Compra " & txtIdNroCompra.Text & " guardada", MsgBoxStyle.Information, "Compras")
         Close()

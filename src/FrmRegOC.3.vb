@@ -202,8 +202,7 @@ Partial Public Class FrmRegOC
 
         Dim xfecha As String = Format(Now.Date, "yyyyMMdd")
         Dim xped As Long = Val(TxtNroPedido.Text)
-        ' The request number is prefixed, e.g. request 57 becomes "P-57".
-        Dim npedido As String = "P-" & xped
+        Dim npedido As String = xped
         Dim nprov As Long
         Dim xfechaact As String = Format(Now.Date, "yyyyMMdd")
         Dim xmontoadelantado As Integer = 0
@@ -226,7 +225,7 @@ Partial Public Class FrmRegOC
         Dim vec As Long
         vec = cls.generarCodigo(cad)
         cad = "INSERT ProvisionPagos vALUES (" & vec & " , '" & xfecha & "' , " & nid & " , '" & npedido &
-              "' , " & nprov & " , " & xmontoadelantado & " ,'', '" & Replace(xModoPago, "'", "''") & "' , '" & xfechaact & "' , '" & estadopago & "' , " & monto & ", '" & estado & "' , " & norden & " ,'" & pedido & "','PENDIENTE',0)"
+              "' , " & nprov & " , " & xmontoadelantado & " ,'', '" & Replace(xModoPago, "'", "''") & "' , '" & xfechaact & "' , '" & estadopago & "' , " & monto & ", '" & estado & "' , " & norden & " ,'" & pedido & "','PENDIENTE',0,'','" & Replace(xtab.Rows(0).Item(4) & "", "'", "''") & "',0)"
         cls.actualizaDato(cad)
 
     End Sub

@@ -66,11 +66,7 @@ Partial Public Class FrmRegOC
     Friend WithEvents DataGridViewTextBoxColumn6 As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents BtnAnulado As System.Windows.Forms.Button
 
-    ''' <summary>
-    ''' Class-level Dim fields are Private. cls holds Nothing until it is assigned, so any member
-    ''' call on it before then throws NullReferenceException.
-    ''' </summary>
-    Dim cls As clsBd
+    Dim cls As New clsBd
     ''' <summary>
     ''' In VB.NET the As clause covers both names, so cad and cad1 are both String. Each holds
     ''' Nothing until assigned, so calling a member such as Length on either one before then throws

@@ -198,4 +198,19 @@ Partial Public Class FrmRegOC3
         VerCompra("COTIZACION")
     End Sub
 
+    Private Sub BtnEstados_Click(sender As Object, e As EventArgs) Handles BtnPedidos.Click, BtnCotizados.Click, BtnOC.Click, BtnAutorizados.Click, BtnResgistrados.Click, BtnFacturados.Click, BtnTodos.Click
+        Dim botones() As Button = {BtnPedidos, BtnCotizados, BtnOC, BtnAutorizados, BtnResgistrados, BtnFacturados, BtnTodos}
+        For Each b In botones
+            b.BackColor = SystemColors.Control
+        Next
+        If sender Is BtnTodos Then
+            cls.LLenarGridview(DgvPedidos, "Select ped_id,fechasol,ccostos,unidad,Placa,nomtaller,empsol,estado,importancia,TPedido,DTFormaPago from v_Pedidos order by 1 desc")
+            pintarimportancia()
+        Else
+            xboton = {"PEDIDO", "COTIZACION", "OC", "AUTORIZADO", "REGISTRADO", "FACTURADO"}(Array.IndexOf(botones, sender))
+            VerPedido(xboton, xlocal)
+        End If
+        sender.BackColor = SystemColors.ActiveCaption
+    End Sub
+
 End Class

@@ -481,4 +481,21 @@ Partial Public Class FrmRegPedidos
         LblIdMod.Text = cls.buscarCodigo(cad)
     End Sub
 
+    Private Sub CboMant_SelectedIndexChanged(sender As Object, e As EventArgs) Handles CboMant.SelectedIndexChanged
+        LblPLan.Text = CboMant.Text
+        LblIdPlan.Text = Val("" & EjecutarSql("Select pm_id From PlanMantenimiento where pm_nombre=@n", "@n", CboMant.Text))
+    End Sub
+
+    Private Sub BtnSolicita_Click(sender As Object, e As EventArgs) Handles BtnSolicita.Click
+        ColorBoton()
+        xestado = "PREPEDIDO"
+        cargardata1(xestado)
+        Me.BtnSolicita.BackColor = System.Drawing.SystemColors.ActiveCaption
+    End Sub
+
+    Private Sub BtnEnvPedido_Click(sender As Object, e As EventArgs) Handles BtnEnvPedido.Click
+        EjecutarSql("UPDATE PedidosTaller SET ped_estado='PEDIDO' WHERE ped_id=@id and ped_estado='PREPEDIDO'", "@id", Val(TxtId.Text))
+        cargardata1(xestado)
+    End Sub
+
 End Class

@@ -138,17 +138,17 @@ Public Class FrmRegUnidades
             TxtAsientos.Text = "" & DataGridView1.Item(10, DataGridView1.CurrentCell.RowIndex).Value
             TxtPax.Text = "" & DataGridView1.Item(11, DataGridView1.CurrentCell.RowIndex).Value
             CboServicio.Text = "" & DataGridView1.Item(12, DataGridView1.CurrentCell.RowIndex).Value
-            TxtObs.Text = "" & DataGridView1.Item(13, DataGridView1.CurrentCell.RowIndex).Value
-            TxtGalonaje.Text = "" & DataGridView1.Item(14, DataGridView1.CurrentCell.RowIndex).Value
-            TxtRendimiento.Text = DataGridView1.Item(15, DataGridView1.CurrentCell.RowIndex).Value
-            TxtGPS.Text = "" & DataGridView1.Item(16, DataGridView1.CurrentCell.RowIndex).Value
-            CboEstado.Text = DataGridView1.Item(17, DataGridView1.CurrentCell.RowIndex).Value
-            TxtTUC.Text = "" & DataGridView1.Item(18, DataGridView1.CurrentCell.RowIndex).Value
-            txtejes.Text = "" & DataGridView1.Item(19, DataGridView1.CurrentCell.RowIndex).Value
-            CboPropietario.Text = "" & DataGridView1.Item(20, DataGridView1.CurrentCell.RowIndex).Value
-            CboCarroceria.Text = "" & DataGridView1.Item(21, DataGridView1.CurrentCell.RowIndex).Value
-            TxtCapacidad.Text = "" & DataGridView1.Item(22, DataGridView1.CurrentCell.RowIndex).Value
-            TxtCodCCBus.Text = "" & DataGridView1.Item(23, DataGridView1.CurrentCell.RowIndex).Value 'columna 24
+            TxtObs.Text = "" & DataGridView1.Item("Observaciones", DataGridView1.CurrentCell.RowIndex).Value
+            TxtGalonaje.Text = "" & DataGridView1.Item("galonaje", DataGridView1.CurrentCell.RowIndex).Value
+            TxtRendimiento.Text = DataGridView1.Item("tanqueo", DataGridView1.CurrentCell.RowIndex).Value
+            TxtGPS.Text = "" & DataGridView1.Item("ReceptorGps", DataGridView1.CurrentCell.RowIndex).Value
+            CboEstado.Text = DataGridView1.Item("Estado", DataGridView1.CurrentCell.RowIndex).Value
+            TxtTUC.Text = "" & DataGridView1.Item("TUC", DataGridView1.CurrentCell.RowIndex).Value
+            txtejes.Text = "" & DataGridView1.Item("Ejes", DataGridView1.CurrentCell.RowIndex).Value
+            CboPropietario.Text = "" & DataGridView1.Item("Propietario", DataGridView1.CurrentCell.RowIndex).Value
+            CboCarroceria.Text = "" & DataGridView1.Item("Carroceria", DataGridView1.CurrentCell.RowIndex).Value
+            TxtCapacidad.Text = "" & DataGridView1.Item("Capacidad", DataGridView1.CurrentCell.RowIndex).Value
+            TxtCodCCBus.Text = "" & DataGridView1.Item("CodCCbus", DataGridView1.CurrentCell.RowIndex).Value
             cad = "Select top 1 CCosto from V_BusCCostos where Unidad='" & TxtCodigo.Text.Replace("'", "''") & "' order by Fec_Ingreso DESC, id DESC"
             TxtCCBus.Text = cls.buscarDatostr(cad)
             cad = "Select Loc_Terminal FROM V_CCostoClicorp Where clicorp_nombre='" & TxtCCBus.Text.Replace("'", "''") & "'"

@@ -123,7 +123,8 @@ Public Class FrmRegistraArticulos
         Alias1 = Replace(txtAlias1.Text, "'", "''")
         Alias2 = Replace(txtAlias2.Text, "'", "''")
 
-        cod = ctrl.buscarCodigo("select Max(Codigo)+1 from v_articulos where Sistema='" + Replace(cboSistema.Text, "'", "''") + "'")
+        cod = txtcodigo.Text
+        If cod = "" Then cod = ctrl.buscarCodigo("select Max(Codigo)+1 from v_articulos where Sistema='" + Replace(cboSistema.Text, "'", "''") + "'")
         txtcodigo.Text = cod
         valores = "'" & cod & "','" & nombre & "'," & idFamilia & "," & idMarca & "," & idcolor & "," & idunidadMed & ",0," &
             stockmin & ",0," & idpresentacion & "," & fecvcto & "," & kmvcto & ",'" & estado & "'," & idSistema & ",'" & Alias1 & "','" & Alias2 & "','" & ubicacion & "'"
@@ -210,7 +211,7 @@ Public Class FrmRegistraArticulos
 
         Try
             txtid.Text = "" & DataGridView1.Item("art_id", DataGridView1.CurrentCell.RowIndex).Value
-            txtcodigo.Text = "" & DataGridView1.Item("codigo", DataGridView1.CurrentCell.RowIndex).Value
+            txtcodigo.Text = "" & DataGridView1.Item("Codigo", DataGridView1.CurrentCell.RowIndex).Value
             txtnombre.Text = "" & DataGridView1.Item("Articulo", DataGridView1.CurrentCell.RowIndex).Value
             cbofamilia.Text = "" & DataGridView1.Item("Familia", DataGridView1.CurrentCell.RowIndex).Value
             cbomarca.Text = "" & DataGridView1.Item("Marca", DataGridView1.CurrentCell.RowIndex).Value
@@ -219,7 +220,7 @@ Public Class FrmRegistraArticulos
             txtstockmin.Text = "" & DataGridView1.Item("Stockmin", DataGridView1.CurrentCell.RowIndex).Value
             cbounidadmed.Text = "" & DataGridView1.Item("Umedida", DataGridView1.CurrentCell.RowIndex).Value
             cbopresentacion.Text = "" & DataGridView1.Item("Presentacion", DataGridView1.CurrentCell.RowIndex).Value
-            cboclase.Text = "" & DataGridView1.Item("Clase", DataGridView1.CurrentCell.RowIndex).Value
+            cboclase.Text = "" & DataGridView1.Item("clase", DataGridView1.CurrentCell.RowIndex).Value
             txtFecVcto.Text = "" & DataGridView1.Item("FecVcto", DataGridView1.CurrentCell.RowIndex).Value
             txtkmvcto.Text = "" & DataGridView1.Item("KmVcto", DataGridView1.CurrentCell.RowIndex).Value
             cboestado.Text = "" & DataGridView1.Item("Estado", DataGridView1.CurrentCell.RowIndex).Value

@@ -41,7 +41,7 @@ Public Class FrmRegistroKM
                             placa1 = .Range("a1").Offset(i, 1).Value
                             valor4 = .Range("a1").Offset(i, 2).Value
 
-                            valor1 = cls.buscarDatostr("Select bus_placa From T_Buses Where bus_placa='" & Replace(placa1, "'", "''") & "'")
+                            valor1 = cls.buscarDatostr("Select bus_placa From T_Buses Where isnull(bus_estado,'')<>'INACTIVO' And bus_placa='" & Replace(placa1, "'", "''") & "'")
                             ' A result of "0" is taken to mean the plate was not found. The whole
                             ' import stops at the first bad row.
                             If valor1 = "0" Then

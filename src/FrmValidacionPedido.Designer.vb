@@ -136,7 +136,7 @@ Partial Class FrmValidacionPedido
         Me.DgvDetPedidos.AllowUserToDeleteRows = False
         Me.DgvDetPedidos.AllowUserToOrderColumns = True
         Me.DgvDetPedidos.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
-        Me.DgvDetPedidos.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.dtpid, Me.check, Me.cantcomp, Me.articulo, Me.art_id, Me.Precio})
+        Me.DgvDetPedidos.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.check, Me.dtpid, Me.cantcomp, Me.articulo, Me.art_id, Me.Precio})
         Me.DgvDetPedidos.Location = New System.Drawing.Point(10, 34)
         Me.DgvDetPedidos.Margin = New System.Windows.Forms.Padding(4)
         Me.DgvDetPedidos.Name = "DgvDetPedidos"

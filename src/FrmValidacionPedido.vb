@@ -128,7 +128,7 @@ Public Class FrmValidacionPedido
 
             If sel = True Then
                 ' The values are positional and must follow Inventario's column order.
-                cad = "INSERT INTO inventario VALUES (" & codigo & "," & idalm & "," & subcompra & ",'" & fecha & "'," & docid & "," & art_id & "," & cantidad & "," & precio & "," & monid & "," & cc & ")"
+                cad = "INSERT INTO inventario VALUES (" & codigo & "," & idalm & "," & subcompra & ",'" & fecha & "'," & docid & "," & art_id & "," & cantidad & "," & precio & "," & monid & "," & cc & ",0,0,1,null)"
                 cls.actualizaDato(cad)
                 actualizalmacen(idalm, art_id, cantidad)
                 cad = idped & "," & subcompra & ", 'REGISTRADO'"

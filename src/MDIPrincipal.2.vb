@@ -282,7 +282,7 @@ Partial Class MDIPrincipal
         FrmEgresos.Show()
     End Sub
 
-    Private Sub ToleranciaCeroToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ToleranciaCeroToolStripMenuItem.Click
+    Private Sub ToleranciaCeroToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ToleranciaCeroToolStripMenuItem.Click, BtnVerAdicionales.Click
         FrmVencimientosUnidades.Show()
     End Sub
 
@@ -294,7 +294,7 @@ Partial Class MDIPrincipal
         FrmAsistencia.Show()
     End Sub
 
-    Private Sub ProgramacionPlanMantenimientoToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ProgramacionPlanMantenimientoToolStripMenuItem.Click
+    Private Sub ProgramacionPlanMantenimientoToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ProgramacionPlanMantenimientoToolStripMenuItem.Click, BtnProyecciones.Click
         FrmConsultaVencimientosvb.Show()
     End Sub
 
@@ -405,6 +405,88 @@ Partial Class MDIPrincipal
 
     Private Sub UsuariosToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles UsuariosToolStripMenuItem.Click
         FrmUsuarios.Show()
+    End Sub
+
+    Private Sub ConsultaComprasToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ConsultaComprasToolStripMenuItem.Click
+        frmConsultaCompras.Show()
+    End Sub
+
+    Friend WithEvents ComprasToolStripMenuItem As New ToolStripMenuItem("Compras") With {.Name = "ComprasToolStripMenuItem"}
+
+    Private Sub ComprasToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ComprasToolStripMenuItem.Click
+        FrmCompras.Show()
+    End Sub
+
+    Private Sub btnEditarOT_Click(sender As Object, e As EventArgs) Handles btnEditarOT.Click
+        If DgvOts.CurrentRow Is Nothing Then Exit Sub
+        FrmGeneraOT.Show()
+        FrmGeneraOT.TxtIDOT.Text = DgvOts.CurrentRow.Cells(0).Value
+        FrmGeneraOT.BtnBusca_Click(sender, e)
+    End Sub
+
+    ''' <summary>Opens the activities of the OT row; a form left open for another OT is replaced.</summary>
+    Private Sub btnactividad_Click(sender As Object, e As EventArgs) Handles btnactividad.Click
+        If DgvOts.CurrentRow Is Nothing Then Exit Sub
+        FrmOTActividad.Dispose()
+        FrmOTActividad.lblot.Text = DgvOts.CurrentRow.Cells(0).Value
+        FrmOTActividad.lblunidad.Text = "" & DgvOts.CurrentRow.Cells("Unidad").Value
+        FrmOTActividad.Lblplaca.Text = "" & DgvOts.CurrentRow.Cells("Placa").Value
+        FrmOTActividad.lblmodelo.Text = "" & DgvOts.CurrentRow.Cells("Modelo").Value
+        FrmOTActividad.lblbusid.Text = DgvOts.CurrentRow.Cells(3).Value
+        FrmOTActividad.Show()
+    End Sub
+
+    Private Sub btnImprimirOT_Click(sender As Object, e As EventArgs) Handles btnImprimirOT.Click
+        If DgvOts.CurrentRow Is Nothing Then Exit Sub
+        Dim rep As New RepOTPreliminar
+        rep.nroOT = DgvOts.CurrentRow.Cells(0).Value
+        rep.Show()
+    End Sub
+
+    Private Sub BtnRepuestos_Click(sender As Object, e As EventArgs) Handles BtnRepuestos.Click
+        If DgvOts.CurrentRow Is Nothing Then Exit Sub
+        FrmOTRepuestos.Dispose()
+        FrmOTRepuestos.ot = DgvOts.CurrentRow.Cells(0).Value
+        FrmOTRepuestos.unidad = "" & DgvOts.CurrentRow.Cells("Unidad").Value
+        FrmOTRepuestos.Show()
+    End Sub
+
+    Friend WithEvents EstadisticasMantToolStripMenuItem As New ToolStripMenuItem("Estadistica de Mantenimientos") With {.Name = "EstadisticasMantToolStripMenuItem"}
+
+    Private Sub EstadisticasMantToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles EstadisticasMantToolStripMenuItem.Click
+        FrmDashboard.Show()
+    End Sub
+
+    Friend WithEvents ConsultaKmsToolStripMenuItem As New ToolStripMenuItem("Consulta de Kilometrajes") With {.Name = "ConsultaKmsToolStripMenuItem"}
+    Friend WithEvents ConsultaCombustibleToolStripMenuItem As New ToolStripMenuItem("Consulta de Combustible") With {.Name = "ConsultaCombustibleToolStripMenuItem"}
+    Friend WithEvents IdentificadoresToolStripMenuItem As New ToolStripMenuItem("Identificadores") With {.Name = "IdentificadoresToolStripMenuItem"}
+
+    Private Sub ConsultaKmsToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ConsultaKmsToolStripMenuItem.Click
+        FrmConsultaKms.Show()
+    End Sub
+
+    Private Sub ConsultaCombustibleToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ConsultaCombustibleToolStripMenuItem.Click
+        frmconsultad2.Show()
+    End Sub
+
+    Private Sub IdentificadoresToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles IdentificadoresToolStripMenuItem.Click
+        frmIdentificador.Show()
+    End Sub
+
+    ''' <summary>Gives every article its stock row in each active warehouse where it has none (spArtAlm_insert, as FrmRegistraArticulos does for a new one).</summary>
+    Private Sub CrearInventarioToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles CrearInventarioToolStripMenuItem.Click
+        Dim faltan As DataTable = LlenarTabla("Select a.art_id,l.loc_id From Articulos a, Locales l Where l.loc_TipoArea='Almacen' And l.loc_estado='Activo'" &
+            " And Not Exists (Select 1 From ArticuloAlmacen x Where x.ArtAlm_Art_id=a.art_id And x.ArtAlm_Alm_id=l.loc_id)")
+        For Each r As DataRow In faltan.Rows
+            EjecutarSql("Exec spArtAlm_insert @art,@alm", "@art", r(0), "@alm", r(1))
+        Next
+        MsgBox("Filas de inventario creadas: " & faltan.Rows.Count, MsgBoxStyle.Information, "Crear Inventario")
+    End Sub
+
+    Friend WithEvents FacturaALetrasToolStripMenuItem As New ToolStripMenuItem("Factura a Letras") With {.Name = "FacturaALetrasToolStripMenuItem"}
+
+    Private Sub FacturaALetrasToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles FacturaALetrasToolStripMenuItem.Click
+        FrmFacLetras.Show()
     End Sub
 
 End Class

@@ -223,7 +223,7 @@ Partial Class MDIPrincipal
         '
         'IngresosToolStripMenuItem
         '
-        Me.IngresosToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ConceptosToolStripMenuItem, Me.ClasesDeArticuloToolStripMenuItem, Me.ArticulosToolStripMenuItem, Me.CentrosDeCostosMenuItem, Me.MarcasToolStripMenuItem, Me.TipoDeCambioToolStripMenuItem, Me.ToolStripSeparator8, Me.FlotaModeloSistemasComponenteToolStripMenuItem, Me.ProveedoresMenuItem, Me.TramosDestinosmenuItem, Me.ClientesToolStripMenuItem})
+        Me.IngresosToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ConceptosToolStripMenuItem, Me.ClasesDeArticuloToolStripMenuItem, Me.ArticulosToolStripMenuItem, Me.CentrosDeCostosMenuItem, Me.MarcasToolStripMenuItem, Me.TipoDeCambioToolStripMenuItem, Me.ToolStripSeparator8, Me.FlotaModeloSistemasComponenteToolStripMenuItem, Me.ProveedoresMenuItem, Me.TramosDestinosmenuItem, Me.ClientesToolStripMenuItem, Me.IdentificadoresToolStripMenuItem})
         Me.IngresosToolStripMenuItem.Name = "IngresosToolStripMenuItem"
         Me.IngresosToolStripMenuItem.Size = New System.Drawing.Size(78, 24)
         Me.IngresosToolStripMenuItem.Text = "&Ingresos"
@@ -339,7 +339,7 @@ Partial Class MDIPrincipal
         '
         'mnutesoreria
         '
-        Me.mnutesoreria.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.RegistrosDeGastosToolStripMenuItem, Me.ToleranciaCeroToolStripMenuItem, Me.RegLiquidacionesAgenciaToolStripMenuItem})
+        Me.mnutesoreria.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.RegistrosDeGastosToolStripMenuItem, Me.ToleranciaCeroToolStripMenuItem, Me.RegLiquidacionesAgenciaToolStripMenuItem, Me.FacturaALetrasToolStripMenuItem})
         Me.mnutesoreria.Name = "mnutesoreria"
         Me.mnutesoreria.Size = New System.Drawing.Size(217, 26)
         Me.mnutesoreria.Text = "Administracion"
@@ -384,7 +384,7 @@ Partial Class MDIPrincipal
         '
         'PasteToolStripMenuItem
         '
-        Me.PasteToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.GenerarOCToolStripMenuItem1, Me.RegistrarComprasToolStripMenuItem})
+        Me.PasteToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.GenerarOCToolStripMenuItem1, Me.RegistrarComprasToolStripMenuItem, Me.ComprasToolStripMenuItem})
         Me.PasteToolStripMenuItem.Image = CType(resources.GetObject("PasteToolStripMenuItem.Image"), System.Drawing.Image)
         Me.PasteToolStripMenuItem.ImageTransparentColor = System.Drawing.Color.Black
         Me.PasteToolStripMenuItem.Name = "PasteToolStripMenuItem"
@@ -590,7 +590,7 @@ Partial Class MDIPrincipal
         '
         'TallerToolStripMenuItem1
         '
-        Me.TallerToolStripMenuItem1.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ControlD2Menu, Me.UnidadesMenuItem, Me.HistoricoDeUnidadToolStripMenuItem, Me.ActividadesPendientesToolStripMenuItem})
+        Me.TallerToolStripMenuItem1.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ControlD2Menu, Me.UnidadesMenuItem, Me.HistoricoDeUnidadToolStripMenuItem, Me.ActividadesPendientesToolStripMenuItem, Me.EstadisticasMantToolStripMenuItem, Me.ConsultaKmsToolStripMenuItem, Me.ConsultaCombustibleToolStripMenuItem})
         Me.TallerToolStripMenuItem1.Name = "TallerToolStripMenuItem1"
         Me.TallerToolStripMenuItem1.Size = New System.Drawing.Size(224, 26)
         Me.TallerToolStripMenuItem1.Text = "Taller"

@@ -2,7 +2,8 @@ Imports System.Data.SqlClient
 
 ''' <summary>
 ''' Base of the TableAdapters of the typed DataSets: each fills its table from the view it is named
-''' after, through the BDTallerTemp connection string of the settings.
+''' after, through the BDTallerTemp connection string of App.config's connectionStrings (which My.Settings
+''' reads under .NET, not under Mono).
 ''' </summary>
 Public MustInherit Class VistaTableAdapter
     Inherits System.ComponentModel.Component
@@ -11,7 +12,7 @@ Public MustInherit Class VistaTableAdapter
 
     ''' <summary>Returns the number of rows read.</summary>
     Protected Function Llenar(tabla As DataTable, sql As String, ParamArray parametros() As SqlParameter) As Integer
-        Using cn As New SqlConnection(My.Settings.BDTallerTempConnectionString), da As New SqlDataAdapter(sql, cn)
+        Using cn As New SqlConnection(Configuration.ConfigurationManager.ConnectionStrings("MeltaRel.My.MySettings.BDTallerTempConnectionString").ConnectionString), da As New SqlDataAdapter(sql, cn)
             For Each p In parametros
                 If p.Value Is Nothing Then p.Value = DBNull.Value
                 da.SelectCommand.Parameters.Add(p)

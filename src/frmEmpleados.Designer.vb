@@ -247,7 +247,7 @@ Partial Class frmEmpleados
         Me.dgvdatos.AllowUserToDeleteRows = False
         Me.dgvdatos.AllowUserToOrderColumns = True
         Me.dgvdatos.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
-        Me.dgvdatos.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.emp_id, Me.Apellidos, Me.Nombres, Me.tpDocumento, Me.Documento, Me.Estadocivil, Me.Nrohijos, Me.hijosmenores, Me.Fechanac, Me.Nacionalidad, Me.Cargo, Me.LicenciaCategoria, Me.Licencia, Me.Estado, Me.foto, Me.puntoslic})
+        Me.dgvdatos.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.emp_id, Me.Apellidos, Me.Nombres, Me.tpDocumento, Me.Documento, Me.Estadocivil, Me.Nrohijos, Me.hijosmenores, Me.Fechanac, Me.Nacionalidad, Me.Cargo, Me.LicenciaCategoria, Me.Licencia, Me.puntoslic, Me.Estado, Me.foto})
         Me.dgvdatos.GridColor = System.Drawing.SystemColors.ActiveCaption
         Me.dgvdatos.Location = New System.Drawing.Point(6, 259)
         Me.dgvdatos.Name = "dgvdatos"

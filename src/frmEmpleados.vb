@@ -158,7 +158,7 @@ Partial Public Class frmEmpleados
                 .AddWithValue("@estado", v_estado)
                 ' With no image, the photo is sent as a SQL NULL.
                 If picFoto.Image Is Nothing Then
-                    .AddWithValue("@foto", DBNull.Value)
+                    .Add("@foto", SqlDbType.VarBinary).Value = DBNull.Value
                 Else
                     .AddWithValue("@foto", foto)
                 End If
@@ -192,7 +192,7 @@ Partial Public Class frmEmpleados
                 .AddWithValue("@puntoslic", v_puntoslic)
                 .AddWithValue("@estado", v_estado)
                 If picFoto.Image Is Nothing Then
-                    .AddWithValue("@foto", DBNull.Value)
+                    .Add("@foto", SqlDbType.VarBinary).Value = DBNull.Value
                 Else
                     .AddWithValue("@foto", foto)
                 End If

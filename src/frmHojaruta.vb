@@ -77,6 +77,7 @@ Public Class frmHojaruta
 
     Private Sub btnnuevo_Click(sender As Object, e As EventArgs) Handles btnnuevo.Click
         xnew = True
+        Me.txtid.Text = "(Automatico)"
         Me.dthrasalida.Value = "01/01/1900 00:00:00"
         Me.dthrallegada.Value = "01/01/1900 00:00:00"
         Me.cboruta1.Enabled = True

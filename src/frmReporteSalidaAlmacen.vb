@@ -6,6 +6,8 @@ Public Class frmReporteSalidaAlmacen
         ' Only units not marked INACTIVO are listed, ordered by unit.
         cad = "select Unidad From v_buses Where  Estado<>'INACTIVO' Order  by unidad"
         cls.LlenarCBO(CboUnidad, cad)
+        ' Mono's BindingSource drops the DataMember the designer sets while its source initialises.
+        VSalidaRptosBindingSource.DataMember = "V_SalidaRptos"
         Me.ReportViewer1.RefreshReport()
     End Sub
 
