@@ -29,7 +29,7 @@ Public Class FrmEgresos
 
         ' Subitems are added by position, so the order of this column list decides which header
         ' each value falls under.
-        Sql = "Select Id,Fecha,Nlocal,TipoEgreso,Descripcion,Tipodoc,Serie,Monto,nLocal, Usuario,Detraccion,Retencion,Neto,Estado  From V_Egresos "
+        Sql = "Select Id,Fecha,Nlocal,TipoEgreso,Descripcion,Tipodoc,Serie,NroDoc,Monto,nLocal, Usuario,Detraccion,Retencion,Neto,Estado  From V_Egresos "
         ' The end date gets " 23:59:59" appended so rows from the whole last day are kept, e.g.
         ' '...yyyyMMdd 23:59:59'. Doubling single quotes keeps a name containing a quote inside
         ' the SQL literal.
@@ -57,6 +57,7 @@ Public Class FrmEgresos
                     Datos.SubItems.Add(dt.Rows(i)(10))
                     Datos.SubItems.Add(dt.Rows(i)(11))
                     Datos.SubItems.Add(dt.Rows(i)(12))
+                    Datos.SubItems.Add(dt.Rows(i)(13))
                 Next i
             End If
         Catch ex As Exception
