@@ -36,7 +36,6 @@ Public Class FrmBuscarActividad
 
     Private Sub BtnAgregar_Click(sender As Object, e As EventArgs) Handles BtnAgregar.Click
         Dim tipoplan As String = CboPlan.Text
-        ' Val gives 0 when the label holds no number, so the monitor update then matches bus id 0.
         Dim paq As Integer = Val(lblbusid.Text)
 
         Dim pm_id As Integer = cls.buscarCodigo("Select pm_id from PlanMantenimiento where pm_nombre='" & Replace(CboPlan.Text, "'", "''") & "'")

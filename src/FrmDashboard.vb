@@ -42,7 +42,7 @@ Public Class FrmDashboard
     End Sub
 
     Private Sub BtnManxMes_Click(sender As Object, e As EventArgs) Handles BtnManxMes.Click
-        DgvDatos1.DataSource = ""
+        DgvDatos1.DataSource = Nothing
         ' AddXY appends, so the old points must be cleared or the new bars pile onto the previous
         ' query's bars.
         CharDatos.Series("Mant_Time").Points.Clear()
@@ -72,7 +72,7 @@ Public Class FrmDashboard
     End Sub
 
     Private Sub BtnManxSem_Click(sender As Object, e As EventArgs) Handles BtnManxSem.Click
-        DgvDatos1.DataSource = ""
+        DgvDatos1.DataSource = Nothing
         CharDatos.Series("Mant_Time").Points.Clear()
         Dim año As Integer = Val(CboAnio1.Text)
         ' The month name is placed inside a quoted SQL literal, so single quotes are doubled; for
@@ -107,7 +107,7 @@ Public Class FrmDashboard
     End Sub
 
     Private Sub BtnManxDiaSem_Click(sender As Object, e As EventArgs) Handles BtnManxDiaSem.Click
-        DgvDatos1.DataSource = ""
+        DgvDatos1.DataSource = Nothing
         CharDatos.Series("Mant_Time").Points.Clear()
         Dim año As Integer = Val(CboAnio1.Text)
         Dim mes As String = CboMes1.Text.Replace("'", "''")
@@ -182,7 +182,7 @@ Public Class FrmDashboard
 
 
     Private Sub BtnMantxModelo_Click(sender As Object, e As EventArgs) Handles BtnMantxModelo.Click
-        DgvDatos3.DataSource = ""
+        DgvDatos3.DataSource = Nothing
         ' These three buttons force horizontal bars. BtnMante_Click switches to columns, and the
         ' time buttons keep whichever type was set last.
         CharDatos.Series("Mant_Time").ChartType = DataVisualization.Charting.SeriesChartType.Bar
@@ -238,7 +238,7 @@ Public Class FrmDashboard
     End Sub
 
     Private Sub BtnMantxSede_Click(sender As Object, e As EventArgs) Handles BtnMantxSede.Click
-        DgvDatos3.DataSource = ""
+        DgvDatos3.DataSource = Nothing
         CharDatos.Series("Mant_Time").ChartType = DataVisualization.Charting.SeriesChartType.Bar
         CharDatos.Series("Mant_Time").Points.Clear()
         Dim año As Integer = Val(CboAnio3.Text)
@@ -269,7 +269,7 @@ Public Class FrmDashboard
     End Sub
 
     Private Sub BtnMantxUnidad_Click(sender As Object, e As EventArgs) Handles BtnMantxUnidad.Click
-        DgvDatos3.DataSource = ""
+        DgvDatos3.DataSource = Nothing
         CharDatos.Series("Mant_Time").ChartType = DataVisualization.Charting.SeriesChartType.Bar
         CharDatos.Series("Mant_Time").Points.Clear()
         Dim año As Integer = Val(CboAnio3.Text)

@@ -302,16 +302,16 @@ Public Class FrmGeneraOT
     Private Sub CboEstado_SelectedValueChanged(sender As Object, e As EventArgs) Handles CboEstado.SelectedValueChanged
 
         Dim idOt As Integer
-        Dim strActual As String = CboEstado.Text
+        Dim strActual As String = cls.buscarDatostr("select ot_estado from ordentrabajo where ot_id=" & Val(TxtIDOT.Text))
         ' "(Automatico)" and other non-numeric text give 0, so unsaved orders skip this check.
         idOt = Val(TxtIDOT.Text)
-        If idOt > 0 Then
+        If idOt > 0 And UCase(CboEstado.Text) = "OT CONCLUIDA" Then
             Dim contar As Integer
             Dim estado As String
             cad = "Select Count(Distinct Act_Estado)   From OTActividades where Act_ot_id=" & idOt
             contar = cls.buscarDato(cad)
-            ' A change is allowed only when all activities of the OT share one state and that
-            ' state is FINALIZADO. No activities, or mixed states, are rejected.
+            ' Concluding is allowed only when all activities of the OT share one state and that
+            ' state is FINALIZADO. No activities, or mixed states, put back the stored state.
             If contar = 1 Then
                 cad = "Select Distinct Act_Estado From OTActividades where Act_ot_id=" & idOt
                 estado = cls.buscarDatostr(cad)

@@ -7,6 +7,7 @@ Public Class FrmOTActividad
         FrmBuscarActividad.modelo = lblmodelo.Text
         ' CLng throws if lblot is not numeric, unlike the Val calls used elsewhere on this form.
         FrmBuscarActividad.otid = CLng(lblot.Text)
+        FrmBuscarActividad.lblbusid.Text = lblbusid.Text
         FrmBuscarActividad.Show()
 
     End Sub

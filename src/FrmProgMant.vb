@@ -59,12 +59,13 @@ Public Class FrmProgMant
         idot = cls.generarCodigo("Select max(ot_id) from OrdenTrabajo")
 
         cad = "INSERT INTO OrdenTrabajo Values (" & idot & ",'" & FechaOt & "'," & TipoMan & "," & Bus_Id & "," & KmRev & "," & KmRevCambAct & ",'" &
-                KmProxCambAct & "','" & KmProxCambAceL & "','" & FecRev & "','" & Us_Id & "','" & Estado & "'," & Ot_Cartera & "," & Loc_id & "," & Km_Salida & ")"
+                KmProxCambAct & "','" & KmProxCambAceL & "','" & FecRev & "','" & Us_Id & "','" & Estado & "'," & Ot_Cartera & "," & Loc_id & "," & Km_Salida & ",0,'')"
         cls.actualizaDato(cad)
         TxtIDOT.Text = idot
 
         cad = "UPDATE OTActividades Set Act_Ot_Id=" & idot & ", Act_FechaEntrega='" & FechaOt & "' where Act_Comodin1=" & xus_id & "and Act_Ot_Id=0"
         cls.actualizaDato(cad)
+        MDIPrincipal.VEROTS("")
 
     End Sub
 
