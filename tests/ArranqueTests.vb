@@ -13,16 +13,17 @@ Public Class ArranqueTests
     <Fact>
     Public Sub AlCargarOcultaLosBotonesYMuestraSplashConLogin()
         Dim mdi = Formas.MDIPrincipal
-        Dim botonesVisibles As Boolean = True, loginAbierto As Boolean
-        ConDialogo(Of Splash1)(Sub() mdi.Show(),
-            Sub(splash)
+        Dim botonesVisibles As Boolean = True, splashAbierto As Boolean
+        Formas.Splash1 = Nothing
+        ConDialogo(Of FrmLogin)(Sub() mdi.Show(),
+            Sub(login)
                 botonesVisibles = mdi.btnots.Visible Or mdi.BtnPedidos.Visible Or mdi.BtnAlertas.Visible
-                loginAbierto = Formas.FrmLogin.Visible
-                Formas.FrmLogin.Close()
-                splash.Close()
+                splashAbierto = Formas.Splash1.Visible
+                login.Close()
+                Formas.Splash1.Close()
             End Sub)
         Assert.False(botonesVisibles)
-        Assert.True(loginAbierto)
+        Assert.True(splashAbierto)
         mdi.Close()
     End Sub
 End Class
