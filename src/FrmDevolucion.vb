@@ -22,6 +22,9 @@ Public Class FrmDevolucion
             Exit Sub
         End If
         EjecutarSql("Update Inventario Set inv_cantidad=inv_cantidad-@c Where inv_id=@id", "@c", cant, "@id", fila.Cells("inv_id").Value)
+        ' The kardex is rebuilt from the day of the receipt.
+        EjecutarSql("Declare @f varchar(8) = Convert(varchar(8), DateAdd(day, -1, (Select inv_fecha From Inventario Where inv_id=@id)), 112) Exec sprKardex @art, @f",
+            "@id", fila.Cells("inv_id").Value, "@art", fila.Cells("art_id").Value)
         Dim artalm As Object = EjecutarSql("Select ArtAlm_id From ArticuloAlmacen Where ArtAlm_Art_id=@art And ArtAlm_Alm_id=" &
             "(Select loc_id From Locales Where loc_TipoArea='Almacen' And loc_nombre=@alm)", "@art", fila.Cells("art_id").Value, "@alm", CboAlmacen.Text)
         If artalm IsNot Nothing Then EjecutarSql("Exec spArtAlm_update @id,@c", "@id", artalm, "@c", -cant)

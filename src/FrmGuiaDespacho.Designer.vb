@@ -301,7 +301,6 @@ Partial Class FrmGuiaDespacho
         Me.BtnMostrarPedidos.TabIndex = 56
         Me.BtnMostrarPedidos.Text = "Mostrar Pedidos"
         Me.BtnMostrarPedidos.UseVisualStyleBackColor = False
-        Me.BtnMostrarPedidos.Visible = False
         '
         'GrupoDet
         '

@@ -49,7 +49,7 @@ Public Class FrmGuiaTraslado
 
     Private Sub buscastock(codpro As Long, almacen As String)
         'CANTIDAD
-        cad = "Select cast(Stock as int) + '|' +cast(Precio as numeric(18,2)) from V_ArticuloAlmacen where Almacen='" & Replace(almacen, "'", "''") & "' and art_id=" & codpro
+        cad = "Select concat(cast(Stock as int) , '|' ,cast(Precio as numeric(18,2))) from V_ArticuloAlmacen where Almacen='" & Replace(almacen, "'", "''") & "' and art_id=" & codpro
         cls.buscarDatostr(cad)
     End Sub
 

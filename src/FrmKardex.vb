@@ -70,7 +70,7 @@ Public Class FrmKardex
         fecfin = Format(dtfecha2.Value.AddDays(1), "yyyyMMdd")
 
         Dim fecInicio As String = Format(dtfecha1.Value.AddDays(-1), "dd/MM/yyyy")
-        cad = "Select top 1 CantTotal,PrecioProm,TotalProm from V_Kardex where art_id=" & ArtId & " and Fecha<'" & Format(dtfecha1.Value.AddDays(-1), "yyyyMMdd") & "' order by 1 desc"
+        cad = "Select top 1 CantTotal,PrecioProm,TotalProm from V_Kardex where art_id=" & ArtId & " and Loc_id=" & almId & " and Fecha<'" & fecini & "' order by Fecha desc,kard_id desc"
         miDataTable1 = cls.LlenarDT(cad)
         ' An item with no earlier rows opens with zero quantity and zero cost.
         If miDataTable1.Rows.Count = 0 Then

@@ -91,7 +91,6 @@ Public Class FrmMovInventario
             FrmAsignacionArticulos.ShowDialog()
             FrmAsignacionArticulos.Dispose()
         Catch ex As Exception
-            MsgBox(ex.ToString)
 
         End Try
     End Sub

@@ -51,10 +51,10 @@ Public Class FrmReportCC
         End If
 
         ' Doubling single quotes keeps the plate inside the SQL literal.
-        sql = "Select CodArt,Articulo,Fecha, Documento,CantSal CANT,PrecioSal TOTAL from  V_Kardex Where TpOperacion =10 And Placa='" & Placa.Replace("'", "''") & "' and Fecha between '" & Fecha1 & "' and '" & Fecha2 & "' order by 1"
+        sql = "Select CodArt,Articulo,Fecha, Documento,CantSal CANT,TotalSal TOTAL from  V_Kardex Where TpOperacion =10 And Placa='" & Placa.Replace("'", "''") & "' and Fecha between '" & Fecha1 & "' and '" & Fecha2 & "' order by 1"
         cls.LLenarGridview(DvgReportCCostos, sql)
         ' Same filter as the grid query, so the total matches the listed rows.
-        sql = "Select Sum(PrecioSal)  from  V_Kardex Where TpOperacion =10 And Placa='" & Placa.Replace("'", "''") & "' and Fecha between '" & Fecha1 & "' and '" & Fecha2 & "' order by 1"
+        sql = "Select Sum(TotalSal)  from  V_Kardex Where TpOperacion =10 And Placa='" & Placa.Replace("'", "''") & "' and Fecha between '" & Fecha1 & "' and '" & Fecha2 & "' order by 1"
         Monto = cls.buscarDato(sql)
         TxtTotConsulta.Text = Monto
         DvgReportCCostos.RowsDefaultCellStyle.BackColor = Color.Lavender

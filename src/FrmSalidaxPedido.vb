@@ -37,8 +37,8 @@ Public Class FrmSalidaxPedido
         Dim Precio As Double
         Dim cantplo As Integer
         Dim Area As Integer = (cls.buscarCodigo("Select area_id from Areastaller where area_nombre='" & Replace(FrmGuiaDespacho.CboArea.Text, "'", "''") & "'"))
-        ' Newest cost center for the vehicle, by Fec_Ingreso.
-        cad = "Select top(1) cc_id FROM v_busccostos WHERE unidad='" & Replace(FrmGuiaDespacho.unidad, "'", "''") & "' ORDER BY Fec_Ingreso DESC"
+        ' Bus id of the vehicle's newest cost-centre row, by Fec_Ingreso.
+        cad = "Select top(1) busid FROM v_busccostos WHERE unidad='" & Replace(FrmGuiaDespacho.unidad, "'", "''") & "' ORDER BY Fec_Ingreso DESC"
         Dim cos As Integer = cls.buscarCodigo(cad)
 
         ' Each checked row is posted in its own call, so a row that fails to convert or insert is
