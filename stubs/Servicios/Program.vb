@@ -40,6 +40,7 @@ Module Program
         ctx.Response.StatusCode = estado
         ctx.Response.ContentType = tipo
         ctx.Response.ContentLength64 = datos.Length
+        ctx.Response.KeepAlive = False
         ctx.Response.OutputStream.Write(datos, 0, datos.Length)
         ctx.Response.Close()
     End Sub
