@@ -79,6 +79,16 @@ Partial Friend Class FrmAsistencia
     Private Sub disponiblidaddlt()
         DgvAsistencias.Columns("dlt").Visible = CInt(ConsultaSql("Select count(*) From V_MontoServicio Where EstAsist='DLT' and Sede=@p0", CboLocal.Text).Rows(0)(0)) > 0
     End Sub
+    ' The sites whose staff is kept by RRHH, as frmEmpleados offers them.
+    Private Sub FrmAsistencia_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        ctrl.LlenarCBO(CboLocal, "Select Loc_Nombre from Locales Where loc_Vinculacion='RRHH' Order by 1")
+    End Sub
+    ' Picking a site reloads it for the picked date, as a date change does.
+    Private Sub CboLocal_SelectedValueChanged(sender As Object, e As EventArgs) Handles CboLocal.SelectedValueChanged
+        CboCargo.Text = ""
+        CboConLaboral.Text = ""
+        DtpAsistencia_ValueChanged(sender, e)
+    End Sub
     ' Fills the summary boxes with the count of each justification for the site and date.
     Private Sub ContarMarcas(ByVal sede As String, ByVal fecha As Date)
         Dim cajas() As TextBox = {TxtA, TxtN, TxtD, TxtAD, TxtDM, TxtCT, TxtP, TxtDLTN, TxtS, TxtDLTD, TxtF, TxtV, TxtDLT}

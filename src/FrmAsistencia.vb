@@ -99,11 +99,7 @@ Partial Friend Class FrmAsistencia
     Friend WithEvents D30 As DataGridViewTextBoxColumn
     Friend WithEvents D31 As DataGridViewTextBoxColumn
 
-    ''' <summary>
-    ''' ctrl is declared without New, so it stays Nothing until assigned, and any call through it
-    ''' before then throws NullReferenceException.
-    ''' </summary>
-    Private ctrl As clsBd
+    Private ctrl As New clsBd
     ''' <summary>
     ''' xnew starts as False, like any Boolean field that has not been assigned.
     ''' </summary>

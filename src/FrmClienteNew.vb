@@ -119,6 +119,7 @@ Public Class FrmClienteNew
     End Sub
 
     Private Sub btnNuevo_Click(sender As Object, e As EventArgs) Handles btnNuevo.Click
+        lblcli_id.Text = "0"
         txtRucDni.Text = ""
         txtCliente.Text = ""
         txtnombre.Text = ""
