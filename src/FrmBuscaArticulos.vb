@@ -56,7 +56,8 @@ Public Class FrmBuscaArticulos
                 FrmRegPedidos.TxtArticulos.Text = DgvArticulos.Item(1, DgvArticulos.CurrentCell.RowIndex).Value
                 FrmRegPedidos.TxtPrecio.Text = DgvArticulos.Item(3, DgvArticulos.CurrentCell.RowIndex).Value
                 FrmRegPedidos.TxtCantidad.Focus()
-                Close()
+                ' Closed once the grid has finished its double-click, which still uses the grid.
+                BeginInvoke(New MethodInvoker(AddressOf Close))
             Case "TRASLADO"
                 FrmGuiaTraslado.TxtArtId.Text = DgvArticulos.Item(0, DgvArticulos.CurrentCell.RowIndex).Value
                 FrmGuiaTraslado.TxtArticulo.Text = DgvArticulos.Item(1, DgvArticulos.CurrentCell.RowIndex).Value
@@ -92,7 +93,7 @@ Public Class FrmBuscaArticulos
                 ' closes.
                 FrmRegOC2.cargardgvdetcomprasf()
                 FrmRegOC2.TxtCanCom.Focus()
-                Close()
+                BeginInvoke(New MethodInvoker(AddressOf Close))
         End Select
 
     End Sub

@@ -271,6 +271,8 @@ Public Class FrmConsultaOC
     End Sub
 
     Private Sub DgvCompras_SelectionChanged(sender As Object, e As EventArgs) Handles DgvCompras.SelectionChanged
+        ' Rebinding the list clears the current cell before the new rows come; closing the form clears the selection.
+        If Disposing OrElse DgvCompras.CurrentCell Is Nothing Then Exit Sub
         Try
             TxtNroPedido.Text = DgvCompras("NroPedido", DgvCompras.CurrentCell.RowIndex).Value
             LblNroComp.Text = DgvCompras(0, DgvCompras.CurrentCell.RowIndex).Value

@@ -181,7 +181,7 @@ Partial Class FrmProveedor
         Me.DataGridView1.AllowUserToAddRows = False
         Me.DataGridView1.AllowUserToDeleteRows = False
         Me.DataGridView1.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
-        Me.DataGridView1.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.Cliid, Me.prov_doc, Me.cli_nombre, Me.cli_contacto, Me.cli_Telefono, Me.cli_direccion, Me.cli_correo, Me.Direccion, Me.cli_estado, Me.Departamento, Me.Provincia, Me.Distrito, Me.DiaPago})
+        Me.DataGridView1.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.Cliid, Me.prov_doc, Me.cli_nombre, Me.cli_contacto, Me.cli_direccion, Me.cli_Telefono, Me.cli_correo, Me.cli_estado, Me.Departamento, Me.Provincia, Me.Distrito, Me.DiaPago, Me.Direccion})
         Me.DataGridView1.Location = New System.Drawing.Point(3, 13)
         Me.DataGridView1.Margin = New System.Windows.Forms.Padding(4)
         Me.DataGridView1.Name = "DataGridView1"

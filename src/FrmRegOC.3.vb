@@ -5,7 +5,7 @@ Partial Public Class FrmRegOC
 
     Private Sub BtnGenOC_Click(sender As Object, e As EventArgs) Handles BtnGenOC.Click
         Dim cadp As String = ""
-        cadp = DgvRegMov("Estado", DgvRegMov.CurrentCell.RowIndex).Value
+        cadp = DgvRegMov("estado", DgvRegMov.CurrentCell.RowIndex).Value
         ' An authorized request can still be edited after confirmation, and saving moves it back
         ' to OC.
         If cadp = "AUTORIZADO" Then
@@ -231,7 +231,7 @@ Partial Public Class FrmRegOC
     End Sub
     Private Sub BtnCotiza_Click(sender As Object, e As EventArgs)
         Dim cadp As String
-        cadp = DgvRegMov("Estado", DgvRegMov.CurrentCell.RowIndex).Value
+        cadp = DgvRegMov("estado", DgvRegMov.CurrentCell.RowIndex).Value
         ' Only PEDIDO or COTIZACION may be exported; the comparison ignores case.
         If UCase(cadp) <> "PEDIDO" And UCase(cadp) <> "COTIZACION" Then
             MsgBox("Para Cotizar este Requerimiento debe de estar en estado PEDIDO", MsgBoxStyle.Critical + MsgBoxStyle.OkCancel, "AVISO DE ERROR")
@@ -291,7 +291,7 @@ Partial Public Class FrmRegOC
         Dim estado As String
         ' Column 0 of the grid holds the id used as ped_id in the update.
         nid = DgvRegMov(0, DgvRegMov.CurrentCell.RowIndex).Value
-        estado = DgvRegMov("Estado", DgvRegMov.CurrentCell.RowIndex).Value
+        estado = DgvRegMov("estado", DgvRegMov.CurrentCell.RowIndex).Value
         Dim i As Object
         ' This toggles OC and OC ANULADO. Any other state only shows a notice whose OK result
         ' never equals vbYes, so nothing is updated.
@@ -424,7 +424,7 @@ Partial Public Class FrmRegOC
         End If
     End Sub
     Private Sub btnverProvision_Click(sender As Object, e As EventArgs) Handles btnverProvision.Click
-        FrmeditarProv.Lbloc.Text = TxtIdOC.Text
+        FrmeditarProv.Lbloc.Text = TxtNroC.Text
         FrmeditarProv.LblImpOC.Text = TxtTotalOC.Text
         FrmeditarProv.LblNroCuotas.Text = TxtNroCuotas.Text
         FrmeditarProv.LblTipoPago.Text = CboFormaPago.Text

@@ -22,16 +22,16 @@ Partial Public Class FrmRegOC
                 OptDolar.Checked = True
             End If
             cargardgvdetpedido()
-            TxtTotalOC.Text = "" & DgvRegMov.Item("monto", DgvRegMov.CurrentCell.RowIndex).Value
-            TxtDetFrmPago.Text = "" & DgvRegMov.Item("DTFormaPago", DgvRegMov.CurrentCell.RowIndex).Value
+            TxtTotalOC.Text = "" & DgvRegMov.Item("Monto", DgvRegMov.CurrentCell.RowIndex).Value
+            TxtDetFrmPago.Text = "" & DgvRegMov.Item("DTFormapago", DgvRegMov.CurrentCell.RowIndex).Value
             TxtCotizaProv.Text = "" & DgvRegMov.Item("Cot_Prov", DgvRegMov.CurrentCell.RowIndex).Value
-            TxtTC.Text = "" & DgvRegMov.Item("tc", DgvRegMov.CurrentCell.RowIndex).Value
-            TxtAdministrador.Text = "" & DgvRegMov.Item("locallog", DgvRegMov.CurrentCell.RowIndex).Value
+            TxtTC.Text = "" & DgvRegMov.Item("TC", DgvRegMov.CurrentCell.RowIndex).Value
+            TxtAdministrador.Text = "" & DgvRegMov.Rows(DgvRegMov.CurrentCell.RowIndex).Cells("locallog").Value
             CboFormaPago.Text = "" & DgvRegMov.Item("FormaPago", DgvRegMov.CurrentCell.RowIndex).Value
             ' Val turns an empty or non-numeric value into 0.
             TxtNroCuotas.Text = Val("" & DgvRegMov.Item("NroCuotas", DgvRegMov.CurrentCell.RowIndex).Value)
             TxtSerie.Text = "" & DgvRegMov.Item("Serie", DgvRegMov.CurrentCell.RowIndex).Value
-            lblestado.Text = "" & DgvRegMov.Item("Estado", DgvRegMov.CurrentCell.RowIndex).Value
+            lblestado.Text = "" & DgvRegMov.Item("estado", DgvRegMov.CurrentCell.RowIndex).Value
             lblformapago.Text = "" & DgvRegMov.Item("FormaPago", DgvRegMov.CurrentCell.RowIndex).Value
             lblusuario.Text = "" & DgvRegMov.Item("UsuarioAutoriza", DgvRegMov.CurrentCell.RowIndex).Value
             TxtCorreOC.Text = "" & DgvRegMov.Item("Nro Correlativo", DgvRegMov.CurrentCell.RowIndex).Value

@@ -17,7 +17,7 @@ Partial Public Class FrmRegOC
         Select Case xestado
             ' Quotations are filtered by request date (fechasol), not order date, and are sorted
             ' by NroPedido.
-            Case "COTIZACION"
+            Case "Cotizacion"
                 cad = "Select   NroPedido as 'Nro Pedido',fechasol as 'Fecha Solicita' ,ccostos as Cliente ,unidad as Unidad,placa as Placa ,Proveedor,nomtaller as 'Taller / Almacen',FormaPago, DTFormapago,NroCuotas,LocalAutoriza as 'Cot_Prov',estado,Monto,TC,LocalLog, importancia, RucProv,Tipomoneda,NroOrden  as 'Nro Oc',NroPedido as 'Nro Pedido',Serie from v_ComprasMov Where fechasol BETWEEN cast('" & Desde & "' as datetime ) AND cast('" & hasta & "' as datetime ) AND PLACA='" & placa & "' order by NroPedido desc"
                 cad1 = "Select  Serie +'-'+ CAST(Correlativo AS varchar ) as 'Nro Correlativo',NroPedido as 'Nro Pedido',FechaAutoriza as 'Fecha Autorización' ,ccostos as Cliente ,unidad as Unidad,placa as Placa ,RucProv,Proveedor,Monto, Tipomoneda,nomtaller as 'Taller / Almacen', FormaPago, DTFormapago,NroCuotas,LocalAutoriza as 'Cot_Prov',Factura,Guia,FechaAbono,Cantidad,Articulo,Precio from v_ComprasMovDet Where fechasol BETWEEN cast('" & Desde & "' as datetime ) AND cast('" & hasta & "' as datetime ) AND PLACA='" & placa & "' order by NroPedido desc"
             ' OC and OrdenDirecta filter only by order date and plate, not by estado.

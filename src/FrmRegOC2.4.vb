@@ -82,7 +82,7 @@ Partial Public Class FrmRegOC2
         cad = "Select dtp_id,Articulo,cantsol,cantcomp, Precio,estadodetalle, importe from v_Dtpedidos where ped_id=" & idped & " and NroOC=" & idcom
 
         cls.LLenarGridview(DgvDetPedidos, cad)
-        DgvDetPedidos.Columns("Precio").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
+        DgvDetPedidos.Columns("precio").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
         DgvDetPedidos.Columns("importe").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
     End Sub
     Private Sub BtnAdd_Click(sender As Object, e As EventArgs) Handles BtnAdd.Click

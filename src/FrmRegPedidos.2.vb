@@ -6,7 +6,7 @@ Partial Public Class FrmRegPedidos
     Private Sub DgvDetPedidos_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles DgvDetPedidos.CellClick
         If xnivel = 1 Then Exit Sub
         Dim xcampo As String = DgvDetPedidos.Columns(e.ColumnIndex).Name
-        Dim xcod As String = DgvDetPedidos.Item(1, DgvDetPedidos.CurrentCell.RowIndex).Value
+        Dim xcod As String = DgvDetPedidos.Item(0, DgvDetPedidos.CurrentCell.RowIndex).Value
         If xcampo = "confirm" Then
             Dim xestadord As String = DgvDetPedidos.Item("estadodetalle", DgvDetPedidos.CurrentCell.RowIndex).Value
             If xestadord = "Solicita" Then
@@ -32,7 +32,7 @@ Partial Public Class FrmRegPedidos
     End Sub
 
     Private Sub DgvDetPedidos_DoubleClick(sender As Object, e As EventArgs) Handles DgvDetPedidos.DoubleClick
-        Dim idet As Long = DgvDetPedidos.Item(1, DgvDetPedidos.CurrentCell.RowIndex).Value
+        Dim idet As Long = DgvDetPedidos.Item(0, DgvDetPedidos.CurrentCell.RowIndex).Value
         cad = "DELETE dtpedidostaller  where  (dtp_estado='Pedido' or dtp_estado='Cotizacion' or dtp_estado='Solicita') and dTP_id=" & idet
         cls.actualizaDato(cad)
         cargardgvdetpedido()
@@ -88,7 +88,7 @@ Partial Public Class FrmRegPedidos
             End If
 
 
-            If fila.Cells(10).Value = "Servicio" Then
+            If fila.Cells("TPedido").Value = "Servicio" Then
                 fila.DefaultCellStyle.BackColor = Color.LightCyan
             Else
                 fila.DefaultCellStyle.BackColor = Color.White

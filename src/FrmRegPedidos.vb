@@ -447,6 +447,8 @@ Partial Public Class FrmRegPedidos
         Me.Close()
     End Sub
     Private Sub DgvPedidos_SelectionChanged(sender As Object, e As EventArgs) Handles DgvPedidos.SelectionChanged
+        ' Rebinding the list clears the current cell before the new rows come; closing the form clears the selection.
+        If Disposing OrElse DgvPedidos.CurrentCell Is Nothing Then Exit Sub
         Try
             BtnModifica.Enabled = True
             BtnNuevo.Enabled = True
@@ -456,8 +458,6 @@ Partial Public Class FrmRegPedidos
             GrpImportancia.Enabled = False
             GrpModArt.Enabled = False
             GrpDetPedido.Enabled = False
-            ' Cells are read by position, so these indices must follow the grid's column order.
-            ' Reordering the select in cargardata1 shifts every field below.
             TxtId.Text = DgvPedidos.Item(0, DgvPedidos.CurrentCell.RowIndex).Value
             lbldtpid.Text = DgvPedidos.Item(0, DgvPedidos.CurrentCell.RowIndex).Value
             TxtOT.Text = DgvPedidos.Item("ot", DgvPedidos.CurrentCell.RowIndex).Value
@@ -467,9 +467,9 @@ Partial Public Class FrmRegPedidos
             CboPlaca.Text = DgvPedidos.Item(4, DgvPedidos.CurrentCell.RowIndex).Value
             CboCOperaciones.Text = DgvPedidos.Item(5, DgvPedidos.CurrentCell.RowIndex).Value
             CboSolicita.Text = DgvPedidos.Item(6, DgvPedidos.CurrentCell.RowIndex).Value
-            TxtObservacion.Text = DgvPedidos.Item(11, DgvPedidos.CurrentCell.RowIndex).Value
+            TxtObservacion.Text = DgvPedidos.Item("DTFormapago", DgvPedidos.CurrentCell.RowIndex).Value
             Dim d As String
-            d = DgvPedidos.Item(10, DgvPedidos.CurrentCell.RowIndex).Value
+            d = DgvPedidos.Item("TPedido", DgvPedidos.CurrentCell.RowIndex).Value
             ' Any type other than "Servicio" is shown as a purchase.
             If d = "Servicio" Then
                 ChkServicio.Checked = True

@@ -28,7 +28,7 @@ Public Class FrmeditarProv
                 cad = "UPDATE provisionpagos set prov_monto=" & tdo & " where prov_id=" & Val(LblProv.Text)
                 cls.actualizaDato(cad)
                 'Actualiza la grilla
-                DgvDetProv.Item("monto", DgvDetProv.CurrentCell.RowIndex).Value = tdo
+                DgvDetProv.Item("Monto", DgvDetProv.CurrentCell.RowIndex).Value = tdo
             ElseIf UCase(dato) = "FECHAVCTO" Then
                 ' Saved as eight-digit year-month-day text.
                 fecha = Format(DgvDetProv.CurrentCell.Value, "yyyyMMdd")

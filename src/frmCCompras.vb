@@ -140,14 +140,13 @@ Public Class frmCCompras
     Private Sub CmdEditar2_Click(sender As Object, e As EventArgs) Handles CmdEditar2.Click
         Dim invid As Integer = Me.dgvdetalle.Item("invid", Me.dgvdetalle.CurrentCell.RowIndex).Value
         Dim docid As Integer = Me.dgvdetalle.Item("DocId", Me.dgvdetalle.CurrentCell.RowIndex).Value
-        ' Column lookup by name ignores case, so art_id finds the Art_Id column.
-        Dim artid As Integer = Me.dgvdetalle.Item("art_id", Me.dgvdetalle.CurrentCell.RowIndex).Value
+        Dim artid As Integer = Me.dgvdetalle.Item("Art_Id", Me.dgvdetalle.CurrentCell.RowIndex).Value
         Me.LblInvId.Text = invid
         Me.LblOcIdInv.Text = docid
         Me.LblArtIdInv.Text = artid
         Me.TxtCant.Text = Me.dgvdetalle.Item("Cant", Me.dgvdetalle.CurrentCell.RowIndex).Value
         Me.TxtArticulo.Text = Me.dgvdetalle.Item("insumo", Me.dgvdetalle.CurrentCell.RowIndex).Value
-        Me.TxtPrecio.Text = Me.dgvdetalle.Item("precio", Me.dgvdetalle.CurrentCell.RowIndex).Value
+        Me.TxtPrecio.Text = Me.dgvdetalle.Item("Precio", Me.dgvdetalle.CurrentCell.RowIndex).Value
     End Sub
     Private Sub limpiardetdoc()
         Me.TxtArticulo.Text = ""

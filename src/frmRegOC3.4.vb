@@ -406,7 +406,7 @@ Partial Public Class FrmRegOC3
         Dim idoc As Long = Val(LblcomID.Text)
         cad = "Select dtp_id,Articulo,cantsol,cantcomp, Precio,estadodetalle, importe from v_Dtpedidos where ped_id=" & idpedido & " and NroOC=" & idoc
         cls.LLenarGridview(DgvDetPedidos, cad)
-        DgvDetPedidos.Columns("Precio").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
+        DgvDetPedidos.Columns("precio").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
         DgvDetPedidos.Columns("importe").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
 
     End Sub

@@ -654,7 +654,7 @@ CREATE TABLE MasResponsables (resp_id int NOT NULL PRIMARY KEY, resp_ot_id int N
 GO
 CREATE VIEW V_OrdenTrabajo AS
 SELECT o.ot_id AS ID, b.bus_nro AS NroBus, b.bus_placa AS Placa, o.ot_fechaIngreso AS FApertura, o.ot_FechaSalida AS FCierre,
-       t.tipoman_nombre AS TManten, c.Emp_Datos AS Conductor, m.Emp_Datos AS Mecanico, l.loc_nombre AS Taller, o.ot_km AS Km,
+       t.tipoman_nombre AS TManten, ISNULL(c.Emp_Datos, '') AS Conductor, ISNULL(m.Emp_Datos, '') AS Mecanico, l.loc_nombre AS Taller, o.ot_km AS Km,
        o.ot_Comentario AS Comenta, o.ot_estado AS Estado, mo.mod_nombre AS Modelo, o.ot_inversion AS Inversion,
        o.ot_horomet AS Horometro, o.ot_cliente AS Cliente, o.ot_bus_id AS bus_id
 FROM OrdenTrabajo o
@@ -789,10 +789,10 @@ CREATE VIEW V_OTActividades AS
 SELECT a.Act_id, a.Act_Ot_Id AS OT, o.ot_fechaIngreso AS FechaOt, o.ot_km AS KM, b.bus_placa AS Placa, l.loc_nombre AS Sede,
        p.pm_nombre AS TipoPlan, c.Mantenimiento AS TipoMant, a.Act_pm_id AS TipoMant_id, c.Nombre AS Actividad, c.Sistema, c.AreaTaller AS Area,
        a.Act_Concepto_id AS concepto_id, a.Act_FecInicio AS FechaInicio, a.Act_FecTermino AS FechaTermino, a.Act_Cantidad AS NroDias,
-       a.Act_TiempoEjec AS Tiempo_Ejec, a.Act_Observacion AS Observacion, a.Act_Estado AS Estado, a.Act_EstadoTiempo AS EstadoTiempo,
+       a.Act_TiempoEjec AS Tiempo_Ejec, a.Act_Observacion AS Observacion, a.Act_Estado AS Estado, ISNULL(a.Act_EstadoTiempo, 'Pendiente') AS EstadoTiempo,
        CASE WHEN ISNULL(a.Act_KmMax, 0) > 0 THEN o.ot_km ELSE 0 END AS Km_Rev, a.Act_FecTermino AS Fec_Rev, a.Act_KmMax AS Km_Maximo,
-       CAST(ISNULL(c.Tiempo, 0) AS decimal(18,2)) AS TiempoEstimado,
-       CAST(ISNULL(c.Tiempo, 0) - ISNULL(a.Act_TiempoEjec, 0) AS decimal(18,2)) AS DifTiempo, o.ot_bus_id AS bus_id
+       CAST(ISNULL(c.Tiempo, 0) / 60.0 AS decimal(18,2)) AS TiempoEstimado,
+       CAST(ISNULL(c.Tiempo, 0) / 60.0 - ISNULL(a.Act_TiempoEjec, 0) AS decimal(18,2)) AS DifTiempo, o.ot_bus_id AS bus_id
 FROM OTActividades a
 LEFT JOIN OrdenTrabajo o ON o.ot_id = a.Act_Ot_Id
 LEFT JOIN T_Buses b ON b.bus_id = o.ot_bus_id
@@ -1446,7 +1446,7 @@ BEGIN
     INSERT INTO Compras (oc_id, oc_ped_id, oc_prov_id, oc_cc_id, oc_formapago_id, oc_tipodocumento, oc_empautoriza_id, oc_dependecia, oc_correlativo,
         oc_nropagos, oc_tc, oc_monto, oc_fechaorden, oc_fechaautoriza, oc_fechacompra, oc_fechaabono, oc_serie, oc_tipomoneda, oc_estado,
         oc_estadopago, oc_usuarioautoriza, oc_usuariolog, oc_locallog, oc_localsol, oc_dtformapago, oc_nrocotprov, oc_factura, oc_guia, oc_tipopedido)
-    SELECT @id, @ped_id, @prov_id, p.ped_cc_id, 1, 1, 0, 0, 0, 0, 1, 0, '19000101', '19000101', GETDATE(), '19000101', @serie, @moneda, @estado,
+    SELECT @id, @ped_id, @prov_id, p.ped_cc_id, 1, 1, 0, 0, 0, 1, 1, 0, '19000101', '19000101', GETDATE(), '19000101', @serie, @moneda, @estado,
         'Pendiente', NULL, '', '', p.ped_local, p.ped_dtformapago, '', '', '', p.ped_tipopedido
     FROM PedidosTaller p WHERE p.ped_id = @ped_id
 END
@@ -1879,7 +1879,7 @@ INSERT INTO Locales VALUES (5, 'Administracion', 'Todos', 'Operaciones', 'Activo
 INSERT INTO Locales VALUES (6, 'Taller-Lurin', 'Taller', 'Operaciones', 'Activo', '', '', 'Operaciones', 1)
 INSERT INTO Locales VALUES (7, 'Taller-PtePiedra', 'Taller', 'Operaciones', 'Activo', '', '', 'Operaciones', 1)
 INSERT INTO Locales VALUES (8, 'Almacen Central', 'Almacen', 'Almacen', 'Activo', '', '', 'Logistica', 1)
-INSERT INTO Locales VALUES (9, 'Terminal Lima', 'Terminal', 'Operaciones', 'Activo', 'Lima', '', 'Operaciones', 1)
+INSERT INTO Locales VALUES (9, 'Terminal Lima', 'Terminal', 'Operaciones', 'Activo', 'Lima', 'RRHH', 'Operaciones', 1)
 GO
 INSERT INTO Usuarios VALUES (1, 'Admin', '123456789', 1, 10, 'Activo')
 INSERT INTO Usuarios VALUES (2, 'solicitante', '1111', 6, 1, 'Activo')
@@ -1922,10 +1922,10 @@ INSERT INTO Bancos VALUES (1, 'BCP', 'Activo'), (2, 'BBVA', 'Activo'), (3, 'Inte
 INSERT INTO Turnos VALUES (1, 'Diurno'), (2, 'Nocturno')
 INSERT INTO TipoMantenimiento VALUES (1, 'Preventivo', 'PM'), (2, 'Correctivo', 'MC'), (3, 'Correctivo Prg', 'MCP')
 INSERT INTO PlanMantenimiento VALUES (1, 'MP-A', 'Activo', 1, 5000), (2, 'MP-B', 'Activo', 2, 10000), (3, 'MP-C', 'Activo', 3, 20000),
-    (4, 'MP-D', 'Activo', 4, 40000), (9, 'MCP', 'Activo', 0, 0), (10, 'MC', 'Activo', 0, 0)
+    (4, 'MP-D', 'Activo', 4, 40000), (9, 'MCP', 'Activo', NULL, 0), (10, 'MC', 'Activo', NULL, 0)
 GO
 INSERT INTO TPDocIdent VALUES (1, 'DNI'), (2, 'Carnet de Extranjeria'), (3, 'Pasaporte')
-INSERT INTO T_Cargos VALUES (1, 'Conductor', 'Conductor'), (2, 'MECANICO', 'Taller'), (3, 'Jefe de Taller', 'Taller'), (4, 'LOGISTICA', 'Logistica'),
+INSERT INTO T_Cargos VALUES (1, 'CONDUCTOR', 'Conductor'), (2, 'MECANICO', 'Taller'), (3, 'Jefe de Taller', 'Taller'), (4, 'LOGISTICA', 'Logistica'),
     (5, 'ADMINISTRADOR', 'Administración'), (6, 'SUPERVISOR', 'Operaciones'), (7, 'GESTION HUMANA', 'Administración'), (8, 'Gerente General', 'Gerencia')
 INSERT INTO Ubigeo VALUES (1, 15, 'Lima', 'Lima', 'Lima'), (2, 15, 'Lima', 'Lima', 'Lurin'), (3, 15, 'Lima', 'Lima', 'Puente Piedra'),
     (4, 15, 'Lima', 'Huaura', 'Huacho'), (5, 11, 'Ica', 'Ica', 'Ica'), (6, 26, 'Nacionalidad', 'Peruana', ''), (7, 26, 'Nacionalidad', 'Extranjera', '')
@@ -1937,10 +1937,10 @@ INSERT INTO MODLaboral VALUES (1, 'Plazo Fijo', 'Activo'), (2, 'Indeterminado', 
 INSERT INTO MotivoSalidaPersonal VALUES (1, 'Renuncia', 'Activo'), (2, 'Termino de Contrato', 'Activo')
 INSERT INTO SITLaboral VALUES (1, 'Activo', 'Activo'), (2, 'Suspendido', 'Activo')
 INSERT INTO DocRenovable VALUES (1, 'Licencia de Conducir'), (2, 'Examen Medico'), (3, 'Certificado de Antecedentes')
-INSERT INTO ModoAsistencia VALUES (1, 'Asistio', 'Diurno', 'Activo', 1), (2, 'Asistio', 'Nocturno', 'Activo', 1), (3, 'Asistio', 'Apoyo Diurno', 'Activo', 2),
-    (4, 'Asistio', 'Apoyo Nocturno', 'Activo', 3), (5, 'Descanso', 'Descanso', 'Activo', 1), (6, 'Descanso', 'Descanso Medico', 'Activo', 1),
-    (7, 'Falta', 'Falto', 'Activo', 1), (8, 'Vacaciones', 'Vacaciones', 'Activo', 1), (9, 'Falta Justificada', 'Permiso', 'Activo', 1),
-    (10, 'Falta Justificada', 'Suspendido', 'Activo', 1)
+INSERT INTO ModoAsistencia VALUES (1, 'Asistio', 'Diurno', 'Activo', 1), (2, 'Asistio', 'Descanso Laboral Trabajado', 'Activo', 1),
+    (3, 'Asistio', 'Nocturno', 'Activo', 1), (4, 'Asistio', 'Apoyo Diurno', 'Activo', 2), (5, 'Asistio', 'Apoyo Nocturno', 'Activo', 3),
+    (6, 'Descanso', 'Descanso', 'Activo', 1), (7, 'Falta', 'Falto', 'Activo', 1), (8, 'Vacaciones', 'Vacaciones', 'Activo', 1),
+    (9, 'Falta Justificada', 'Descanso Medico', 'Activo', 1), (10, 'Falta Justificada', 'Permiso', 'Activo', 1), (11, 'Falta Justificada', 'Suspendido', 'Activo', 1)
 INSERT INTO CCostoClicorp VALUES (1, 'GENERAL', 9, 'Activo'), (2, 'Minera Norte', 9, 'Activo'), (3, 'Ruta Lima-Huacho', 9, 'Activo')
 INSERT INTO MontoServicio VALUES (1, 9, 'A', 15), (2, 9, 'DLT', 30), (3, 9, 'BSD', 20), (4, 9, 'BC', 10)
 GO
@@ -1963,9 +1963,9 @@ INSERT INTO ControlKM (ckm_bus_id, ckm_fecha, ckm_km, ckm_us_id) VALUES (1, '202
 INSERT INTO MonitorMante (mmant_bus_id, mmant_pm_id, mmant_sem_id, mmant_km, mmant_fecha) VALUES (1, 1, 1, 114000, '20240115'),
     (1, 2, 1, 112000, '20231120'), (2, 1, 1, 80400, '20240301'), (3, 1, 1, 63500, '20240520')
 INSERT INTO Docs_Buses VALUES (1, 1, 1, '20240101', '20240101', '20301231', 250, '', 'Activo'), (2, 2, 1, '20230501', '20230501', '20240430', 240, '', 'Activo')
-INSERT INTO Conceptos VALUES (1, 'Cambio de aceite de motor', 1, 1, '', 'Activo', 2, 'PM'), (2, 'Cambio de filtros', 1, 1, '', 'Activo', 1, 'PM'),
-    (3, 'Revision de frenos', 1, 2, '', 'Activo', 2, 'MC'), (4, 'Cambio de pastillas de freno', 1, 2, '', 'Activo', 3, 'MCP'),
-    (5, 'Revision de sistema electrico', 2, 4, '', 'Activo', 2, 'MC')
+INSERT INTO Conceptos VALUES (1, 'Cambio de aceite de motor', 1, 1, '', 'Activo', 120, 'PM'), (2, 'Cambio de filtros', 1, 1, '', 'Activo', 60, 'PM'),
+    (3, 'Revision de frenos', 1, 2, '', 'Activo', 120, 'MC'), (4, 'Cambio de pastillas de freno', 1, 2, '', 'Activo', 180, 'MCP'),
+    (5, 'Revision de sistema electrico', 2, 4, '', 'Activo', 120, 'MC')
 INSERT INTO PlanManteModelo VALUES (1, 1, 1, 1, 5000), (2, 1, 1, 2, 5000), (3, 1, 2, 3, 10000), (4, 1, 9, 4, 20000), (5, 2, 1, 1, 5000),
     (6, 2, 9, 4, 20000), (7, 3, 1, 1, 5000)
 INSERT INTO OrdenTrabajo VALUES (1, '20240115 08:00', 1, 1, 1, 2, '20240115 18:00', 'Mantenimiento preventivo MP-A', '', 'Admin', 'OT Concluida', 114000, 6, 0, 0, ''),
