@@ -122,6 +122,7 @@ Public Class FrmRegUnidades
     Private Sub DataGridView1_SelectionChanged(sender As Object, e As EventArgs) Handles DataGridView1.SelectionChanged
 
         Try
+            If DataGridView1.CurrentCell Is Nothing Then Exit Sub
             Dim p As Object = DataGridView1.Item(0, 0).Value
             If IsDBNull(p) Then Exit Sub
             If p Is Nothing Then Exit Sub

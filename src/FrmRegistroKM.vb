@@ -97,8 +97,8 @@ Public Class FrmRegistroKM
     Private Sub DgvRegKM_CellValueChanged(sender As Object, e As DataGridViewCellEventArgs) Handles DgvRegKM.CellValueChanged
         Try
             Dim index As Integer = Me.DgvRegKM.CurrentRow.Index
-            Dim col As Integer = Me.DgvRegKM.CurrentCell.ColumnIndex
-            Dim valor As String = Me.DgvRegKM.CurrentCell.Value
+            Dim col As Integer = e.ColumnIndex
+            Dim valor As String = Me.DgvRegKM.CurrentCell.EditedFormattedValue
             ' Entering a plate stores its busid and kmanterior in fields. A later KM Actual edit
             ' uses those fields, so each plate must be entered before its reading.
             If col = 0 Then

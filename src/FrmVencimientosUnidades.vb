@@ -16,7 +16,9 @@ Public Class FrmVencimientosUnidades
         ctrl.LLenarGridview(DataBuses, ssql)
         ' Columns 0 and 4 are narrowed but kept, because the record id and the start date are read
         ' from them.
+        DataBuses.Columns(0).MinimumWidth = 2
         DataBuses.Columns(0).Width = 2
+        DataBuses.Columns(4).MinimumWidth = 2
         DataBuses.Columns(4).Width = 2
     End Sub
     Private Sub VerDocumentos()

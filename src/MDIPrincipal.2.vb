@@ -489,4 +489,18 @@ Partial Class MDIPrincipal
         FrmFacLetras.Show()
     End Sub
 
+    Private Sub btnDespacho_Click(sender As Object, e As EventArgs) Handles btnDespacho.Click
+        If DgvOts.CurrentRow Is Nothing Then Exit Sub
+        FrmGuiaDespacho.Dispose()
+        FrmGuiaDespacho.ot = DgvOts.CurrentRow.Cells(0).Value
+        FrmGuiaDespacho.unidad = "" & DgvOts.CurrentRow.Cells("Unidad").Value
+        FrmGuiaDespacho.Show()
+    End Sub
+
+    Friend WithEvents ResumenDeAdicionalesToolStripMenuItem As New ToolStripMenuItem("Resumen de Adicionales") With {.Name = "ResumenDeAdicionalesToolStripMenuItem"}
+
+    Private Sub ResumenDeAdicionalesToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ResumenDeAdicionalesToolStripMenuItem.Click
+        FrmResAdicionales.Show()
+    End Sub
+
 End Class

@@ -364,7 +364,7 @@ Partial Class MDIPrincipal
         '
         'RecursosHumanosToolStripMenuItem1
         '
-        Me.RecursosHumanosToolStripMenuItem1.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.RegistroDePersonalToolStripMenuItem, Me.AsistenciaToolStripMenuItem})
+        Me.RecursosHumanosToolStripMenuItem1.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.RegistroDePersonalToolStripMenuItem, Me.AsistenciaToolStripMenuItem, Me.ResumenDeAdicionalesToolStripMenuItem})
         Me.RecursosHumanosToolStripMenuItem1.Name = "RecursosHumanosToolStripMenuItem1"
         Me.RecursosHumanosToolStripMenuItem1.Size = New System.Drawing.Size(217, 26)
         Me.RecursosHumanosToolStripMenuItem1.Text = "Recursos Humanos"
@@ -377,7 +377,7 @@ Partial Class MDIPrincipal
         '
         'AsistenciaToolStripMenuItem
         '
-        Me.AsistenciaToolStripMenuItem.Enabled = False
+        Me.AsistenciaToolStripMenuItem.Enabled = True
         Me.AsistenciaToolStripMenuItem.Name = "AsistenciaToolStripMenuItem"
         Me.AsistenciaToolStripMenuItem.Size = New System.Drawing.Size(227, 26)
         Me.AsistenciaToolStripMenuItem.Text = "Asistencia"

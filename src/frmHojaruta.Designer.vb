@@ -90,7 +90,7 @@ Partial Class frmHojaruta
         Me.dgvdatos.AllowUserToDeleteRows = False
         Me.dgvdatos.AllowUserToOrderColumns = True
         Me.dgvdatos.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
-        Me.dgvdatos.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.Viaje, Me.NroDOc, Me.FechaViaje, Me.LocalOperaciones, Me.Unidad, Me.RutaTramo, Me.Centrocostos, Me.Recorrido, Me.Observacion, Me.HoraSalida, Me.HoraLlegada, Me.Conductor, Me.Estado, Me.Usuario})
+        Me.dgvdatos.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.Viaje, Me.NroDOc, Me.FechaViaje, Me.HoraSalida, Me.HoraLlegada, Me.LocalOperaciones, Me.RutaTramo, Me.Centrocostos, Me.Unidad, Me.Conductor, Me.Recorrido, Me.Observacion, Me.Estado, Me.Usuario})
         Me.dgvdatos.Location = New System.Drawing.Point(6, 16)
         Me.dgvdatos.Name = "dgvdatos"
         Me.dgvdatos.ReadOnly = True
@@ -111,7 +111,7 @@ Partial Class frmHojaruta
         '
         Me.NroDOc.DataPropertyName = "NroDoc"
         Me.NroDOc.HeaderText = "NroDoc"
-        Me.NroDOc.Name = "NroDOc"
+        Me.NroDOc.Name = "NroDoc"
         Me.NroDOc.ReadOnly = True
         Me.NroDOc.Width = 60
         '

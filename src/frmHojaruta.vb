@@ -117,6 +117,7 @@ Public Class frmHojaruta
 
     Private Sub dgvdatos_SelectionChanged(sender As Object, e As EventArgs) Handles dgvdatos.SelectionChanged
         Dim xrecorrido As String
+        If Me.dgvdatos.CurrentCell Is Nothing Then Exit Sub
         Try
             Me.txtid.Text = Me.dgvdatos.Item("Viaje", Me.dgvdatos.CurrentCell.RowIndex).Value
             Me.txtnrohr.Text = Me.dgvdatos.Item("NroDoc", Me.dgvdatos.CurrentCell.RowIndex).Value
