@@ -63,21 +63,21 @@ Public Class FrmBuscaArticulos
                 FrmGuiaTraslado.TxtArticulo.Text = DgvArticulos.Item(1, DgvArticulos.CurrentCell.RowIndex).Value
                 FrmGuiaTraslado.TxtStkAct.Text = DgvArticulos.Item(2, DgvArticulos.CurrentCell.RowIndex).Value
                 FrmGuiaTraslado.TxtCantidad.Focus()
-                Close()
+                BeginInvoke(New MethodInvoker(AddressOf Close))
             Case "DESPACHO"
                 FrmGuiaDespacho.Txtart_id.Text = DgvArticulos.Item(0, DgvArticulos.CurrentCell.RowIndex).Value
                 FrmGuiaDespacho.TxtArticulo.Text = DgvArticulos.Item(1, DgvArticulos.CurrentCell.RowIndex).Value
                 FrmGuiaDespacho.txtcosto.Text = DgvArticulos.Item(3, DgvArticulos.CurrentCell.RowIndex).Value
                 FrmGuiaDespacho.txtstock.Text = DgvArticulos.Item(2, DgvArticulos.CurrentCell.RowIndex).Value
                 FrmGuiaDespacho.TxtCantidad.Focus()
-                Close()
+                BeginInvoke(New MethodInvoker(AddressOf Close))
             Case "ASIGNA"
                 FrmAsignacionArticulos.Txtart_id.Text = DgvArticulos.Item(0, DgvArticulos.CurrentCell.RowIndex).Value
                 FrmAsignacionArticulos.TxtArticulo.Text = DgvArticulos.Item(1, DgvArticulos.CurrentCell.RowIndex).Value
                 FrmAsignacionArticulos.txtcosto.Text = DgvArticulos.Item(3, DgvArticulos.CurrentCell.RowIndex).Value
                 FrmAsignacionArticulos.txtstock.Text = DgvArticulos.Item(2, DgvArticulos.CurrentCell.RowIndex).Value
                 FrmAsignacionArticulos.TxtCantidad.Focus()
-                Close()
+                BeginInvoke(New MethodInvoker(AddressOf Close))
             Case "AGREGART"
                 Dim xped As Long = pedid
                 Dim xoc As Long = ocid
