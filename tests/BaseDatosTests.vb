@@ -30,4 +30,11 @@ Public Class BaseDatosTests
         Dim mensajes = ConMensajes(Sub() cls.GuardarDatos("Insert NoExiste Values(1)"))
         Assert.Contains("NoExiste", Assert.Single(mensajes))
     End Sub
+
+    <Fact>
+    Public Sub UnProcedimientoSinExecDevuelveSusFilas()
+        Dim dt = cls.LlenarDT("spKardexSaldo 20991231,8")
+        Assert.True(dt.Rows.Count > 0)
+        Assert.IsType(Of Decimal)(dt.Rows(0)("CostoTotal"))
+    End Sub
 End Class
