@@ -302,7 +302,7 @@ Public Class FrmGeneraOT
     Private Sub CboEstado_SelectedValueChanged(sender As Object, e As EventArgs) Handles CboEstado.SelectedValueChanged
 
         Dim idOt As Integer
-        Dim strActual As String = cls.buscarDatostr("select ot_estado from ordentrabajo where ot_id=" & Val(TxtIDOT.Text))
+        Dim strActual As String = "" & EjecutarSql("select ot_estado from ordentrabajo where ot_id=@id", "@id", Val(TxtIDOT.Text))
         ' "(Automatico)" and other non-numeric text give 0, so unsaved orders skip this check.
         idOt = Val(TxtIDOT.Text)
         If idOt > 0 And UCase(CboEstado.Text) = "OT CONCLUIDA" Then

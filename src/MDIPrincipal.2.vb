@@ -208,16 +208,15 @@ Partial Class MDIPrincipal
     ''' Refreshes the OT grid by plate (unless Ver Todos) and by concluded state, with VEROTS' workshop rule.
     ''' </summary>
     Private Sub FiltrarOts(sender As Object, e As EventArgs) Handles BtnVer.Click, TxtPlaca.TextChanged, ChkConcluida.CheckedChanged
-        Dim filtro As String = IIf(ChkConcluida.Checked, "Estado='OT Concluida'", "Estado<>'OT Concluida'")
-        If TxtPlaca.Text <> "" And Not ChkVer.Checked Then filtro &= " and Placa like '%" & TxtPlaca.Text.Replace("'", "''") & "%'"
-        If Not ChkConcluida.Checked And (TxtPlaca.Text = "" Or ChkVer.Checked) Or xloc_id = 0 Then
+        Dim placa As String = IIf(ChkVer.Checked, "", TxtPlaca.Text)
+        If Not ChkConcluida.Checked And placa = "" Or xloc_id = 0 Then
             VEROTS("")
             Exit Sub
         End If
-        If Not (xlocal.ToUpper = "OPERACIONES" Or xlocal.ToUpper = "SISTEMAS" Or xlocal.ToUpper = "LOGISTICA") Then
-            filtro &= " and taller='" & xlocal.Replace("'", "''") & "'"
-        End If
-        VEROTS("Select  NroOt,FechaIng,TipoMan,bus_id,Bus,Placa,Comentario,Diagnostico,Modelo,Km,taller,estado From V_Ot Where " & filtro & " ORDER BY NroOt DESC")
+        Dim todos As Boolean = xlocal.ToUpper = "OPERACIONES" Or xlocal.ToUpper = "SISTEMAS" Or xlocal.ToUpper = "LOGISTICA"
+        DgvOts.DataSource = LlenarTabla("Select  NroOt,FechaIng,TipoMan,bus_id,Bus,Placa,Comentario,Diagnostico,Modelo,Km,taller,estado From V_Ot Where Estado" &
+            IIf(ChkConcluida.Checked, "=", "<>") & "'OT Concluida' and isnull(Placa,'') like @placa and (@todos=1 or taller=@taller) ORDER BY NroOt DESC",
+            "@placa", "%" & placa & "%", "@todos", todos, "@taller", xlocal)
     End Sub
 
     Private Sub DgvOts_DoubleClick(sender As Object, e As EventArgs) Handles DgvOts.DoubleClick
