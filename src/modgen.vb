@@ -1,4 +1,3 @@
-Imports System.Data.SqlClient
 Module modgen
     Public cadenasql As String
     Public baseDatos As String = "BDTallerTemp"
@@ -43,19 +42,10 @@ Module modgen
 
     Public Sub ActualizarTC()
         Try
-            Using cn As New SqlConnection(cadenasql)
-                cn.Open()
-                Dim cmd As New SqlCommand("Select count(tc_id) From TipoCambio Where tc_fecha=@fecha", cn)
-                cmd.Parameters.AddWithValue("@fecha", Today)
-                If cmd.ExecuteScalar() > 0 Then Exit Sub
-                Dim tc = Newtonsoft.Json.Linq.JObject.Parse(New Net.WebClient().DownloadString(
-                    Configuration.ConfigurationManager.AppSettings("UrlTipoCambio") & "?fecha=" & Format(Today, "yyyy-MM-dd")))
-                cmd = New SqlCommand("Insert TipoCambio Values(@fecha,@compra,@venta)", cn)
-                cmd.Parameters.AddWithValue("@fecha", Today)
-                cmd.Parameters.AddWithValue("@compra", CDec(tc("compra")))
-                cmd.Parameters.AddWithValue("@venta", CDec(tc("venta")))
-                cmd.ExecuteNonQuery()
-            End Using
+            If EjecutarSql("Select count(tc_id) From TipoCambio Where tc_fecha=@fecha", "@fecha", Today) > 0 Then Exit Sub
+            Dim tc = Newtonsoft.Json.Linq.JObject.Parse(New Net.WebClient().DownloadString(
+                Configuration.ConfigurationManager.AppSettings("UrlTipoCambio") & "?fecha=" & Format(Today, "yyyy-MM-dd")))
+            EjecutarSql("Insert TipoCambio Values(@fecha,@compra,@venta)", "@fecha", Today, "@compra", CDec(tc("compra")), "@venta", CDec(tc("venta")))
         Catch ex As Exception
         End Try
     End Sub
