@@ -27,6 +27,17 @@ Public Module Ayuda
         Return vistos
     End Function
 
+    ''' <summary>As ConDialogo, and closes the form after alAbrir, whatever alAbrir does.</summary>
+    Public Sub EnDialogo(Of T As Form)(accion As Action, alAbrir As Action(Of T))
+        ConDialogo(Of T)(accion, Sub(f)
+                                     Try
+                                         alAbrir(f)
+                                     Finally
+                                         f.Close()
+                                     End Try
+                                 End Sub)
+    End Sub
+
     ''' <summary>Runs accion and, while its modal windows are open, calls alAbrir once with the first visible form of type T.</summary>
     Public Sub ConDialogo(Of T As Form)(accion As Action, alAbrir As Action(Of T))
         Dim hecho As Boolean

@@ -682,14 +682,7 @@ Public Class AutorizacionTests
 
     ''' <summary>Opens the form from its menu item, runs accion on it and closes it.</summary>
     Private Sub EnConsulta(accion As Action(Of FrmConsultaOC))
-        ConDialogo(Of FrmConsultaOC)(Sub() Formas.MDIPrincipal.ConsultasToolStripMenuItem.PerformClick(),
-                                     Sub(f)
-                                         Try
-                                             accion(f)
-                                         Finally
-                                             f.Close()
-                                         End Try
-                                     End Sub)
+        EnDialogo(Of FrmConsultaOC)(Sub() Formas.MDIPrincipal.ConsultasToolStripMenuItem.PerformClick(), accion)
     End Sub
 
     Private Function Notas(f As FrmConsultaOC, boton As Button, texto As String, respuesta As DialogResult) As List(Of String)
@@ -780,14 +773,7 @@ Public Class ProveedoresTests
     End Sub
 
     Private Sub EnProveedores(accion As Action(Of FrmProveedor))
-        ConDialogo(Of FrmProveedor)(Sub() Formas.MDIPrincipal.ProveedoresMenuItem.PerformClick(),
-                                    Sub(f)
-                                        Try
-                                            accion(f)
-                                        Finally
-                                            f.Close()
-                                        End Try
-                                    End Sub)
+        EnDialogo(Of FrmProveedor)(Sub() Formas.MDIPrincipal.ProveedoresMenuItem.PerformClick(), accion)
     End Sub
 
     Private Function Proveedor() As String
