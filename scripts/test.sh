@@ -2,7 +2,7 @@
 # Builds and runs the tests against fresh stand-ins: ./scripts/test.sh
 . "$(dirname "$0")/comun.sh"
 construir tests/MeltaRel.Tests.vbproj
-rm -f "$DATOS/prueba.sqlite"
+rm -f "$DATOS/prueba.sqlite" "$EXCEL_EXPORT_DIR"/*.csv
 iniciar_servicios
 iniciar_sqlserver "$DATOS/prueba.sqlite"
 CONSOLA="$(ls -d "${NUGET_PACKAGES:-$HOME/.nuget/packages}"/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe)"

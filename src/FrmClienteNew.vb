@@ -15,7 +15,7 @@ Public Class FrmClienteNew
     Private Sub btnguardar_Click(sender As Object, e As EventArgs) Handles btnguardar.Click
         Dim sql As String
         Dim rucdni As String = txtRucDni.Text
-        Dim nombres As String = txtCliente.Text
+        Dim nombres As String = txtnombre.Text
         Dim razon As String = txtCliente.Text
         Dim direccion As String = txtdir.Text
         Dim telefono As String = txtTelf.Text
@@ -40,7 +40,8 @@ Public Class FrmClienteNew
             ' form takes the non-zero branch.
             lblcli_id.Text = Ctrl.actualizaDatos2("spClienteInsert " & sql)
         Else
-            sql = codigo & "'" & nombres & "','" & razon & "','" & rucdni & "','" & direccion & "','" & telefono & "','" & estado & "'," & 1001 & ",'" & tipodoc & "','" & correo & "'"
+            sql = codigo & ",'" & EscaparSql(nombres) & "','" & EscaparSql(razon) & "','" & EscaparSql(rucdni) & "','" & EscaparSql(direccion) & "','" & EscaparSql(telefono) & "','" & EscaparSql(estado) & "'," & 1001 & ",'" & tipodoc & "','" & EscaparSql(correo) & "'"
+            Ctrl.actualizaDatos2("spClienteUpdate " & sql)
 
         End If
         ' The grid is reloaded with the rows whose document matches the one just saved.

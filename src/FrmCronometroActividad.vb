@@ -23,7 +23,7 @@ Public Class FrmCronometroActividad
     Private Sub Registrar(estadoTiempo As String, estado As String, Optional fin As String = "")
         LblTiempo.Text = Format(EjecutarSql("Update OTActividades Set Act_TiempoEjec=isnull(Act_TiempoEjec,0)+isnull(DATEDIFF(SECOND,Act_HoraInicio,GETDATE()),0)/3600.0," &
             "Act_HoraInicio=Case When @et='En Proceso' Then GETDATE() End,Act_EstadoTiempo=@et,Act_Estado=@est" & fin &
-            " Output inserted.Act_TiempoEjec Where Act_id=@id", "@et", estadoTiempo, "@est", estado, "@id", Val(LblID.Text)), "0.00")
+            " Where Act_id=@id;Select Act_TiempoEjec From OTActividades Where Act_id=@id", "@et", estadoTiempo, "@est", estado, "@id", Val(LblID.Text)), "0.00")
         FrmOTActividad.DgvDatos.DataSource = LlenarTabla("Select Act_id,Actividad,Tiempo_Ejec,NroDias,FechaInicio,FechaTermino,Observacion,Estado,TipoPlan," &
             "Km_Rev,Fec_Rev,EstadoTiempo from V_OTActividades where OT=@ot Order by Act_id", "@ot", Val(FrmOTActividad.lblot.Text))
     End Sub

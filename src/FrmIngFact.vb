@@ -15,6 +15,7 @@ Public Class FrmIngFact
     Dim tpmoneda As String
     Dim monto As String
     Dim tcdoc As Double
+    Dim cargando As Boolean
     Dim culture As New CultureInfo("es-PE")
     Private Sub cargardgvdetpedido()
         Dim fechadocumento As Date = DtpFechaFactura.Value.Date
@@ -147,7 +148,8 @@ Public Class FrmIngFact
     ''' recalculated. Zero or negative prices are rejected.
     ''' </summary>
     Private Sub DgvDetPedidos_CellValueChanged(sender As Object, e As DataGridViewCellEventArgs) Handles DgvDetPedidos.CellValueChanged
-        If DgvDetPedidos.RowCount = 0 Then
+        ' Under Mono the refill below raises this event again.
+        If DgvDetPedidos.RowCount = 0 Or cargando Then
             Exit Sub
         End If
         Dim precio As Double = DgvDetPedidos.Item("Precio", DgvDetPedidos.CurrentCell.RowIndex).Value
@@ -155,7 +157,9 @@ Public Class FrmIngFact
         If precio > 0 Then
             cad = "UPDATE INVENTARIO SET inv_precio=" & precio & " WHERE inv_id = " & invid
             cls.GuardarDatos(cad)
+            cargando = True
             cargardgvdetpedido()
+            cargando = False
         Else
             MsgBox("Precio Incorrecto Verifique", MsgBoxStyle.Critical, "Dato Erroneo")
         End If

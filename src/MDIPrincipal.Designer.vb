@@ -1051,7 +1051,7 @@ Partial Class MDIPrincipal
         Me.BtnOrdDirecta.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.BtnOrdDirecta.ForeColor = System.Drawing.Color.White
         Me.BtnOrdDirecta.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
-        Me.BtnOrdDirecta.Location = New System.Drawing.Point(27, 132)
+        Me.BtnOrdDirecta.Location = New System.Drawing.Point(27, 200)
         Me.BtnOrdDirecta.Margin = New System.Windows.Forms.Padding(4)
         Me.BtnOrdDirecta.Name = "BtnOrdDirecta"
         Me.BtnOrdDirecta.Size = New System.Drawing.Size(111, 44)
@@ -1269,6 +1269,7 @@ Partial Class MDIPrincipal
         Me.Controls.Add(Me.GrpDiagnostico)
         Me.Controls.Add(Me.BtnAlertas)
         Me.Controls.Add(Me.btnDespacho)
+        Me.Controls.Add(Me.BtnOrdDirecta)
         Me.Controls.Add(Me.BtnPedidos)
         Me.Controls.Add(Me.btnots)
         Me.Controls.Add(Me.GroupTaller2)
@@ -1276,7 +1277,6 @@ Partial Class MDIPrincipal
         Me.Controls.Add(Me.PictureBox1)
         Me.Controls.Add(Me.MenuStrip)
         Me.Controls.Add(Me.StatusStrip)
-        Me.Controls.Add(Me.BtnOrdDirecta)
         Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
         Me.IsMdiContainer = True
         Me.MainMenuStrip = Me.MenuStrip

@@ -278,7 +278,7 @@ Partial Public Class frmEmpleados
         nrocts = txtNroCts.Text
         sistPensionario = cboSistemaPension.Text
         afp_id = ctrl.buscarCodigo("Select afp_id From Afps Where afp_Nombre='" & cboAfp.Text.Replace("'", "''") & "'")
-        tpcomiAfp_id = ctrl.buscarCodigo("Select afpcomi_id From V_AfpComision Where NombreComision='" & cboTipoComi.Text.Replace("'", "''") & "'")
+        tpcomiAfp_id = ctrl.buscarCodigo("Select afpcomi_id From V_AfpComision Where NombreComision='" & cboTipoComi.Text.Replace("'", "''") & "' And afp='" & cboAfp.Text.Replace("'", "''") & "'")
 
         ' CDbl raises on empty or non-numeric text, so the commission amount must hold a
         ' number. The other amounts below use Val and fall back to 0.

@@ -205,7 +205,9 @@ Public Class RecepcionTests
                 f.DgvDetPedidos.CurrentCell = f.DgvDetPedidos.Rows(0).Cells("Precio")
                 Assert.Equal({"Precio Incorrecto Verifique"}, ConMensajes(Sub() f.DgvDetPedidos.CurrentCell.Value = "0"))
                 f.DgvDetPedidos.CurrentCell = f.DgvDetPedidos.Rows(0).Cells("Precio")
-                f.DgvDetPedidos.CurrentCell.Value = "12.50"
+                f.DgvDetPedidos.BeginEdit(True)
+                f.DgvDetPedidos.EditingControl.Text = "12.50"
+                Assert.Empty(ConMensajes(Sub() f.DgvDetPedidos.EndEdit()))
                 f.CboDocumento.Text = "Factura"
                 f.TxtFactura.Text = "F001-960"
                 f.DtpFechaFactura.Value = Now.Date
@@ -434,10 +436,6 @@ Public Class KardexTests
         LimpiarAlmacen()
     End Sub
 
-    Private Function Csv(archivo As String) As String()
-        Return IO.File.ReadAllLines(IO.Path.Combine(Environment.GetEnvironmentVariable("EXCEL_EXPORT_DIR"), archivo))
-    End Function
-
     Private Function Kardex(desde As Date) As FrmKardex
         Formas.MDIPrincipal.KardexPromedioToolStripMenuItem.PerformClick()
         Dim f = Formas.FrmKardex
@@ -468,10 +466,10 @@ Public Class KardexTests
         Assert.Equal({"6.00 6.00 36.00", "12.00 7.00 84.00"}, f.dgvKardex.Rows.Cast(Of DataGridViewRow).Where(Function(r) r.Cells("Descripcion").Value = "Ventas").Select(Function(r) String.Join(" ", {"CantSal", "PrecioSal", "TotalSal"}.Select(Function(c) CStr(r.Cells(c).Value)))))
         Assert.Contains(f.ListHistorico.Items.Cast(Of String), Function(l) l.StartsWith("DESCRIPCION") And l.EndsWith(": Prueba9 Kardex"))
         f.BtnExportaXls.PerformClick()
-        Assert.Contains(Csv("Libro1_Hoja2.csv"), Function(l) l.StartsWith("0,02/11/2026,,,,Saldo al: 02/11/2026,") And l.Contains(",15.00,6.00,90.00,"))
+        Assert.Contains(Exportado(), Function(l) l.StartsWith("0,02/11/2026,,,,Saldo al: 02/11/2026,") And l.Contains(",15.00,6.00,90.00,"))
         f.CboCategoria.Text = "Repuestos"
         f.BtnExportaTodo.PerformClick()
-        Dim todo = Csv("Libro1_Hoja1.csv")
+        Dim todo = Exportado("Hoja1")
         Assert.Equal("FORMATO 13.1: REGISTRO DE INVENTARIO PERMANENTE VALORIZADO - DETALLE DEL INVENTARIO VALORIZADO", todo(1).Split(","c)(0))
         Assert.Contains(todo, Function(l) l.StartsWith("Descripcion,") And l.Contains("Prueba9 Kardex"))
     End Sub
@@ -506,7 +504,7 @@ Public Class KardexTests
         Dim fila = f.DgvSaldos.Rows.Cast(Of DataGridViewRow).Single(Function(r) r.Cells("descripccion").Value = "Prueba9 Kardex")
         Assert.Equal({"12.00", "7.00", "84.00"}, {"cantidad", "cantunit", "costototal"}.Select(Function(c) CStr(fila.Cells(c).Value)))
         f.Button1.PerformClick()
-        Assert.Contains(Csv("Libro1_Hoja2.csv"), Function(l) l.EndsWith(",Prueba9 Kardex,UND,12.00,7.00,84.00"))
+        Assert.Contains(Exportado(), Function(l) l.EndsWith(",Prueba9 Kardex,UND,12.00,7.00,84.00"))
     End Sub
 
     <Fact>
@@ -521,7 +519,7 @@ Public Class KardexTests
         Assert.Equal({"10.00", "50.00", "8.00", "70.00", "18.00", "120.00", "0.00", "0.00", "120.00"},
                      {"CantInv", "TotalInv", "CantEnt", "TotalEnt", "CantSal", "TotalSal", "CantSaldo", "TotSaldo", "TotVenta"}.Select(Function(c) CStr(fila.Cells(c).Value)))
         f.Button1.PerformClick()
-        Assert.Contains(Csv("Libro1_Hoja2.csv"), Function(l) l.EndsWith(",6032,Prueba9 Kardex,10.00,50.00,8.00,70.00,18.00,120.00,0.00,0.00,0.00,120.00"))
+        Assert.Contains(Exportado(), Function(l) l.EndsWith(",6032,Prueba9 Kardex,10.00,50.00,8.00,70.00,18.00,120.00,0.00,0.00,0.00,120.00"))
     End Sub
 
     <Fact>
@@ -534,7 +532,7 @@ Public Class KardexTests
         Assert.Equal({"Prueba9 Kardex 6.00 36.00", "Prueba9 Kardex 12.00 84.00"}, f.DvgReportCCostos.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells("Articulo").Value & " " & CStr(r.Cells("CANT").Value) & " " & CStr(r.Cells("TOTAL").Value)))
         Assert.Equal("120", f.TxtTotConsulta.Text)
         f.BtnExportar.PerformClick()
-        Assert.Contains(Csv("Libro1_Hoja2.csv"), Function(l) l.EndsWith(",Prueba9 Kardex,05/11/2026,,12.00,84.00"))
+        Assert.Contains(Exportado(), Function(l) l.EndsWith(",Prueba9 Kardex,05/11/2026,,12.00,84.00"))
     End Sub
 
     <Fact>
@@ -547,7 +545,7 @@ Public Class KardexTests
         f.btnprocesar.PerformClick()
         Assert.Equal({"2011 CC-101 120.00  ", "6032   120 Repuestos"}, f.DgvDatos.Rows.Cast(Of DataGridViewRow).Select(Function(r) String.Join(" ", r.Cells.Cast(Of DataGridViewCell).Select(Function(c) CStr(c.Value)))))
         f.BtnExport.PerformClick()
-        Assert.Equal({"2011,CC-101,120.00,,", "6032,,,120,Repuestos"}, Csv("Libro1_Hoja2.csv").Skip(1))
+        Assert.Equal({"2011,CC-101,120.00,,", "6032,,,120,Repuestos"}, Exportado().Skip(1))
     End Sub
 
     <Fact>

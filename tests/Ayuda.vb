@@ -100,6 +100,13 @@ Public Module Ayuda
         Return mensajes
     End Function
 
+    ''' <summary>A sheet of the newest workbook the Excel stand-in wrote: Libro&lt;n&gt;_&lt;hoja&gt;.csv with the highest n.</summary>
+    Public Function Exportado(Optional hoja As String = "Hoja2") As String()
+        Dim carpeta = Environment.GetEnvironmentVariable("EXCEL_EXPORT_DIR")
+        Dim n = IO.Directory.GetFiles(carpeta, "Libro*_*.csv").Max(Function(a) CInt(Val(Mid(IO.Path.GetFileName(a), 6))))
+        Return IO.File.ReadAllLines(IO.Path.Combine(carpeta, "Libro" & n & "_" & hoja & ".csv"))
+    End Function
+
     ''' <summary>Raises a control's event as a user's action does (e.g. "OnDoubleClick").</summary>
     Public Sub Disparar(control As Control, metodo As String, e As EventArgs)
         control.GetType().GetMethod(metodo, BindingFlags.NonPublic Or BindingFlags.Instance, Nothing, {e.GetType()}, Nothing).Invoke(control, {e})

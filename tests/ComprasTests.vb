@@ -40,10 +40,6 @@ Public Module DatosCompras
     Public Function Columna(dgv As DataGridView, col As Object) As List(Of String)
         Return dgv.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr("" & r.Cells(col).Value)).ToList()
     End Function
-
-    Public Function ExportadoCompras() As String()
-        Return File.ReadAllLines(Path.Combine(Environment.GetEnvironmentVariable("EXCEL_EXPORT_DIR"), "Libro1_Hoja2.csv"))
-    End Function
 End Module
 
 ' J27 requisitions, J28 their status report, J29 tracking them by state.
@@ -212,7 +208,7 @@ Public Class PedidosTests
         f.DtpHasta.Value = #1/5/2026#
         Assert.Empty(ConMensajes(Sub() f.BtnExpRep.PerformClick()))
         Assert.Equal("3", f.LblCantidad.Text)
-        Dim csv = ExportadoCompras()
+        Dim csv = Exportado()
         Assert.StartsWith("NroPedido,Fechasol,FechaOrden,FechaAutoriza,Estado,CCostos", csv(0))
         Assert.Contains(csv, Function(l) l.StartsWith("962,") And l.Contains(",Pastillas de freno,Pedido,"))
         Assert.Equal(4, csv.Length)
@@ -360,7 +356,7 @@ Public Class CotizacionTests
         f.TxtInicio.Text = "965"
         f.TxtFin.Text = "966"
         f.BtnExporta.PerformClick()
-        Dim csv = ExportadoCompras()
+        Dim csv = Exportado()
         Assert.Equal("Pedido,art_id,Articulo,Cantidad,Precio,est_articulo", csv(0))
         Assert.Equal({"965,1,Filtro de aceite,4.00,45.00,Pedido", "965,3,Pastillas de freno,2.00,180.00,Pedido", "966,2,Aceite de motor 15W40,3.00,0.00,Cotizacion"}, csv.Skip(1))
         f.Close()
@@ -614,14 +610,14 @@ Public Class OrdenCompraTests
         f.TxtPlaca.Text = "C5A-951"
         f.BtnXPlaca.PerformClick()
         f.BtnExporta.PerformClick()
-        Dim csv = ExportadoCompras()
+        Dim csv = Exportado()
         Assert.StartsWith("Nro Correlativo,Nro Pedido,Fecha Autorización,Cliente,Unidad,Placa,RucProv,Proveedor,Monto", csv(0))
         Assert.Equal(7, csv.Length)
         Assert.Contains(csv, Function(l) l.Contains(",971,") And l.Contains(",Aceite de motor 15W40,"))
         f.BtnAutorizados.PerformClick()
         ElegirFila(f.DgvRegMov, "Nro Pedido", 970)
         f.BtnExp.PerformClick()
-        csv = ExportadoCompras()
+        csv = Exportado()
         Assert.StartsWith("NroPedido,NroOrden,Fechasol,FechaOrden,FechaAutoriza,FechaAbono,NomTaller,CCostos,Unidad,Placa", csv(0))
         Assert.Equal(2, csv.Length)
         Assert.StartsWith("970,OS5,", csv(1))
@@ -750,7 +746,7 @@ Public Class AutorizacionTests
                        Assert.True(f.GrpCombustible.Visible)
                        f.BtnExport.PerformClick()
                    End Sub)
-        Dim csv = ExportadoCompras()
+        Dim csv = Exportado()
         Assert.Equal("Ccostos,Placa,Fecha_Abast,Dias_Transc,KM", csv(0))
         Assert.Contains("Operaciones Lima,D3B-742," & Format(Today.AddDays(-10), "dd/MM/yyyy") & ",10,86000.00", csv)
     End Sub
@@ -817,7 +813,7 @@ Public Class ProveedoresTests
                           f.BtnVerTodos.PerformClick()
                           ElegirFila(f.DataGridView1, 0, 990)
                           f.BtnExportar.PerformClick()
-                          Dim csv = ExportadoCompras()
+                          Dim csv = Exportado()
                           Assert.Equal("Cliid,prov_doc,cli_nombre,cli_contacto,cli_direccion,cli_Telefono,cli_correo,cli_estado,Departamento,Provincia,Distrito,DiaPago,Direccion", csv(0))
                           Assert.Contains("990,20600000990,Prueba Llantas,Luis Rey,Jr. Callao 5,015550990,luis@example.com,Activo,Lima,Lima,Lima,Lunes,Jr. Callao 5", csv)
                           f.btnmodificar.PerformClick()
@@ -877,7 +873,7 @@ Public Class ConsultaComprasTests
         Assert.Equal({"975"}, Columna(f.DataGridView1, 0))
         Assert.Equal("300.00", Columna(f.DataGridView1, "Neto")(0))
         f.btnExportar.PerformClick()
-        Dim csv = ExportadoCompras()
+        Dim csv = Exportado()
         Assert.Equal("OcId,NroPedido,FechaCompra,RucProv,Proveedor,Monto,MontoDolares,Detraccion,Retencion,Neto,TC,DocSerie,Correlativo,Unidad,Placa,Estado,locAlmacen,Tipomoneda", csv(0))
         Assert.StartsWith("975,975,06/01/2026", csv(1))
         Assert.EndsWith(",101,C5A-951,REGISTRADO,Almacen Central,SOLES", csv(1))
@@ -919,6 +915,12 @@ Public Class ConsultaComprasTests
         e.txtNroGuia.Text = "G-12"
         Assert.Equal({"Compra 975 guardada"}, ConMensajes(Sub() e.BtnGuardar.PerformClick()))
         Assert.Equal("310.00|G-12|1", cls.buscarDatostr("Select cast(oc_monto as varchar)+'|'+oc_guia+'|'+cast(oc_prov_id as varchar) From Compras Where oc_id=975"))
+        e.Close()
+        ' A purchase not received into a warehouse yet opens too, with no warehouse.
+        ElegirFila(f.DataGridView1, 0, 976)
+        f.btnEditar.PerformClick()
+        e = Formas.FrmNuevoCompra
+        Assert.Equal("976|80.00|", e.txtIdNroCompra.Text & "|" & e.txtMonto.Text & "|" & e.cboAlmacen.Text)
         f.Close()
     End Sub
 
@@ -953,7 +955,7 @@ Public Class ConsultaComprasTests
         Assert.Equal("450", f.TxtTotal.Text)
         Assert.Equal("3.00|3.00|450.00", cls.buscarDatostr("Select cast(inv_cantidad as varchar)+'|'+cast(dtp_cantcomp as varchar)+'|'+cast(oc_monto as varchar) From Inventario,DTPedidosTaller,Compras Where inv_id=975 And dtp_oc=975 And oc_id=975"))
         f.btnexportar.PerformClick()
-        Dim csv = ExportadoCompras()
+        Dim csv = Exportado()
         Assert.Equal("comi_id,Fecha,Ruc,Proveedor,Numdoc,Moneda,Monto,Tc,NroPedido,NLocal", csv(0))
         Assert.Equal(3, csv.Length)
         f.Close()

@@ -202,6 +202,7 @@ Public Class ActividadesOtTests
         ConDialogo(Of FrmCronometroActividad)(Sub() Disparar(f.DgvDatos, "OnCellContentClick", New DataGridViewCellEventArgs(f.EstadoT.Index, 1)),
             Sub(c)
                 c.btnIniciar.PerformClick()
+                Assert.Equal("2.50", c.LblTiempo.Text)
                 Assert.Equal("Proceso", cls.buscarDatostr("Select Estado From V_OTActividades Where OT=900 And Actividad='Frenos prueba'"))
                 ConMensajes(Sub() c.BtnStop.PerformClick(), DialogResult.Yes)
                 c.BtnCerrar.PerformClick()
@@ -411,7 +412,7 @@ Public Class AlertasTests
         Assert.Equal({"901|4600.00|400|Por Vencer", "902|4900.00|100|Vencido"}, f.dgvDatos.Rows.Cast(Of DataGridViewRow).Where(Function(r) CStr(r.Cells(2).Value) > "9").
                      Select(Function(r) String.Join("|", {5, 6, 7}.Select(Function(i) CStr(r.Cells(i).Value)).Prepend(CStr(r.Cells(2).Value)))))
         f.btnExportar.PerformClick()
-        Dim csv = IO.File.ReadAllLines(IO.Path.Combine(Environment.GetEnvironmentVariable("EXCEL_EXPORT_DIR"), "Libro1_Hoja2.csv"))
+        Dim csv = Exportado()
         Assert.Equal("Modelo,TipoPlan,Unidad,UltimoCambio,Km_Maximo,Recorrido,Diferencia,Semaforo", csv(0))
         Assert.Contains(csv, Function(l) l.StartsWith("ModPrueba,MP-A,902,") And l.EndsWith(",4900.00,100,Vencido"))
     End Sub
@@ -492,8 +493,7 @@ Public Class EstadisticasEHistoricoTests
         f.btnOts.PerformClick()
         Assert.Equal({"907"}, f.DataOts.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells("NroOt").Value)))
         f.BtnExport.PerformClick()
-        Dim carpeta = Environment.GetEnvironmentVariable("EXCEL_EXPORT_DIR")
-        Assert.StartsWith("907,ZZ9-901,", IO.File.ReadAllLines(IO.Path.Combine(carpeta, "Libro1_Hoja2.csv"))(1))
+        Assert.StartsWith("907,ZZ9-901,", Exportado()(1))
         f.btnMp.PerformClick()
         Assert.Equal({"Engrase prueba", "Frenos prueba"}, f.DgvActividad.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells("Actividad").Value)))
         f.DtFInicio.Value = New Date(2026, 1, 1)
@@ -504,6 +504,6 @@ Public Class EstadisticasEHistoricoTests
         Assert.Contains("07/01/2026" & vbTab & "ZZ9-901" & vbTab & vbTab & "900" & vbTab & vbTab & "Taller-Lurin" & vbTab & vbTab & "Servicio de rectificado de discos", lineas)
         Assert.Contains("06/01/2026" & vbTab & "ZZ9-901" & vbTab & vbTab & "2.00" & vbTab & vbTab & "Filtro de aceite", lineas)
         f.btnexportarH.PerformClick()
-        Assert.Contains("06/01/2026,ZZ9-901,2.00,Filtro de aceite,", IO.File.ReadAllLines(IO.Path.Combine(carpeta, "Libro1_Historico Unidad.csv")))
+        Assert.Contains("06/01/2026,ZZ9-901,2.00,Filtro de aceite,", Exportado("Historico Unidad"))
     End Sub
 End Class

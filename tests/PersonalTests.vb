@@ -89,10 +89,13 @@ Public Class EmpleadosTests
         f.TabControl1.SelectedIndex = 4
         f.cbobancocta.Text = "BCP"
         f.txtNroCta.Text = "191-0001"
+        f.cboAfp.Text = "Prima"
+        f.cboTipoComi.Text = "Mixta"
         f.txtMontocomi.Text = "1.5"
         f.txtSueldoBasico.Text = "2100.50"
         f.btnguardarDP.PerformClick()
         Assert.Equal("Jefe de Taller|Plazo Fijo|Terminal Lima|BCP|191-0001|2100.50", cls.buscarDatostr("Select jefeInmediato+'|'+Modalidad+'|'+NomLocal+'|'+BancoCta+'|'+NroCta+'|'+cast(SueldoBasico as varchar) From V_Empleados Where emp_id=" & id))
+        Assert.Equal(4, cls.buscarCodigo("Select emp_tpcomiafp_id From T_EMPLEADOS Where emp_id=" & id))
     End Sub
 
     <Fact>
@@ -159,7 +162,6 @@ Public Class AsistenciaTests
         cls.actualizaDato("Insert Into T_Empleados (emp_id,emp_apellidos,emp_nombres,emp_documento,emp_carg_id,emp_estado,emp_local_id,emp_fechaing) Values " &
             "(930,'Alva','Luis','90093001',1,'Activo',930,'20200101'),(931,'Bravo','Rosa','90093002',2,'Activo',930,'20200101'),(932,'Cueva','Ivan','90093003',2,'Activo',931,'20200101')")
         cls.actualizaDato("Insert Into MontoServicio Values (930,930,'A',15),(931,930,'DLT',30)")
-        cls.actualizaDato("Insert Into CCostoClicorp Values (930,'Cliente Prueba',1,'Activo')")
         Formas.MDIPrincipal.AsistenciaToolStripMenuItem.PerformClick()
         f = Formas.FrmAsistencia
         f.DtpAsistencia.Value = Dia
@@ -170,7 +172,7 @@ Public Class AsistenciaTests
         For Each t In {"ServicioAdicional Where SerAdd_sede", "Asistencia Where Asis_sede", "MasterAsistencia Where MAsis_sede"}
             cls.actualizaDato("Delete " & t & " In ('Sede Prueba','Otra Sede')")
         Next
-        For Each t In {"T_Empleados Where emp_id", "MontoServicio Where mser_id", "CCostoClicorp Where ccclicorp_id", "Locales Where loc_id"}
+        For Each t In {"T_Empleados Where emp_id", "MontoServicio Where mser_id", "Locales Where loc_id"}
             cls.actualizaDato("Delete " & t & " Between 930 And 939")
         Next
     End Sub
@@ -220,11 +222,11 @@ Public Class AsistenciaTests
         f.DgvAdicional.CurrentCell = f.DgvAdicional.Rows(0).Cells(0)
         Disparar(f.DgvAdicional, "OnClick", EventArgs.Empty)
         Assert.Equal("15", f.TxtAdicional.Text)
-        Dim cli = f.DgvCliente.Rows.Cast(Of DataGridViewRow).First(Function(r) r.Cells("clicorp_nombre").Value = "Cliente Prueba")
+        Dim cli = f.DgvCliente.Rows.Cast(Of DataGridViewRow).First(Function(r) r.Cells("clicorp_nombre").Value = "Minera Norte")
         f.DgvCliente.CurrentCell = cli.Cells(1)
         Disparar(f.DgvCliente, "OnClick", EventArgs.Empty)
-        Assert.Equal("Cliente Prueba", f.TxtCliente.Text)
-        Assert.Equal("Sede Prueba|Cliente Prueba|Alva Luis|15.00", cls.buscarDatostr("Select SerAdd_sede+'|'+clicorp_nombre+'|'+Emp_Datos+'|'+cast(SerAdd_importe as varchar) From V_ServicioAdicional Where SerAdd_sede='Sede Prueba'"))
+        Assert.Equal("Minera Norte", f.TxtCliente.Text)
+        Assert.Equal("Sede Prueba|Minera Norte|Alva Luis|15.00", cls.buscarDatostr("Select SerAdd_sede+'|'+clicorp_nombre+'|'+Emp_Datos+'|'+cast(SerAdd_importe as varchar) From V_ServicioAdicional Where SerAdd_sede='Sede Prueba'"))
     End Sub
 
     <Fact>
@@ -265,7 +267,7 @@ Public Class AsistenciaTests
         Dim g = f.DgvVistaAsistencia
         Assert.Equal({"90093001|Diurno", "90093002|Permiso"}, g.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells("Doc").Value & "|" & r.Cells("D12").Value))
         f.BtnExporta.PerformClick()
-        Dim csv = IO.File.ReadAllLines(IO.Path.Combine(Environment.GetEnvironmentVariable("EXCEL_EXPORT_DIR"), "Libro1_Hoja2.csv"))
+        Dim csv = Exportado()
         Assert.StartsWith("Ord,Doc,Nombre,Cargo,FecIng,D01,", csv(0))
         Assert.StartsWith("1,90093001,Alva Luis,CONDUCTOR,", csv(1))
         Assert.Contains(",Permiso,", csv(2))
@@ -328,7 +330,7 @@ Public Class AdicionalesTests
         Assert.Equal({"Cliente Norte|15.00", "Cliente Sur|20.50"}, Filas(f.DgvAdicionales))
         Assert.Equal("35.50", f.TextBox1.Text)
         f.BtnExporta.PerformClick()
-        Dim csv = IO.File.ReadAllLines(IO.Path.Combine(Environment.GetEnvironmentVariable("EXCEL_EXPORT_DIR"), "Libro1_Hoja2.csv"))
+        Dim csv = Exportado()
         Assert.Equal({"Cliente,Importe", "Cliente Norte,15.00", "Cliente Sur,20.50", ",", ",", "Total :,35.50"}, csv)
     End Sub
 
@@ -369,19 +371,23 @@ Public Class ClientesTests
         f.txtRucDni.Text = "20100000001"
         Disparar(f.txtRucDni, "OnKeyDown", New KeyEventArgs(Keys.Enter))
         Assert.Equal({"1", "Minera Norte S.A.C.", "Activo"}, {f.lblcli_id.Text, f.txtCliente.Text, f.cboestado.Text})
-        For Each c In {({"20990000001", "Transportes Prueba SAC", "6"}), ({"90990001", "Perez Lopez Ana", "1"})}
+        For Each c In {({"20990000001", "Transportes Prueba SAC", "6", "0"}), ({"90990001", "Perez Lopez", "1", "Ana Lucia"})}
             f.btnNuevo.PerformClick()
             f.txtRucDni.Text = c(0)
             Disparar(f.txtRucDni, "OnKeyDown", New KeyEventArgs(Keys.Enter))
             Assert.Equal(c(2) = "1", f.txtnombre.Enabled)
             f.txtCliente.Text = c(1)
+            If f.txtnombre.Enabled Then f.txtnombre.Text = c(3)
             f.txtdir.Text = "Av. Prueba 1"
             f.txtTelf.Text = "014000999"
             f.btnguardar.PerformClick()
             Dim id = cls.buscarCodigo("Select cli_id From CLIENTES2 Where cli_doc='" & c(0) & "'")
             Assert.Equal(CStr(id), f.lblcli_id.Text)
-            Assert.Equal(c(1) & "|Av. Prueba 1|Activo|1001|" & c(2), cls.buscarDatostr("Select cli_Apellidos+'|'+cli_dir+'|'+cli_estado+'|'+cast(cli_codigo as varchar)+'|'+cli_tpdoc From CLIENTES2 Where cli_id=" & id))
-            Assert.Equal({c(0)}, f.dgvDatos.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells("Cli_doc").Value)))
+            Assert.Equal(c(1) & "|" & c(3) & "|Av. Prueba 1|Activo|1001|" & c(2), cls.buscarDatostr("Select cli_Apellidos+'|'+cli_Nombres+'|'+cli_dir+'|'+cli_estado+'|'+cast(cli_codigo as varchar)+'|'+cli_tpdoc From CLIENTES2 Where cli_id=" & id))
+            ' Saving it again edits the same client.
+            f.txtdir.Text = "Av. Prueba 2"
+            f.btnguardar.PerformClick()
+            Assert.Equal({c(0) & "|Av. Prueba 2"}, f.dgvDatos.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells("Cli_doc").Value & "|" & r.Cells("cli_dir").Value))
         Next
     End Sub
 End Class
@@ -439,7 +445,7 @@ Public Class LocalesTests
             End Sub)
         Assert.Equal("Inactivo", Fila("Agencia Prueba Norte").Cells("Estado").Value)
         f.BtnExportar.PerformClick()
-        Dim csv = IO.File.ReadAllLines(IO.Path.Combine(Environment.GetEnvironmentVariable("EXCEL_EXPORT_DIR"), "Libro1_Hoja2.csv"))
+        Dim csv = Exportado()
         Assert.Equal("Reg,Nombre,Localidad,Alcance,Area,Dependencia,COperaciones,Estado", csv(0))
         Assert.Contains(reg & ",Agencia Prueba Norte,Huacho,Terminal,Operaciones,RRHH,,Inactivo", csv)
         f.DgvLocales.CurrentCell = Fila("Agencia Prueba Norte").Cells(1)

@@ -69,8 +69,10 @@ Public Class PrincipalTests
     Public Sub CadaNivelVeSusBotones(usuario As String, clave As String, local As String, botones As String)
         Assert.Empty(Arrancar(usuario, clave, local))
         Dim mdi = Formas.MDIPrincipal
-        Dim visibles = {mdi.btnots, mdi.BtnPedidos, mdi.BtnOrdDirecta, mdi.BtnProyecciones, mdi.BtnAlertas, mdi.BtnVerAdicionales}.Where(Function(b) b.Visible).Select(Function(b) b.Name)
-        Assert.Equal(botones.Split(" "c).OrderBy(Function(x) x), visibles.OrderBy(Function(x) x))
+        Dim visibles = {mdi.btnots, mdi.BtnPedidos, mdi.BtnOrdDirecta, mdi.BtnProyecciones, mdi.BtnAlertas, mdi.BtnVerAdicionales}.Where(Function(b) b.Visible).ToList()
+        Assert.Equal(botones.Split(" "c).OrderBy(Function(x) x), visibles.Select(Function(b) b.Name).OrderBy(Function(x) x))
+        ' A click at a button's centre reaches that button, not one lying over it.
+        Assert.All(visibles, Sub(b) Assert.Same(b, mdi.GetChildAtPoint(New Point(b.Left + b.Width \ 2, b.Top + b.Height \ 2))))
     End Sub
 
     <Fact>

@@ -36,12 +36,12 @@ Public Class ReportesTests
         Limpiar()
     End Sub
 
-    ''' <summary>Clicks the export button and reads the sheet it wrote.</summary>
+    ''' <summary>Clicks the export button and reads the sheet of the new workbook it showed.</summary>
     Friend Shared Function Exportado(boton As Button) As String()
-        Dim csv = Path.Combine(Environment.GetEnvironmentVariable("EXCEL_EXPORT_DIR"), "Libro1_Hoja2.csv")
-        File.Delete(csv)
+        Dim antes = Directory.GetFiles(Environment.GetEnvironmentVariable("EXCEL_EXPORT_DIR")).Length
         boton.PerformClick()
-        Return File.ReadAllLines(csv)
+        Assert.NotEqual(antes, Directory.GetFiles(Environment.GetEnvironmentVariable("EXCEL_EXPORT_DIR")).Length)
+        Return Ayuda.Exportado()
     End Function
 
     <Fact>

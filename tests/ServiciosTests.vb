@@ -125,10 +125,8 @@ Public Class ControlD2Tests
         Assert.Equal({#12/1/2026 5:00:00 AM#, #12/7/2026 11:00:00 PM#}, {CDate(r.Cells("FechaInicial").Value), CDate(r.Cells("FechaFinal").Value)})
         Assert.Equal({3.0, 175.5, 245.5, -70.0}, {"Viajes", "GlsAbastecidos", "GlsProgramados", "Diferencia"}.Select(Function(c) CDbl(r.Cells(c).Value)))
         f.cmdkms.PerformClick()
-        Dim carpeta = Environment.GetEnvironmentVariable("EXCEL_EXPORT_DIR"), antes = Now.AddSeconds(-1)
         Assert.Empty(ConMensajes(Sub() f.btnexportar.PerformClick()))
-        Dim lineas = IO.Directory.GetFiles(carpeta, "*.csv").Where(Function(a) IO.File.GetLastWriteTime(a) >= antes).
-            Select(Function(a) IO.File.ReadAllLines(a)).Single(Function(l) l.Length > 0)
+        Dim lineas = Exportado()
         Assert.StartsWith("Placa,Bus,Viajes,Kms/gps,GlsAbastecido,GlsProgramado,Diferencia,FechaInicio,FechaFinal", lineas(0))
         Assert.Contains(lineas, Function(l) l.StartsWith("C5A-951,101,3,1671.4,175.50,245.5,-70,01/12/2026 05:00:00,07/12/2026 23:00:00"))
     End Sub

@@ -39,10 +39,6 @@ Public MustInherit Class PruebaDeUnidades
         Return dgv.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).Select(Function(r) CStr("" & r.Cells(nombre).Value)).ToList()
     End Function
 
-    Protected Shared Function Exportado() As String()
-        Return File.ReadAllLines(Path.Combine(Environment.GetEnvironmentVariable("EXCEL_EXPORT_DIR"), "Libro1_Hoja2.csv"))
-    End Function
-
     Protected Shared Sub Elegir(dgv As DataGridView, columna As String, valor As String)
         dgv.CurrentCell = dgv.Rows.Cast(Of DataGridViewRow).First(Function(r) "" & r.Cells(columna).Value = valor).Cells(columna)
     End Sub

@@ -650,6 +650,15 @@ BEGIN
     SELECT @id
 END
 GO
+CREATE PROCEDURE spClienteUpdate @id int, @nombres nvarchar(150), @razon nvarchar(150), @doc nvarchar(11), @dir nvarchar(200), @tel nvarchar(50),
+    @estado nvarchar(20), @codigo int, @tpdoc nvarchar(1), @correo nvarchar(100)
+AS
+BEGIN
+    SET NOCOUNT ON
+    UPDATE CLIENTES2 SET cli_doc = @doc, cli_Apellidos = @razon, cli_Nombres = @nombres, cli_dir = @dir, cli_telefono = @tel,
+        cli_correo = @correo, cli_estado = @estado, cli_codigo = @codigo, cli_tpdoc = @tpdoc WHERE cli_id = @id
+END
+GO
 CREATE TABLE MasResponsables (resp_id int NOT NULL PRIMARY KEY, resp_ot_id int NOT NULL, resp_emp_id int NOT NULL, resp_principal int NULL)
 GO
 CREATE VIEW V_OrdenTrabajo AS
@@ -1643,8 +1652,8 @@ CREATE VIEW V_Compras AS
 SELECT c.oc_id AS Oc_id, c.oc_ped_id AS NroPedido, c.oc_fechacompra AS FechaCompra, p.ped_fechasol AS fechasol, c.oc_fechaautoriza AS FechaAutoriza,
        c.oc_fechaorden AS FechaOrden, ISNULL(c.oc_tipopedido, p.ped_tipopedido) AS TPedido, l.loc_nombre AS Areataller, cc.cc_nombre AS CCostos,
        ISNULL(p.ped_local, c.oc_localsol) AS Sede, b.bus_nro AS Unidad, b.bus_placa AS Placa,
-       (SELECT TOP 1 la.loc_nombre FROM Inventario i INNER JOIN Locales la ON la.loc_id = i.inv_alm_id
-        WHERE i.inv_doc_id = c.oc_id AND i.inv_tipoinv_id = 1) AS locAlmacen,
+       ISNULL((SELECT TOP 1 la.loc_nombre FROM Inventario i INNER JOIN Locales la ON la.loc_id = i.inv_alm_id
+        WHERE i.inv_doc_id = c.oc_id AND i.inv_tipoinv_id = 1), '') AS locAlmacen,
        l.loc_nombre AS NomTaller, c.oc_nrocotprov AS Nrocotiza, c.oc_guia AS Guia, c.oc_factura AS Factura,
        c.oc_serie + CAST(c.oc_correlativo AS varchar(10)) AS CorrelativoOC, c.oc_correlativo AS Correlativo, c.oc_serie AS DocSerie,
        c.oc_id AS NroOrden, td.tipodoc_nombre AS TIPODOCUMENTO, pr.prov_nombre AS Proveedor,
@@ -1941,7 +1950,9 @@ INSERT INTO ModoAsistencia VALUES (1, 'Asistio', 'Diurno', 'Activo', 1), (2, 'As
     (3, 'Asistio', 'Nocturno', 'Activo', 1), (4, 'Asistio', 'Apoyo Diurno', 'Activo', 2), (5, 'Asistio', 'Apoyo Nocturno', 'Activo', 3),
     (6, 'Descanso', 'Descanso', 'Activo', 1), (7, 'Falta', 'Falto', 'Activo', 1), (8, 'Vacaciones', 'Vacaciones', 'Activo', 1),
     (9, 'Falta Justificada', 'Descanso Medico', 'Activo', 1), (10, 'Falta Justificada', 'Permiso', 'Activo', 1), (11, 'Falta Justificada', 'Suspendido', 'Activo', 1)
-INSERT INTO CCostoClicorp VALUES (1, 'GENERAL', 9, 'Activo'), (2, 'Minera Norte', 9, 'Activo'), (3, 'Ruta Lima-Huacho', 9, 'Activo')
+INSERT INTO CCostoClicorp VALUES (1, 'GENERAL', 9, 'Activo'), (2, 'Minera Norte', 9, 'Activo'), (3, 'Ruta Lima-Huacho', 9, 'Activo'),
+    (4, 'GENERAL', 1, 'Activo'), (5, 'Minera Norte', 1, 'Activo'), (6, 'Ruta Lima-Huacho', 1, 'Activo'),
+    (7, 'GENERAL', 2, 'Activo'), (8, 'Minera Norte', 2, 'Activo'), (9, 'Ruta Lima-Huacho', 2, 'Activo')
 INSERT INTO MontoServicio VALUES (1, 9, 'A', 15), (2, 9, 'DLT', 30), (3, 9, 'BSD', 20), (4, 9, 'BC', 10)
 GO
 -- ===== Demo data =====

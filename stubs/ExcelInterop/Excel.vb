@@ -1,7 +1,8 @@
 ' Stands in for Microsoft's Excel interop assembly (Microsoft.Office.Interop.Excel); Excel itself,
 ' a host program, is not rebuilt. Only the members the program calls: it keeps cell values, styling
 ' is ignored, and SaveAs or making the Application visible writes each sheet as a CSV file (UTF-8)
-' into the folder named by EXCEL_EXPORT_DIR (else the temp folder), as <Libro>_<Hoja>.csv.
+' into the folder named by EXCEL_EXPORT_DIR (else the temp folder), as <Libro>_<Hoja>.csv; a shown
+' workbook that was never saved takes the first Libro<n> that no file there holds yet.
 Imports System.Globalization
 Imports System.IO
 Imports System.Runtime.InteropServices
@@ -57,11 +58,22 @@ Namespace Microsoft.Office.Interop.Excel
                     Dim carpeta As String = Environment.GetEnvironmentVariable("EXCEL_EXPORT_DIR")
                     If String.IsNullOrEmpty(carpeta) Then carpeta = Path.GetTempPath()
                     For Each wb As Workbook In _libros.Lista
+                        ' Each unnamed workbook is a window of its own: it takes the first Libro<n> no file holds yet.
+                        If wb.SinNombre Then wb.Name = LibroLibre(carpeta) : wb.SinNombre = False
                         wb.Exportar(carpeta, wb.Name, False)
                     Next
                 End If
             End Set
         End Property
+
+        Private Shared Function LibroLibre(carpeta As String) As String
+            Directory.CreateDirectory(carpeta)
+            Dim n As Integer = 1
+            While Directory.GetFiles(carpeta, "Libro" & n & "_*.csv").Length > 0
+                n += 1
+            End While
+            Return "Libro" & n
+        End Function
 
         Public Sub Quit()
             _libros.Lista.Clear()
@@ -79,7 +91,7 @@ Namespace Microsoft.Office.Interop.Excel
 
         Public Function Add(Optional Template As Object = Nothing) As Workbook
             _creados += 1
-            Dim wb As New Workbook(Me, "Libro" & _creados)
+            Dim wb As New Workbook(Me, "Libro" & _creados) With {.SinNombre = True}
             wb.Worksheets.Add()
             Lista.Add(wb)
             Return wb
@@ -135,6 +147,7 @@ Namespace Microsoft.Office.Interop.Excel
         Private ReadOnly _libros As Workbooks
         Private ReadOnly _hojas As Sheets
         Public Property Name As String
+        Friend SinNombre As Boolean
 
         Friend Sub New(libros As Workbooks, nombre As String)
             _libros = libros
@@ -159,6 +172,7 @@ Namespace Microsoft.Office.Interop.Excel
             Dim ruta As String = CStr(Filename)
             Dim carpeta As String = Path.GetDirectoryName(Path.GetFullPath(ruta))
             Name = Path.GetFileNameWithoutExtension(ruta)
+            SinNombre = False
             Exportar(carpeta, Name, True)
         End Sub
 
