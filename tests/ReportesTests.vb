@@ -38,9 +38,10 @@ Public Class ReportesTests
 
     ''' <summary>Clicks the export button and reads the sheet of the new workbook it showed.</summary>
     Friend Shared Function Exportado(boton As Button) As String()
-        Dim antes = Directory.GetFiles(Environment.GetEnvironmentVariable("EXCEL_EXPORT_DIR")).Length
+        Dim carpeta = Environment.GetEnvironmentVariable("EXCEL_EXPORT_DIR")
+        Dim antes = Directory.GetFiles(carpeta).Length
         boton.PerformClick()
-        Assert.NotEqual(antes, Directory.GetFiles(Environment.GetEnvironmentVariable("EXCEL_EXPORT_DIR")).Length)
+        Assert.NotEqual(antes, Directory.GetFiles(carpeta).Length)
         Return Ayuda.Exportado()
     End Function
 
