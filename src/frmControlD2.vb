@@ -123,6 +123,8 @@ Public Class frmControlD2
                 If fin <> "" Then
                     fin = Format(CDate(fila.Cells("FechaFinal").Value), "yyyyMMdd HH:mm:ss")
                     sql = "Select count(hr_id) from v_hojaruta Where hr_bus='" & Replace(nbus, "'", "''") & "' And Horasalida>'" & ini & "' And horasalida <'" & fin & "'"
+                    ' Under Mono a service call made with the window's synchronization context can wait until its timeout
+                    Threading.SynchronizationContext.SetSynchronizationContext(Nothing)
                     dt = dkms.gps_data_kilometraje(lsIden, lsClave, lsIdOrg, placa, ini, fin)
                     If dt.Rows.Count > 0 Then
                         DataGridView1.DataSource = dt
