@@ -46,7 +46,7 @@ End Module
 Public Class PedidosTests
     Implements IDisposable
 
-    Private ReadOnly cls As New clsBd
+    Private ReadOnly cls As clsBd
 
     Public Sub New()
         Entrar()
@@ -254,7 +254,7 @@ End Class
 Public Class CotizacionTests
     Implements IDisposable
 
-    Private ReadOnly cls As New clsBd
+    Private ReadOnly cls As clsBd
 
     Public Sub New()
         Entrar()
@@ -371,7 +371,7 @@ End Class
 Public Class OrdenDirectaTests
     Implements IDisposable
 
-    Private ReadOnly cls As New clsBd
+    Private ReadOnly cls As clsBd
 
     Public Sub New()
         Entrar()
@@ -424,7 +424,7 @@ End Class
 Public Class OrdenCompraTests
     Implements IDisposable
 
-    Private ReadOnly cls As New clsBd
+    Private ReadOnly cls As clsBd
 
     Public Sub New()
         Entrar()
@@ -660,7 +660,7 @@ End Class
 Public Class AutorizacionTests
     Implements IDisposable
 
-    Private ReadOnly cls As New clsBd
+    Private ReadOnly cls As clsBd
 
     Public Sub New()
         Entrar()
@@ -756,7 +756,7 @@ End Class
 Public Class ProveedoresTests
     Implements IDisposable
 
-    Private ReadOnly cls As New clsBd
+    Private ReadOnly cls As clsBd
 
     Public Sub New()
         Entrar()
@@ -837,7 +837,7 @@ End Class
 Public Class ConsultaComprasTests
     Implements IDisposable
 
-    Private ReadOnly cls As New clsBd
+    Private ReadOnly cls As clsBd
 
     Public Sub New()
         Entrar()
@@ -966,7 +966,7 @@ End Class
 Public Class FlujoCompraTests
     Implements IDisposable
 
-    Private ReadOnly cls As New clsBd
+    Private ReadOnly cls As clsBd
 
     Public Sub New()
         Entrar()

@@ -2,7 +2,7 @@
 Public Class EgresosTests
     Implements IDisposable
 
-    Private ReadOnly cls As New clsBd
+    Private ReadOnly cls As clsBd
 
     Public Sub New()
         Entrar()
@@ -138,7 +138,7 @@ End Class
 Public Class LiquidacionesTests
     Implements IDisposable
 
-    Private ReadOnly cls As New clsBd
+    Private ReadOnly cls As clsBd
 
     Public Sub New()
         Entrar()
@@ -216,7 +216,7 @@ End Class
 Public Class LetrasTests
     Implements IDisposable
 
-    Private ReadOnly cls As New clsBd
+    Private ReadOnly cls As clsBd
 
     Public Sub New()
         Entrar()

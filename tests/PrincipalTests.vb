@@ -2,7 +2,7 @@
 Public Class PrincipalTests
     Implements IDisposable
 
-    Private ReadOnly cls As New clsBd
+    Private ReadOnly cls As clsBd
 
     Public Sub New()
         Entrar()

@@ -4,7 +4,7 @@ Imports System.IO
 Public Class ReportesTests
     Implements IDisposable
 
-    Private ReadOnly cls As New clsBd
+    Private ReadOnly cls As clsBd
 
     Public Sub New()
         Entrar()
