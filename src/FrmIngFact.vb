@@ -157,9 +157,12 @@ Public Class FrmIngFact
         If precio > 0 Then
             cad = "UPDATE INVENTARIO SET inv_precio=" & precio & " WHERE inv_id = " & invid
             cls.GuardarDatos(cad)
-            cargando = True
-            cargardgvdetpedido()
-            cargando = False
+            ' The refill waits until the grid has finished the key that committed the price.
+            BeginInvoke(New MethodInvoker(Sub()
+                                              cargando = True
+                                              cargardgvdetpedido()
+                                              cargando = False
+                                          End Sub))
         Else
             MsgBox("Precio Incorrecto Verifique", MsgBoxStyle.Critical, "Dato Erroneo")
         End If

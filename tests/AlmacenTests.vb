@@ -207,7 +207,12 @@ Public Class RecepcionTests
                 f.DgvDetPedidos.CurrentCell = f.DgvDetPedidos.Rows(0).Cells("Precio")
                 f.DgvDetPedidos.BeginEdit(True)
                 f.DgvDetPedidos.EditingControl.Text = "12.50"
-                Assert.Empty(ConMensajes(Sub() f.DgvDetPedidos.EndEdit()))
+                ' Enter commits it through the grid's own key handling, which then moves to the second line.
+                Assert.Empty(ConMensajes(Sub()
+                                             Disparar(f.DgvDetPedidos, "ProcessDataGridViewKey", New KeyEventArgs(Keys.Enter))
+                                             Application.DoEvents()
+                                         End Sub))
+                Assert.Equal("50.00", f.DgvDetPedidos.Rows(0).Cells("Importe").Value)
                 f.CboDocumento.Text = "Factura"
                 f.TxtFactura.Text = "F001-960"
                 f.DtpFechaFactura.Value = Now.Date
