@@ -102,7 +102,6 @@ Public Class FrmClienteNew
     Private Sub txtRucDni_KeyDown(sender As Object, e As KeyEventArgs) Handles txtRucDni.KeyDown
         ' Key code 13 is Enter.
         If e.KeyCode = 13 Then
-            BuscarRuc(txtRucDni.Text)
             ' Uses the same 11-character rule as the save.
             If Len(txtRucDni.Text) = 11 Then
                 txtnombre.Text = "0"
@@ -111,6 +110,7 @@ Public Class FrmClienteNew
                 txtnombre.Text = ""
                 txtnombre.Enabled = True
             End If
+            BuscarRuc(txtRucDni.Text)
 
         End If
     End Sub

@@ -389,6 +389,14 @@ Public Class ClientesTests
             f.btnguardar.PerformClick()
             Assert.Equal({c(0) & "|Av. Prueba 2"}, f.dgvDatos.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells("Cli_doc").Value & "|" & r.Cells("cli_dir").Value))
         Next
+        ' The DNI client loaded again with Enter keeps its names through the next Guardar.
+        f.btnNuevo.PerformClick()
+        f.txtRucDni.Text = "90990001"
+        Disparar(f.txtRucDni, "OnKeyDown", New KeyEventArgs(Keys.Enter))
+        Assert.Equal("Ana Lucia", f.txtnombre.Text)
+        f.txtdir.Text = "Av. Prueba 3"
+        f.btnguardar.PerformClick()
+        Assert.Equal("Perez Lopez|Ana Lucia|Av. Prueba 3", cls.buscarDatostr("Select cli_Apellidos+'|'+cli_Nombres+'|'+cli_dir From CLIENTES2 Where cli_doc='90990001'"))
     End Sub
 End Class
 
