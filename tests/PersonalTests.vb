@@ -155,7 +155,8 @@ Public Class AsistenciaTests
     Private Shared ReadOnly Dia As New Date(2030, 3, 12)
 
     Public Sub New()
-        Entrar()
+        ' Asistencia is open to every level; its Cliente panel lists the clients of the login site.
+        Entrar("administrador", "6666", "Administracion")
         cls = New clsBd
         Limpiar()
         cls.actualizaDato("Insert Into Locales Values (930,'Sede Prueba','Terminal','Operaciones','Activo','','RRHH','Operaciones',1),(931,'Otra Sede','Terminal','Operaciones','Activo','','RRHH','Operaciones',1)")

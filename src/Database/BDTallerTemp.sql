@@ -1952,7 +1952,12 @@ INSERT INTO ModoAsistencia VALUES (1, 'Asistio', 'Diurno', 'Activo', 1), (2, 'As
     (9, 'Falta Justificada', 'Descanso Medico', 'Activo', 1), (10, 'Falta Justificada', 'Permiso', 'Activo', 1), (11, 'Falta Justificada', 'Suspendido', 'Activo', 1)
 INSERT INTO CCostoClicorp VALUES (1, 'GENERAL', 9, 'Activo'), (2, 'Minera Norte', 9, 'Activo'), (3, 'Ruta Lima-Huacho', 9, 'Activo'),
     (4, 'GENERAL', 1, 'Activo'), (5, 'Minera Norte', 1, 'Activo'), (6, 'Ruta Lima-Huacho', 1, 'Activo'),
-    (7, 'GENERAL', 2, 'Activo'), (8, 'Minera Norte', 2, 'Activo'), (9, 'Ruta Lima-Huacho', 2, 'Activo')
+    (7, 'GENERAL', 2, 'Activo'), (8, 'Minera Norte', 2, 'Activo'), (9, 'Ruta Lima-Huacho', 2, 'Activo'),
+    (10, 'GENERAL', 3, 'Activo'), (11, 'Minera Norte', 3, 'Activo'), (12, 'Ruta Lima-Huacho', 3, 'Activo'),
+    (13, 'GENERAL', 4, 'Activo'), (14, 'Minera Norte', 4, 'Activo'), (15, 'Ruta Lima-Huacho', 4, 'Activo'),
+    (16, 'GENERAL', 5, 'Activo'), (17, 'Minera Norte', 5, 'Activo'), (18, 'Ruta Lima-Huacho', 5, 'Activo'),
+    (19, 'GENERAL', 6, 'Activo'), (20, 'Minera Norte', 6, 'Activo'), (21, 'Ruta Lima-Huacho', 6, 'Activo'),
+    (22, 'GENERAL', 7, 'Activo'), (23, 'Minera Norte', 7, 'Activo'), (24, 'Ruta Lima-Huacho', 7, 'Activo')
 INSERT INTO MontoServicio VALUES (1, 9, 'A', 15), (2, 9, 'DLT', 30), (3, 9, 'BSD', 20), (4, 9, 'BC', 10)
 GO
 -- ===== Demo data =====
