@@ -291,11 +291,10 @@ Public Class AdicionalesTests
         cls.actualizaDato("Insert Into CCostoClicorp Values (933,'Cliente Norte',9,'Activo'),(934,'Cliente Sur',2,'Activo')")
         cls.actualizaDato("Insert Into ServicioAdicional Values (933,0,933,'20300310',15,'Terminal Lima',933,'A'),(934,0,933,'20300311',20.5,'Terminal Lima',934,'A')," &
             "(935,0,934,'20300311',30,'Operaciones',934,'DLT'),(936,0,934,'20300420',99,'Operaciones',934,'DLT')")
-        cls.actualizaDato("Insert Into T_PrivEmpleado Values (3,934)")
     End Sub
 
     Private Sub Limpiar()
-        For Each t In {"ServicioAdicional Where SerAdd_id", "T_PrivEmpleado Where emp_id", "CCostoClicorp Where ccclicorp_id", "T_Empleados Where emp_id"}
+        For Each t In {"ServicioAdicional Where SerAdd_id", "CCostoClicorp Where ccclicorp_id", "T_Empleados Where emp_id"}
             cls.actualizaDato("Delete " & t & " Between 933 And 939")
         Next
     End Sub
@@ -337,6 +336,7 @@ Public Class AdicionalesTests
 
     <Fact>
     Public Sub UnUsuarioDeNivelBajoVeSoloSuSede()
+        ' The seed links this user to an employee of Terminal Lima.
         Entrar("adicionales", "2222", "Operaciones")
         Formas.MDIPrincipal.ResumenDeAdicionalesToolStripMenuItem.PerformClick()
         Dim f = Formas.FrmResAdicionales
@@ -344,7 +344,7 @@ Public Class AdicionalesTests
         f.DtpDesde.Value = New Date(2030, 3, 1)
         f.DtpHasta.Value = New Date(2030, 4, 30)
         f.RdBPersona.Checked = True
-        Assert.Equal({"Estrada Jose|129.00"}, Filas(f.DgvAdicionales))
+        Assert.Equal({"Diaz Eva|35.50"}, Filas(f.DgvAdicionales))
     End Sub
 End Class
 

@@ -1967,6 +1967,8 @@ INSERT INTO T_Empleados (emp_id, emp_apellidos, emp_nombres, emp_tpdoc_id, emp_d
 VALUES (1, 'Quispe Huaman', 'Juan', 1, '40112233', 'C', 2, 1, '19850312', 'Peruana', 1, 'AIIIC', 'Q40112233', 0, 'Activo', 1, 'Jr. Las Flores 120', '20200115', 2, 9, 'AFP', 1, 2500),
     (2, 'Rojas Campos', 'Pedro', 1, '41223344', 'S', 0, 0, '19900720', 'Peruana', 2, '', '', 0, 'Activo', 2, 'Av. Lima 340', '20210301', 3, 6, 'ONP', 4, 2200),
     (3, 'Torres Vega', 'Maria', 1, '42334455', 'S', 0, 0, '19920105', 'Peruana', 4, '', '', 0, 'Activo', 1, 'Calle Los Pinos 88', '20220610', 5, 3, 'AFP', 2, 2300)
+-- No form writes T_PrivEmpleado: the user 'adicionales' is linked here to an employee of Terminal Lima.
+INSERT INTO T_PrivEmpleado VALUES (3, 1)
 INSERT INTO T_Buses VALUES (1, '20220101', '101', 'C5A-951', 1, 1, 'CH-9BM001', 'MT-OM457-01', '2019', 'Blanco', 50, 50, 'Interprovincial', '', 80, 8, 'GPS-101',
         'TUC-101', '3', 'OPERATIVO', 'Propio', 1, '50 pasajeros', 'CC-101'),
     (2, '20220101', '102', 'D3B-742', 2, 2, 'CH-YV3002', 'MT-D13-02', '2020', 'Azul', 44, 44, 'Interprovincial', '', 90, 7.5, 'GPS-102', 'TUC-102', '3',
