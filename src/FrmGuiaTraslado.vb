@@ -43,15 +43,25 @@ Public Class FrmGuiaTraslado
     Private Sub BtnAgregar_Click(sender As Object, e As EventArgs) Handles BtnAgregar.Click
         ' Val gives 0 for empty or non-numeric text, so such quantities add nothing.
         If Val(TxtCantidad.Text) > 0 Then
-            Dim codpro As Long = DgvTraslado(0, DgvTraslado.CurrentCell.RowIndex).Value
+            Dim codpro As Long = Val(TxtArtId.Text)
+            ' "stock|price" at the origin; the price values both moves.
+            Dim stock As String = buscastock(codpro, CboOrigen.Text)
+            ' Out of the origin as 'Salida por Transferencia' (5) and into the destination as 'Ingreso por Transferencia' (4),
+            ' with the guide as their document.
+            EjecutarSql("Declare @ori int = (Select loc_id From Locales Where Loc_Nombre=@o), @des int = (Select loc_id From Locales Where Loc_Nombre=@d) " &
+                        "Exec spInventario_Insert @ori,@guia,@fec,5,@art,@cant,@pre,0,0 Exec spInventario_Insert @des,@guia,@fec,4,@art,@cant,@pre,0,0",
+                        "@o", CboOrigen.Text, "@d", CboDestino.Text, "@guia", Val(Label10.Text), "@fec", DtFechaGuia.Value.Date, "@art", codpro,
+                        "@cant", Val(TxtCantidad.Text), "@pre", Val(Mid(stock, InStr(stock, "|") + 1)))
+            DgvTraslado.Rows.Add(TxtArticulo.Text, TxtCantidad.Text)
+            TxtArtId.Text = "" : TxtArticulo.Text = "" : TxtStkAct.Text = "" : TxtCantidad.Text = ""
         End If
     End Sub
 
-    Private Sub buscastock(codpro As Long, almacen As String)
+    Private Function buscastock(codpro As Long, almacen As String) As String
         'CANTIDAD
         cad = "Select concat(cast(Stock as int) , '|' ,cast(Precio as numeric(18,2))) from V_ArticuloAlmacen where Almacen='" & Replace(almacen, "'", "''") & "' and art_id=" & codpro
-        cls.buscarDatostr(cad)
-    End Sub
+        Return cls.buscarDatostr(cad)
+    End Function
 
     Private Sub BtnGuardar_Click(sender As Object, e As EventArgs) Handles BtnGuardar.Click
         ' 24-hour format, so a picker time of 02:30 PM is stored as 14:30.
@@ -74,6 +84,7 @@ Public Class FrmGuiaTraslado
         ' The values are positional, so their order must match the GUIATRASLADO column order.
         cad = "INSERT INTO GUIATRASLADO VALUES ( " & nrocab & ",'" & fecha & "'," & Almao & "," & almde & ",'" & motivo & "'," & usu & "," & loc & ",'','','','" & estado & "')"
         cls.actualizaDato(cad)
+        Label10.Text = nrocab
 
         ' Items can only be entered once a header row exists.
         GrpDetGuia.Enabled = True

@@ -290,6 +290,7 @@ Public Class MovimientosTests
         Formas.FrmGuiaDespacho = Nothing
         Formas.FrmOTRepuestos = Nothing
         Formas.FrmGuiaTraslado = Nothing
+        Formas.FrmBuscaArticulos = Nothing
         Formas.MDIPrincipal = Nothing
         LimpiarMovimientos()
     End Sub
@@ -407,13 +408,30 @@ Public Class MovimientosTests
 
     <Fact>
     Public Sub UnaGuiaDeTrasladoGuardaSuCabecera()
+        BdAlm.actualizaDato("Insert Locales Values (960,'Almacen Prueba','Almacen','Almacen','Activo','','','Logistica',1)")
+        Dim arts = {art, NuevoArticulo("Faja")}
+        BdAlm.actualizaDato("spInventario_Insert 8,0,'20261101',16," & arts(1) & ",6,12,0,0")
+        ' The articles' prices, which value the transfer.
+        BdAlm.actualizaDato("Update Articulos Set art_precio=Case art_id When " & art & " Then 5 Else 12 End Where art_id In (" & String.Join(",", arts) & ")")
         Formas.MDIPrincipal.TrasladoDeRepuestosToolStripMenuItem.PerformClick()
         Dim f = Formas.FrmGuiaTraslado
         f.BtnNuevo.PerformClick()
-        f.CboOrigen.Text = "Almacen Central" : f.CboDestino.Text = "Almacen Central" : f.TxtMotivo.Text = "Prueba9 reposicion"
+        f.CboOrigen.Text = "Almacen Central" : f.CboDestino.Text = "Almacen Prueba" : f.TxtMotivo.Text = "Prueba9 reposicion"
         f.BtnGuardar.PerformClick()
         Assert.True(f.GrpDetGuia.Enabled)
-        Assert.Equal({"8 8 ENVIADO 1"}, FilasSql("Select guia_loc_origen,guia_loc_destino,guia_estado,guia_us_id From GuiaTraslado Where guia_motivo='Prueba9 reposicion'"))
+        Assert.Equal({"8 960 ENVIADO 1 " & f.Label10.Text}, FilasSql("Select guia_loc_origen,guia_loc_destino,guia_estado,guia_us_id,guia_id From GuiaTraslado Where guia_motivo='Prueba9 reposicion'"))
+        For Each l In {"Aceite 3", "Faja 2"}.Select(Function(x) x.Split(" "c))
+            Disparar(f.TxtArtId, "OnDoubleClick", EventArgs.Empty)
+            Formas.FrmBuscaArticulos.TxtBuscar.Text = "Prueba9 " & l(0)
+            Disparar(Formas.FrmBuscaArticulos.DgvArticulos, "OnDoubleClick", EventArgs.Empty)
+            Application.DoEvents()
+            f.TxtCantidad.Text = l(1)
+            f.BtnAgregar.PerformClick()
+        Next
+        Assert.Equal({"Prueba9 Aceite - Bosch 3", "Prueba9 Faja - Bosch 2"}, f.DgvTraslado.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells("Articulo").Value & " " & r.Cells("Cantidad").Value))
+        Assert.Equal({"Almacen Central 7.00", "Almacen Prueba 3.00", "Almacen Central 4.00", "Almacen Prueba 2.00"}, FilasSql("Select Almacen,Stock From V_ArticuloAlmacen Where art_id In (" & String.Join(",", arts) & ") Order by art_id,loc_id"))
+        Assert.Equal({"Almacen Central 0.00 3.00 7.00 5.00", "Almacen Prueba 3.00 0.00 3.00 5.00", "Almacen Central 0.00 2.00 4.00 12.00", "Almacen Prueba 2.00 0.00 2.00 12.00"},
+                     FilasSql("Select Almacen,CantE,CantSal,CantTotal,PrecioProm From V_Kardex Where tpOperacion In ('11','21') And art_id In (" & String.Join(",", arts) & ") Order by art_id,kard_id"))
     End Sub
 End Class
 
