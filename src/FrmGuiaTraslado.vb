@@ -46,11 +46,11 @@ Public Class FrmGuiaTraslado
             Dim codpro As Long = Val(TxtArtId.Text)
             ' "stock|price" at the origin; the price values both moves.
             Dim stock As String = buscastock(codpro, CboOrigen.Text)
-            ' Out of the origin as 'Salida por Transferencia' (5) and into the destination as 'Ingreso por Transferencia' (4),
+            ' Out of the guide's origin as 'Salida por Transferencia' (5) and into its destination as 'Ingreso por Transferencia' (4),
             ' with the guide as their document.
-            EjecutarSql("Declare @ori int = (Select loc_id From Locales Where Loc_Nombre=@o), @des int = (Select loc_id From Locales Where Loc_Nombre=@d) " &
+            EjecutarSql("Declare @ori int, @des int Select @ori=guia_loc_origen, @des=guia_loc_destino From GuiaTraslado Where guia_id=@guia " &
                         "Exec spInventario_Insert @ori,@guia,@fec,5,@art,@cant,@pre,0,0 Exec spInventario_Insert @des,@guia,@fec,4,@art,@cant,@pre,0,0",
-                        "@o", CboOrigen.Text, "@d", CboDestino.Text, "@guia", Val(Label10.Text), "@fec", DtFechaGuia.Value.Date, "@art", codpro,
+                        "@guia", Val(Label10.Text), "@fec", DtFechaGuia.Value.Date, "@art", codpro,
                         "@cant", Val(TxtCantidad.Text), "@pre", Val(Mid(stock, InStr(stock, "|") + 1)))
             DgvTraslado.Rows.Add(TxtArticulo.Text, TxtCantidad.Text)
             TxtArtId.Text = "" : TxtArticulo.Text = "" : TxtStkAct.Text = "" : TxtCantidad.Text = ""
