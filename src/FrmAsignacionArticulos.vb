@@ -47,6 +47,7 @@ Public Class FrmAsignacionArticulos
         TxtNroDoc.Text = ""
         lblid.Text = "0000000"
         xnew = True
+        BtnGuardar.Enabled = True
         ' The title decides the list: TIPOINV_MOV 1 for the intake title, 2 otherwise.
         If lbtitulo.Text = "INGRESO DE EXISTENCIAS" Then
             cad = "SELECT TipoInv_Nombre,* From TipoInventario WHERE TIPOINV_MOV=1 and tipoinv_codSunat <>02"
@@ -85,7 +86,7 @@ Public Class FrmAsignacionArticulos
         cad = "Select loc_id From Locales Where loc_TipoArea='Almacen' And loc_nombre='" & Replace(Cboalmacen.Text, "'", "''") & "'"
         Dim almacen_id As Integer = cls.buscarDato(cad)
         Dim area_out_id As Integer = almacen_id
-        Dim area_in_id As Integer = cls.buscarCodigo("Select emp_id from v_empleados where emp_datos='" & Xccostos & "'")
+        Dim area_in_id As Integer = cls.buscarCodigo("Select emp_id from v_empleados where emp_datos='" & Replace(CboSolicitante.Text, "'", "''") & "'")
         Dim monto As Double = 0
         Dim local_id As String = modgen.xlocal
         Dim Estado As String = "Activo"
@@ -125,7 +126,7 @@ Public Class FrmAsignacionArticulos
 
     End Sub
     Private Sub BtnAdd_Click(sender As Object, e As EventArgs) Handles BtnAdd.Click
-        Dim xalmacen As Int64 = cls.buscarCodigo("Select loc_id from Locales where loc_TipoArea  ='Almacen'")
+        Dim xalmacen As Int64 = cls.buscarCodigo("Select loc_id from Locales where loc_TipoArea  ='Almacen' And loc_nombre='" & Replace(Cboalmacen.Text, "'", "''") & "'")
         Dim Xnumero As Int64 = Val(lblid.Text)
         Dim Xfecha As String = Format(Me.DtpFecDespacho.Value, "yyyyMMdd")
         cad = "SELECT TipoInv_id From TipoInventario WHERE TipoInv_Nombre='" & Replace(CboMovimiento.Text, "'", "''") & "'"
@@ -138,8 +139,8 @@ Public Class FrmAsignacionArticulos
         Try
             Dim xart As Int64 = Val(Txtart_id.Text)
             Dim xcant As Double = Val(TxtCantidad.Text)
-            ' If the cost is empty or not numeric, CDbl throws. The Catch drops the line without a
-            ' message, and the code box is still cleared below.
+            ' If the cost is empty or not numeric, CDbl throws. The Catch shows the error and leaves
+            ' the code box as it is.
             Dim xprecio As Double = CDbl(txtcosto.Text)
             Dim xtotal As Double = CDbl(txtcosto.Text) * Val(TxtCantidad.Text)
             cad = xalmacen & "," & Xnumero & ",'" & Xfecha & "'," & xtipo_mov_id & "," & xart & "," & xcant & "," & xprecio & "," & area_id & "," & area_in_id
@@ -147,7 +148,8 @@ Public Class FrmAsignacionArticulos
             verDatos()
             renewdtped()
         Catch ex As Exception
-
+            MsgBox(ex.Message, vbExclamation, "Error")
+            Exit Sub
         End Try
         Txtart_id.Text = ""
 
@@ -203,9 +205,9 @@ Public Class FrmAsignacionArticulos
 
     Private Sub BtnGuardar_Click(sender As Object, e As EventArgs) Handles BtnGuardar.Click
         Guardar()
-        ' The button is disabled after every call, even when Guardar exits on missing data.
-        ' Modificar enables it again.
-        BtnGuardar.Enabled = False
+        ' The button is disabled only when Guardar completed, which leaves GroupBox1 disabled.
+        ' Modificar or Nuevo enables it again.
+        If Not GroupBox1.Enabled Then BtnGuardar.Enabled = False
     End Sub
 
     Private Sub BtnCancelar_Click(sender As Object, e As EventArgs) Handles BtnCerrar.Click

@@ -86,6 +86,7 @@ Public Class FrmMovInventario
             FrmAsignacionArticulos.CboMovimiento.Text = Tipomov
             FrmAsignacionArticulos.LblTipoInvId.Text = TipoInvId
             FrmAsignacionArticulos.CboSolicitante.Text = Solicitante
+            FrmAsignacionArticulos.Cboalmacen.Text = "" & DgvGuiaSalida.Item("Area", DgvGuiaSalida.CurrentCell.RowIndex).Value
             FrmAsignacionArticulos.GrupoDet.Visible = True
             FrmAsignacionArticulos.verDatos()
             FrmAsignacionArticulos.ShowDialog()
