@@ -178,7 +178,7 @@ Partial Friend Class FrmAsistencia
             End If
             Dim fila As Integer = DgvAsistencias.CurrentRow.Index
             Dim columna As Integer = DgvAsistencias.CurrentCell.ColumnIndex
-            estado = DgvAsistencias.Rows.Item(fila).Cells("Estado").Value
+            estado = DgvAsistencias.Rows.Item(fila).Cells("Estado1").Value
             justifica = DgvAsistencias.Rows.Item(fila).Cells("Justifica1").Value
             CboEstado.Text = estado
             CboJustifica.Text = justifica
