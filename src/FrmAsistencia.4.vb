@@ -16,6 +16,7 @@ Partial Friend Class FrmAsistencia
         Dim sede As String = detectadato("sede")
         Dim id As Long
 
+        If DgvAdicional.CurrentRow Is Nothing Then Exit Sub
         Dim fila As Integer = DgvAdicional.CurrentRow.Index
         Select Case EstAsis
             Case "adfinsem"
@@ -70,7 +71,7 @@ Partial Friend Class FrmAsistencia
                 Exit Sub
             Case Else
                 Dim adic As String
-                ' Any failure in this branch is swallowed, and the panels below are still moved.
+                ' Any failure in this branch is reported, and the panels below are left where they are.
                 Try
                     ' When reading "Estado1" throws, the "Estado" column is read instead.
                     Try
@@ -94,6 +95,8 @@ Partial Friend Class FrmAsistencia
                     End If
                     TxtAdicional.Text = Imp
                 Catch ex As Exception
+                    MsgBox(ex.Message, 16, "Error al guardar el importe")
+                    Exit Sub
                 End Try
         End Select
         PnlImportes.Location = New Point(10, 580)
@@ -138,6 +141,7 @@ Partial Friend Class FrmAsistencia
             End If
 
         Catch ex As Exception
+            MsgBox(ex.Message, 16, "Error al guardar el cliente")
         End Try
         PnlCliente.Location = New Point(130, 580)
 
@@ -252,6 +256,12 @@ Partial Friend Class FrmAsistencia
             repotdoexc = Nothing
             Me.Cursor = Cursors.Default
         Catch ex As Exception
+            Me.Cursor = Cursors.Default
+            If repotdoexc IsNot Nothing Then
+                repotdoexc.DisplayAlerts = False
+                repotdoexc.Quit()
+                repotdoexc = Nothing
+            End If
             MsgBox(ex.Message, 16, "Error al exportar a Excel")
         End Try
     End Sub

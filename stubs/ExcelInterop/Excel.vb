@@ -75,6 +75,9 @@ Namespace Microsoft.Office.Interop.Excel
             Return "Libro" & n
         End Function
 
+        ' Excel's prompts (save changes on Quit and the like); none is shown here.
+        Public Property DisplayAlerts As Boolean = True
+
         Public Sub Quit()
             _libros.Lista.Clear()
         End Sub
