@@ -48,6 +48,7 @@ Public Class FrmBuscaArticulos
     ''' </summary>
     Private Sub DgvArticulos_DoubleClick(sender As Object, e As EventArgs) Handles DgvArticulos.DoubleClick
         Dim xfr As String = xfrom
+        If DgvArticulos.CurrentCell Is Nothing Then Exit Sub
         ' An xfrom value matching no case makes double-click do nothing and leaves the dialog
         ' open.
         Select Case xfr
@@ -87,7 +88,7 @@ Public Class FrmBuscaArticulos
                 Dim eta As Integer = 1
                 ' Arguments go in order pedid, art_id, price, 1, 1, ocid; pedid 12, art_id 345,
                 ' price 20, ocid 7 gives "12,345,20,1,1,7".
-                cad = xped & "," & art_id & "," & pcom & "," & slm & "," & eta & "," & xoc
+                cad = xped & "," & art_id & "," & pcom.ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & slm & "," & eta & "," & xoc
                 cls.GuardarDatos("spDtCotizacion_insert " + cad)
                 ' The quotation grid is reloaded so the inserted line shows before this dialog
                 ' closes.
