@@ -45,14 +45,20 @@ Public Class FrmCompras
                     .txtMonto.Text = dt(0)(19)
                     .cboEstado.Text = dt(0)(20)
                     ' The percentage field and its checkbox are set only when the value is above
-                    ' 0. Otherwise they keep whatever the form already holds.
+                    ' 0. Otherwise they are cleared.
                     If Val(dt(0)(21)) > 0 Then
                         .txtdetraccion.Text = dt(0)(21)
                         .chkdetraccion.Checked = True
+                    Else
+                        .txtdetraccion.Text = ""
+                        .chkdetraccion.Checked = False
                     End If
                     If Val(dt(0)(22)) > 0 Then
                         .txtRetencion.Text = dt(0)(22)
                         .chkRetencion.Checked = True
+                    Else
+                        .txtRetencion.Text = ""
+                        .chkRetencion.Checked = False
                     End If
                 End With
                 ' Show rather than ShowDialog, so this list stays usable while the purchase is
@@ -60,6 +66,7 @@ Public Class FrmCompras
                 FrmNuevoCompra.Show()
             End If
         Catch ex As Exception
+            MsgBox(ex.Message)
 
         End Try
     End Sub
