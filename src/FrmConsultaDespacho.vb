@@ -78,6 +78,9 @@ Public Class FrmConsultaDespacho
             oExcel = Nothing
             Me.Cursor = Cursors.Default
         Catch ex As Exception
+            Me.Cursor = Cursors.Default
+            oExcel.DisplayAlerts = False
+            oExcel.Quit()
             MsgBox(ex.Message, MsgBoxStyle.Critical, "Error al exportar a Excel")
         End Try
     End Sub
