@@ -106,6 +106,7 @@ Public Class FrmConsultaGastos
 
         Catch ex As Exception
             ' 16 shows the critical-error icon.
+            Me.Cursor = Cursors.Default
             MsgBox(ex.Message, 16, "Error al exportar a Excel")
         End Try
     End Sub
