@@ -48,10 +48,15 @@ Public Class FrmConsultaLocales
     Private Sub BtnEliminar_Click(sender As System.Object, e As System.EventArgs) Handles BtnEliminar.Click
         Dim reg As Integer
         ' This handler needs a selected row to read Reg.
+        If DgvLocales.CurrentCell Is Nothing Then
+            MsgBox("Seleccione un Registro para Eliminarlo", MsgBoxStyle.Information, "Selección Incorrecta")
+            Exit Sub
+        End If
         reg = DgvLocales.Item("Reg", DgvLocales.CurrentCell.RowIndex).Value
         ' Cancelling only sets the state to Anulado; the row is not deleted.
         cad = "UPDATE Locales Set Loc_Estado='Anulado' Where Loc_id=" & reg
         ctrl.actualizaDato(cad)
+        llenardatos()
     End Sub
 
     Private Sub BtnSalir_Click(sender As System.Object, e As System.EventArgs) Handles BtnSalir.Click
