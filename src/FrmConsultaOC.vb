@@ -234,6 +234,7 @@ Public Class FrmConsultaOC
             LblOT.Text = ""
             TxtDetalleOT.Text = ""
             TxtObservaciones.Text = ""
+            If DgvPedidos.CurrentCell Is Nothing Then Exit Sub
             Dim xdato As Long = CLng(DgvPedidos("ped_id", DgvPedidos.CurrentCell.RowIndex).Value)
             Dim monto As Double
             Dim nroot As Long = CLng(DgvPedidos("nroot", DgvPedidos.CurrentCell.RowIndex).Value)
@@ -255,12 +256,12 @@ Public Class FrmConsultaOC
             End Select
             cls.LLenarGridview(DgvCompras, cad)
             DgvCompras.Columns("monto").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
-            TxtObservaciones.Text = "" & DgvCompras("usuariolog", DgvCompras.CurrentCell.RowIndex).Value
+            If DgvCompras.CurrentCell IsNot Nothing Then TxtObservaciones.Text = "" & DgvCompras("usuariolog", DgvCompras.CurrentCell.RowIndex).Value
             LblOT.Text = "OT: " & nroot
 
 
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
 
 
@@ -309,10 +310,10 @@ Public Class FrmConsultaOC
                 cad = "UPDATE PEDIDOSTALLER SET PED_ESTADO='ANULADO OC', PED_fechaautoriza='" & xfechaautoriza & "', PED_MONTO=" & Val(TxtMontoPedido.Text) & " WHERE PED_ID=" & Val(TxtNroPedido.Text)
                 cls.actualizaDato(cad)
                 ''Actualizar estado Provision pagos
-                cad = "UPDATE ProvisionPagos set prov_estado='ANULADO OC' where prov_origen_id IN (SELECT OC_ID  FROM COMPRAS WHERE Oc_Ped_Id =" & Val(TxtNroPedido.Text) & ")"
+                cad = "UPDATE ProvisionPagos set prov_estado='ANULADO OC' where prov_origen_id IN (SELECT OC_ID  FROM COMPRAS WHERE Oc_Id =" & ocid & ")"
                 cls.actualizaDato(cad)
                 ''Actualizar dt pedidos
-                cad = "UPDATE DTPEDIDOSTALLER SET dtp_estado='ANULADO OC' where dtp_ped_id=" & Val(TxtNroPedido.Text)
+                cad = "UPDATE DTPEDIDOSTALLER SET dtp_estado='ANULADO OC' where dtp_oc=" & ocid
                 cls.actualizaDato(cad)
                 Try
                     Dim idx As Long = DgvCompras.CurrentRow.Index
@@ -342,10 +343,10 @@ Public Class FrmConsultaOC
                 cad = "UPDATE PEDIDOSTALLER SET PED_ESTADO='OC', PED_fechaautoriza='" & xfechaautoriza & "', PED_MONTO=" & Val(TxtMontoPedido.Text) & " WHERE PED_ID=" & Val(TxtNroPedido.Text)
                 cls.actualizaDato(cad)
                 ''Actualizar estado Provision pagos
-                cad = "UPDATE ProvisionPagos set prov_estado='OC' where prov_origen_id IN (SELECT OC_ID  FROM COMPRAS WHERE Oc_Ped_Id =" & Val(TxtNroPedido.Text) & ")"
+                cad = "UPDATE ProvisionPagos set prov_estado='OC' where prov_origen_id IN (SELECT OC_ID  FROM COMPRAS WHERE Oc_Id =" & ocid & ")"
                 cls.actualizaDato(cad)
                 ''Actualizar dt pedidos
-                cad = "UPDATE DTPEDIDOSTALLER SET dtp_estado='OC' where dtp_ped_id=" & Val(TxtNroPedido.Text)
+                cad = "UPDATE DTPEDIDOSTALLER SET dtp_estado='OC' where dtp_oc=" & ocid
                 cls.actualizaDato(cad)
                 Try
                     Dim idx As Long = DgvCompras.CurrentRow.Index
@@ -390,14 +391,16 @@ Public Class FrmConsultaOC
 
     Private Sub BtnAceptar_Click(sender As Object, e As EventArgs) Handles BtnAceptar.Click
         TxtAdministrador.Text = TxtNotasAdmin.Text
-        Select Case xproceso
-            Case "AUTORIZAR"
-                Autorizar()
-            Case "VERIFICAR"
-                Verificar()
-            Case "ANULAR"
-                Anulacion()
-        End Select
+        If DgvCompras.CurrentCell IsNot Nothing Then
+            Select Case xproceso
+                Case "AUTORIZAR"
+                    Autorizar()
+                Case "VERIFICAR"
+                    Verificar()
+                Case "ANULAR"
+                    Anulacion()
+            End Select
+        End If
         TxtNotasAdmin.Text = ""
         PnlNotas.Visible = False
 
