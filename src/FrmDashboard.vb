@@ -37,7 +37,7 @@ Public Class FrmDashboard
         ' The variable holds the year despite its name. Val gives 0 for empty or non-numeric text.
         Dim mes As Integer = Val(CboAnio1.Text)
 
-        cad = "Select datename(Month,FApertura) as Mes,  MONTH(FAPERTURA) AS NroMes  From V_OrdenTrabajo where Estado='OT Concluida'and year(FApertura)=" & mes & " GROUP BY datename(Month,FApertura), MONTH(FAPERTURA) order by NroMes "
+        cad = "Select datename(Month,FApertura) as Mes,  MONTH(FAPERTURA) AS NroMes  From V_OrdenTrabajo where Estado='OT Concluida'" & If(mes = 0, "", " and year(FApertura)=" & mes) & " GROUP BY datename(Month,FApertura), MONTH(FAPERTURA) order by NroMes "
         cls.LlenarCBO(CboMes1, cad)
     End Sub
 
@@ -121,10 +121,10 @@ Public Class FrmDashboard
             End If
         Else
             If mes = "" Then
-                ' NumDia is not selected here, so order by 1 sorts the rows by day name.
-                cad = "Select DATENAME(weekday,FApertura) as Dia,  COUNT(Estado) as Cantidad  From V_OrdenTrabajo where Estado='OT Concluida' and year(FApertura)=" & año & " group by year( FApertura),DATENAME(weekday,FApertura),DATEPART(weekday,FAPERTURA) order by 1"
+                ' NumDia is not selected here, but the rows are still ordered by weekday number.
+                cad = "Select DATENAME(weekday,FApertura) as Dia,  COUNT(Estado) as Cantidad  From V_OrdenTrabajo where Estado='OT Concluida' and year(FApertura)=" & año & " group by year( FApertura),DATENAME(weekday,FApertura),DATEPART(weekday,FAPERTURA) order by DATEPART(weekday,FAPERTURA)"
             Else
-                cad = "Select DATENAME(weekday,FApertura) as Dia,  COUNT(Estado) as Cantidad  From V_OrdenTrabajo where Estado='OT Concluida' and year(FApertura)=" & año & " and DATENAME(MONTH,FApertura)='" & mes & "'" & " group by year( FApertura),DATENAME(weekday,FApertura),DATEPART(weekday,FAPERTURA) order by 1"
+                cad = "Select DATENAME(weekday,FApertura) as Dia,  COUNT(Estado) as Cantidad  From V_OrdenTrabajo where Estado='OT Concluida' and year(FApertura)=" & año & " and DATENAME(MONTH,FApertura)='" & mes & "'" & " group by year( FApertura),DATENAME(weekday,FApertura),DATEPART(weekday,FAPERTURA) order by DATEPART(weekday,FAPERTURA)"
             End If
         End If
         cls.LLenarGridview(DgvDatos1, cad)
