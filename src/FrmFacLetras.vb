@@ -51,6 +51,8 @@ Public Class FrmFacLetras
 
         End If
         cls.LLenarGridview(DgvFac, cad)
+        ImpDoc = 0
+        LblMonto.Text = ""
 
         CboMoneda.Items.Clear()
         ' Lists every currency of the supplier in the date range, whatever the sede and whether
@@ -113,6 +115,9 @@ Public Class FrmFacLetras
                     CboSede.Text = DgvFac.Item("Sede", DgvFac.CurrentCell.RowIndex).Value
                 Else
                     ImpDoc = Val(ImpDoc) - Val(DgvFac.Item("Monto", DgvFac.CurrentCell.RowIndex).Value)
+                    For Each fila As DataGridViewRow In DgvFac.Rows
+                        If CBool(fila.Cells("Check").Value) Then CboSede.Text = fila.Cells("Sede").Value
+                    Next
                 End If
 
                 LblMonto.Text = ImpDoc
@@ -163,10 +168,6 @@ Public Class FrmFacLetras
 
         ''ENCABEZADO DE LA LETRA
         ''----------------------------
-        crearletra()
-
-        ' crearletra must run first, because LblIDLet is where it leaves the new header id.
-        idLet = LblIDLet.Text
         impLet = Val(LblMonto.Text)
         monLet = CboMoneda.Text
         VenLet = DtpVence.Value
@@ -182,6 +183,11 @@ Public Class FrmFacLetras
             Exit Sub
 
         End If
+
+        crearletra()
+
+        ' crearletra must run first, because LblIDLet is where it leaves the new header id.
+        idLet = LblIDLet.Text
 
         vest = "GENERADA"
         ''---------inserta encabezados-------------------------------------
@@ -357,6 +363,11 @@ Public Class FrmFacLetras
 
             Me.Cursor = Cursors.Default
         Catch ex As Exception
+            Me.Cursor = Cursors.Default
+            If excel IsNot Nothing Then
+                excel.Quit()
+                excel = Nothing
+            End If
             MsgBox(ex.Message, MsgBoxStyle.Critical, "Error al exportar a Excel")
         End Try
     End Sub
