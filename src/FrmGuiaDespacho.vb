@@ -107,7 +107,7 @@ Public Class FrmGuiaDespacho
         Dim almac1 As Long
         Dim area As Long
 
-        almac1 = cls.buscarCodigo("Select loc_id from Locales where loc_TipoArea  ='Almacen'")
+        almac1 = cls.buscarCodigo("Select loc_id from Locales where loc_TipoArea  ='Almacen' And loc_nombre='" & SqlTexto(Cboalmacen.Text) & "'")
 
         ' The second argument to spInventario_Insert is the note id from lblid, not an area.
         area = Val(lblid.Text)
@@ -122,8 +122,8 @@ Public Class FrmGuiaDespacho
         Dim art_id As Long
         Dim cant, ucompra, total, cpromedio As Double
 
-        ' A non-numeric cost makes the conversion throw, so no line is inserted and only Txtart_id
-        ' is cleared below.
+        ' A non-numeric cost makes the conversion throw, so no line is inserted, the error is shown
+        ' and only Txtart_id is cleared below.
         Try
             art_id = Val(Txtart_id.Text)
             cant = Val(TxtCantidad.Text)
@@ -133,13 +133,13 @@ Public Class FrmGuiaDespacho
 
             ' Order must match spInventario_Insert: warehouse, note id, date, type 2, article,
             ' quantity, unit cost, area, item.
-            cad = almac1 & "," & area & ",'" & fecha & "'," & tipoinv_id & "," & art_id & "," & cant & "," &
-                  ucompra & "," & area_id & "," & item
+            cad = almac1 & "," & area & ",'" & fecha & "'," & tipoinv_id & "," & art_id & "," & cant.ToString(System.Globalization.CultureInfo.InvariantCulture) & "," &
+                  ucompra.ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & area_id & "," & item
             cls.actualizaDato("spInventario_Insert " & cad)
             verDatos()
             renewdtped()
         Catch ex As Exception
-
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation, "Error")
         End Try
         Txtart_id.Text = ""
     End Sub
@@ -152,6 +152,7 @@ Public Class FrmGuiaDespacho
             cad = "Select Articulo,Cantidad,Umedida,Marca,Precio,inv_id from V_Inventario Where tipoInventario='Salida' And inv_doc_id=" & id
             cls.LLenarGridview(DgvArticulos, cad)
         Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation, "Error")
         End Try
     End Sub
 
