@@ -87,6 +87,11 @@ Public Class FrmKardexCostoVenta
             xApp.Application.Visible = True
             xHoja = Nothing : xLibro = Nothing : xApp = Nothing
         Catch ex As Exception
+            If xApp IsNot Nothing Then
+                xApp.DisplayAlerts = False
+                xApp.Quit()
+                xHoja = Nothing : xLibro = Nothing : xApp = Nothing
+            End If
             MsgBox(ex.Message, MsgBoxStyle.Critical, "Error al exportar a Excel")
         Finally
             Cursor = Cursors.Default
