@@ -5,7 +5,7 @@ Public Class FrmKardexSaldos
         cls.LlenarCBO(CboAlmacen, "Select Distinct Almacen From v_kardex")
     End Sub
     Private Sub encabezado()
-        ' Runs only from Load, so the title shows the picker's date when the form opened.
+        ' Runs from Load and after each query, so the title shows the date of the queried stock.
         ListHistorico.Items.Add(vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & "REPORTE STOCK AL" & DtpHasta.Value.Date & vbTab & vbTab & "Generado el " & Format(Now(), "dd/MM/yyyy HH:mm:ss"))
         ListHistorico.Items.Add("")
         ListHistorico.Items.Add("RAZON SOCIAL" & vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & " : COMERCIAL EJEMPLO S.A.C.")
@@ -21,6 +21,8 @@ Public Class FrmKardexSaldos
             Dim almacen As String = cls.buscarCodigo("Select Loc_id From Locales Where Loc_Nombre='" & CboAlmacen.Text.Replace("'", "''") & "'")
             Sql = "spKardexSaldo " & fec_Con & "," & almacen
             cls.LLenarGridview(DgvSaldos, Sql)
+            ListHistorico.Items.Clear()
+            encabezado()
             DgvSaldos.RowsDefaultCellStyle.BackColor = Color.Lavender
             DgvSaldos.AlternatingRowsDefaultCellStyle.BackColor = Color.White
 
@@ -76,6 +78,8 @@ Public Class FrmKardexSaldos
             objeto.Application.Visible = True
         Catch ex As Exception
             MsgBox(ex.Message, vbCritical, "Error al exportar a Excel")
+            objeto.DisplayAlerts = False
+            objeto.Quit()
         End Try
         hoja = Nothing
         libro = Nothing
