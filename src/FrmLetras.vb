@@ -19,8 +19,8 @@ Public Class FrmLetras
     Private Sub DgvLetras_SelectionChanged(sender As Object, e As EventArgs) Handles DgvLetras.SelectionChanged
         Try
             ' Cells are read by name, so "Numero", "Referencia", "LGiro" and "FGiro" must stay as
-            ' column names in the V_Letras query. With no row, CurrentRow is Nothing and the Catch
-            ' leaves the fields unchanged.
+            ' column names in the V_Letras query. A letter not yet drawn has no FGiro. With no row,
+            ' CurrentRow is Nothing and the Catch leaves the fields unchanged and Guardar disabled.
             LblProveedor.Text = "" & DgvLetras.Rows(DgvLetras.CurrentRow.Index).Cells("Proveedor").Value
             DtpFVence.Value = "" & DgvLetras.Rows(DgvLetras.CurrentRow.Index).Cells("Vencimiento").Value
             LblMI.Text = "" & DgvLetras.Rows(DgvLetras.CurrentRow.Index).Cells("Importe").Value & " " & DgvLetras.Rows(DgvLetras.CurrentRow.Index).Cells("Moneda").Value
@@ -28,10 +28,12 @@ Public Class FrmLetras
             TxtNumLet.Text = "" & DgvLetras.Rows(DgvLetras.CurrentRow.Index).Cells("Numero").Value
             TxtRefGirador.Text = "" & DgvLetras.Rows(DgvLetras.CurrentRow.Index).Cells("Referencia").Value
             TxtLGiro.Text = "" & DgvLetras.Rows(DgvLetras.CurrentRow.Index).Cells("LGiro").Value
-            DtpFGiro.Value = DgvLetras.Rows(DgvLetras.CurrentRow.Index).Cells("FGiro").Value
+            If Not IsDBNull(DgvLetras.Rows(DgvLetras.CurrentRow.Index).Cells("FGiro").Value) Then DtpFGiro.Value = DgvLetras.Rows(DgvLetras.CurrentRow.Index).Cells("FGiro").Value
+            BtnGuarda.Enabled = True
 
         Catch ex As Exception
-
+            BtnGuarda.Enabled = False
+            If DgvLetras.CurrentRow IsNot Nothing Then MsgBox(ex.Message, MsgBoxStyle.Exclamation, "Mensaje de Advertencia")
         End Try
     End Sub
 
@@ -46,6 +48,7 @@ Public Class FrmLetras
         Dim lgiro As String = TxtLGiro.Text
         Dim vencimiento As Date = CDate(DtpFVence.Text)
         Dim estado As String = "PROVISION"
+        If MsgBox("Desea Programar el Documento para su Pago?", MsgBoxStyle.Question + MsgBoxStyle.OkCancel, "Confirmar Registro") <> MsgBoxResult.Ok Then Exit Sub
         ' Dates go in as text in the current culture's format, so the database must read that
         ' format.
         cad = "UPDATE LETRAS SET Let_Numero='" & numero.Replace("'", "''") & "', Let_Referencia='" & referencia.Replace("'", "''") & "', Let_FecGiro='" & fgiro & "', Let_Lugar='" & lgiro.Replace("'", "''") & "', Let_FecVence='" & vencimiento & "', Let_Estado='" & estado & "' Where Let_id=" & IdLet
@@ -62,12 +65,11 @@ Public Class FrmLetras
         Dim lcondi As Integer = 0
         Dim lobs As String = ""
 
-        ' The reply is not read; the insert below runs even on Cancel.
-        MsgBox("Se Programo el Documento para su Pago", MsgBoxStyle.Information + MsgBoxStyle.OkCancel, "Se Guardo Registro")
         Dim lpago As String = "0"
         ' The values are positional, so their order must match the ProvisionPagos column order.
-        cad = "INSERT ProvisionPagos vALUES (" & lcontador & " , '" & linicio & "' , 0 , '" & IdLet & "' , " & lprov & " , " & ltipo & " ,'', '" & lpago & "' , '" & lfin & "' , '" & ("" & lmoneda).Replace("'", "''") & "' , " & lmonto & ", '" & lestado & "' , " & lcondi & " ,'" & lobs & "','PENDIENTE',1,'Letras','Compra',0)"
+        cad = "INSERT ProvisionPagos vALUES (" & lcontador & " , '" & linicio & "' , 0 , '" & IdLet & "' , " & lprov & " , " & ltipo & " ,'', '" & lpago & "' , '" & lfin & "' , '" & ("" & lmoneda).Replace("'", "''") & "' , " & lmonto.ToString(System.Globalization.CultureInfo.InvariantCulture) & ", '" & lestado & "' , " & lcondi & " ,'" & lobs & "','PENDIENTE',1,'Letras','Compra',0)"
         cls.actualizaDato(cad)
+        MsgBox("Se Programo el Documento para su Pago", MsgBoxStyle.Information, "Se Guardo Registro")
         Me.Close()
     End Sub
 

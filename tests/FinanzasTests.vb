@@ -278,7 +278,7 @@ Public Class LetrasTests
         l.TxtLGiro.Text = "Lima"
         l.DtpFGiro.Value = #4/1/2025 9:15:00 AM#
         l.DtpFVence.Value = #5/15/2025#
-        Assert.Equal({"Se Programo el Documento para su Pago"}, ConMensajes(Sub() l.BtnGuarda.PerformClick()))
+        Assert.Equal({"Desea Programar el Documento para su Pago?", "Se Programo el Documento para su Pago"}, ConMensajes(Sub() l.BtnGuarda.PerformClick()))
         Assert.Equal("PROVISION L-001 15/05/2025", cls.buscarDatostr("Select Let_Estado+' '+Let_Numero+' '+Convert(varchar(10),Let_FecVence,103) From Letras Where Let_id=" & idLet))
         Assert.Equal("1500.00 15/05/2025", cls.buscarDatostr("Select Cast(IPago as varchar(20))+' '+Convert(varchar(10),FPago,103) From V_Letras Where Id=" & idLet))
         f.BtnLetGenerada.PerformClick()
