@@ -40,8 +40,8 @@ Public Class FrmLiquidaciones
     End Sub
 
     Private Sub btnEditar_Click(sender As Object, e As EventArgs) Handles btnEditar.Click
-        ' Any failure here, including no current cell, is dropped, and the dialog below still
-        ' opens.
+        ' Any failure here, including no current cell, is reported and the dialog below is not
+        ' opened.
         Try
 
             ' Val turns a non-numeric cell into 0, which matches no row, so nothing is filled in.
@@ -67,9 +67,14 @@ Public Class FrmLiquidaciones
 
                 End With
 
+            Else
+                MessageBox.Show("No se encontró la liquidación seleccionada.", "Editar", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                Exit Sub
             End If
         Catch ex As Exception
-
+            FrmRegLiquidacion.Dispose()
+            MessageBox.Show("No se pudo cargar la liquidación seleccionada: " & ex.Message, "Editar", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            Exit Sub
         End Try
         FrmRegLiquidacion.ShowDialog()
         FrmRegLiquidacion.Dispose()
