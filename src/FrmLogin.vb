@@ -135,8 +135,6 @@ Public Class FrmLogin
     Private Sub FrmLogin_KeyDown(sender As Object, e As KeyEventArgs) Handles MyBase.KeyDown
         If e.KeyCode = Keys.F11 Then
             optremoto_CheckedChanged(sender, e)
-            txtusuario.Text = "Admin"
-            txtclave.Text = "123456789"
             cbolocal.Text = "Sistemas"
             btnAceptar_Click(sender, e)
         End If
