@@ -97,6 +97,7 @@ Public Class FrmMovInventario
     End Sub
 
     Private Sub BtnEliminar_Click(sender As Object, e As EventArgs) Handles BtnEliminar.Click
+        If DgvGuiaSalida.CurrentCell Is Nothing Then Exit Sub
         Dim TipMovi As Integer = DgvGuiaSalida.Item("TipoInvId", DgvGuiaSalida.CurrentCell.RowIndex).Value
         ' Val then concatenation yields numeric text, so an empty cell becomes "0".
         Dim Docu_movinv As String = "" & Val("" & DgvGuiaSalida.Item(0, DgvGuiaSalida.CurrentCell.RowIndex).Value)
@@ -109,7 +110,7 @@ Public Class FrmMovInventario
         Else
             cad = "Delete MovInventario Where movinv_id=" & Docu_movinv
             cls.actualizaDato(cad)
-
+            VerMovis()
         End If
     End Sub
 End Class
