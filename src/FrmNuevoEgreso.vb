@@ -133,12 +133,12 @@ Public Class FrmNuevoEgreso
 
     Private Sub txtdetraccion_TextChanged(sender As Object, e As EventArgs) Handles txtdetraccion.TextChanged
 
-        lblNeto.Text = (Val(txtmonto.Text) + (Val(txtmonto.Text) * Val(txtdetraccion.Text)) + (Val(txtmonto.Text) * Val(txtretencion.Text)))
+        lblNeto.Text = (Val(txtmonto.Text) - (Val(txtmonto.Text) * Val(txtdetraccion.Text) / 100) - (Val(txtmonto.Text) * Val(txtretencion.Text) / 100))
     End Sub
 
     Private Sub txtretencion_TextChanged(sender As Object, e As EventArgs) Handles txtretencion.TextChanged
 
-        lblNeto.Text = (Val(txtmonto.Text) + (Val(txtmonto.Text) * Val(txtretencion.Text) + Val(txtmonto.Text) * Val(txtdetraccion.Text)))
+        lblNeto.Text = (Val(txtmonto.Text) - (Val(txtmonto.Text) * Val(txtretencion.Text) / 100 + Val(txtmonto.Text) * Val(txtdetraccion.Text) / 100))
 
     End Sub
 End Class
