@@ -72,6 +72,7 @@ Public Class FrmOTActividad
 
     Private Sub BtnEliminar_Click(sender As Object, e As EventArgs) Handles BtnEliminar.Click
         ' The target is the row last tracked by SelectionChanged in LblActId.
+        If DgvDatos.CurrentCell Is Nothing Then Exit Sub
         Dim actid As Integer = CInt(Val(LblActId.Text))
         Dim respu As Integer
 
@@ -81,8 +82,12 @@ Public Class FrmOTActividad
             cad = "DELETE OTActividades WHERE Act_id=" & actid
             cls.actualizaDato(cad)
             MsgBox("Actividad Eliminada", MsgBoxStyle.Information, "")
-            ' The reload always shows all activities, whatever filter option is still checked.
-            veractividades(Val(lblot.Text), "")
+            ' The reload keeps the filter option that is still checked.
+            Dim filtro As String = ""
+            If RdbFinalizado.Checked Then filtro = "FINALIZADO"
+            If RdbProceso.Checked Then filtro = "PROCESO"
+            If RdbPendiente.Checked Then filtro = "PROGRAMADO"
+            veractividades(Val(lblot.Text), filtro)
         End If
     End Sub
 

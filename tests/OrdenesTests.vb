@@ -182,7 +182,7 @@ Public Class ActividadesOtTests
         Assert.Equal({"MC", "MC"}, Columna(f.DgvDatos, "TipoPlan"))
         f.DgvDatos.CurrentCell = f.DgvDatos.Rows(1).Cells(1)
         Assert.Equal({"Desea Elminar Actividad Seleccionada?", "Actividad Eliminada"}, ConMensajes(Sub() f.BtnEliminar.PerformClick(), DialogResult.Yes))
-        Assert.Equal({"Engrase prueba", "Frenos prueba"}, Columna(f.DgvDatos, "Actividad"))
+        Assert.Equal({"Frenos prueba"}, Columna(f.DgvDatos, "Actividad"))
     End Sub
 
     <Fact>
