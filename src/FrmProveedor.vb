@@ -46,7 +46,7 @@ Public Class FrmProveedor
         ' becomes O''Brien.
         Dim xarray() As String = xnomprov.Split("'")
         If xarray.Length > 3 Then
-            xnomprov = xarray(0) + "''" + xarray(1) + "''" + xarray(2) + "''" + xarray(3)
+            xnomprov = xnomprov.Replace("'", "''")
         ElseIf xarray.Length > 2 Then
             xnomprov = xarray(0) + "''" + xarray(1) + "''" + xarray(2)
         ElseIf xarray.Length > 1 Then
@@ -56,7 +56,7 @@ Public Class FrmProveedor
         Dim xcontprov As String = txtcontacto.Text
         Dim xarray1() As String = xcontprov.Split("'")
         If xarray1.Length > 3 Then
-            xcontprov = xarray1(0) + "''" + xarray1(1) + "''" + xarray1(2) + "''" + xarray1(3)
+            xcontprov = xcontprov.Replace("'", "''")
         ElseIf xarray1.Length > 2 Then
             xcontprov = xarray1(0) + "''" + xarray1(1) + "''" + xarray1(2)
         ElseIf xarray1.Length > 1 Then
@@ -65,7 +65,7 @@ Public Class FrmProveedor
         Dim xdirprov As String = txtdireccion.Text
         Dim xarray2() As String = xdirprov.Split("'")
         If xarray2.Length > 3 Then
-            xdirprov = xarray2(0) + "''" + xarray2(1) + "''" + xarray2(2) + "''" + xarray2(3)
+            xdirprov = xdirprov.Replace("'", "''")
         ElseIf xarray2.Length > 2 Then
             xdirprov = xarray2(0) + "''" + xarray2(1) + "''" + xarray2(2)
         ElseIf xarray2.Length > 1 Then
@@ -138,7 +138,7 @@ Public Class FrmProveedor
 
         Dim sql2 As String
         sql2 = "select top 100 Prov_id as Id,nROrUC,Proveedor,Contacto,Direccion,"
-        sql2 &= "Telefono,Correo,Estado,Departamento,Provincia,Distrito from V_Proveedor Order by Prov_id desc"
+        sql2 &= "Telefono,Correo,Estado,Departamento,Provincia,Distrito,DiaPago from V_Proveedor Order by Prov_id desc"
         ctrl.verDatos(DataGridView1, sql2)
         btnnuevo.Focus()
     End Sub
@@ -161,7 +161,7 @@ Public Class FrmProveedor
         Dim xnomprov As String = txtdato.Text
         Dim xarray() As String = xnomprov.Split("'")
         If xarray.Length > 3 Then
-            xnomprov = xarray(0) + "''" + xarray(1) + "''" + xarray(2) + "''" + xarray(3)
+            xnomprov = xnomprov.Replace("'", "''")
         ElseIf xarray.Length > 2 Then
             xnomprov = xarray(0) + "''" + xarray(1) + "''" + xarray(2)
         ElseIf xarray.Length > 1 Then
