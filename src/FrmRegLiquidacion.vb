@@ -76,7 +76,7 @@ Public Class FrmRegLiquidacion
 
         ' Arguments follow the procedure's order: id, date, branch, sales, deposits, cards, cash,
         ' expenses.
-        cad = id & ",'" & fecha & "'," & loc_id & "," & ventabruta & "," & depositos & "," & tarjetas & "," & efectivo & "," & gastos
+        cad = id & ",'" & fecha & "'," & loc_id & "," & ventabruta.ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & depositos.ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & tarjetas.ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & efectivo.ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & gastos.ToString(System.Globalization.CultureInfo.InvariantCulture)
         cls.actualizaDato("spLiquidacion_Insert " & cad)
         Me.Close()
 
