@@ -16,7 +16,7 @@ Partial Public Class FrmRegOC
         Dim Para As String
         Para = CboProveedor.Text
         If Para.Split("'").Length > 3 Then
-            Para = Para.Split("'")(0) + "''" + Para.Split("'")(1) + "''" + Para.Split("'")(2) + "''" + Para.Split("'")(3)
+            Para = Para.Replace("'", "''")
         ElseIf Para.Split("'").Length > 2 Then
             Para = Para.Split("'")(0) + "''" + Para.Split("'")(1) + "''" + Para.Split("'")(2)
         ElseIf Para.Split("'").Length > 1 Then
@@ -58,11 +58,13 @@ Partial Public Class FrmRegOC
         frmRepOC.ShowDialog()
 
         Try
-            Dim i As Long
-            i = Me.DgvRegMov.CurrentRow.Index
+            Dim i As Long = -1
+            If Me.DgvRegMov.CurrentRow IsNot Nothing Then i = Me.DgvRegMov.CurrentRow.Index
             verpedidoexam(xestado)
-            Me.DgvRegMov.Rows(i).Selected = True
-            Me.DgvRegMov.CurrentCell = DgvRegMov.Rows(i).Cells(0)
+            If i >= 0 Then
+                Me.DgvRegMov.Rows(i).Selected = True
+                Me.DgvRegMov.CurrentCell = DgvRegMov.Rows(i).Cells(0)
+            End If
 
         Catch ex As Exception
 
