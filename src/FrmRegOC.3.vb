@@ -158,6 +158,7 @@ Partial Public Class FrmRegOC
                 If xFpago.ToUpper = "CONTADO" Then
                     tipodias = "SELECT prov_diapago FROM Proveedores WHERE prov_id=" & idproveedor
                     diapago = cls.buscarDato(tipodias)
+                    textdias = diapago.ToString
                 End If
 
                 ' Values are positional with no column list, so their order and count must follow
@@ -190,10 +191,10 @@ Partial Public Class FrmRegOC
         i1 = DgvRegMov.CurrentRow.Index
         verpedidoexam(xestado)
         Try
-        Catch ex As Exception
             DgvRegMov.Rows(i1).Selected = True
             DgvRegMov.CurrentCell = DgvRegMov.Rows(i1).Cells(0)
             DgvRegMov_SelectionChanged(Handle, e)
+        Catch ex As Exception
         End Try
         grpOC.Enabled = False
 
