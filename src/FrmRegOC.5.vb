@@ -14,7 +14,7 @@ Partial Public Class FrmRegOC
             TxtRuc.Text = "" & DgvRegMov.Item("RucProv", DgvRegMov.CurrentCell.RowIndex).Value
             TxtNroC.Text = DgvRegMov.Item("Nro Oc", DgvRegMov.CurrentCell.RowIndex).Value
             unidadmed = DgvRegMov.Item("Tipomoneda", DgvRegMov.CurrentCell.RowIndex).Value
-            TxtDescribe.Text = "" & DgvRegMov.Item("usuariolog", DgvRegMov.CurrentCell.RowIndex).Value
+            If DgvRegMov.Columns.Contains("usuariolog") Then TxtDescribe.Text = "" & DgvRegMov.Item("usuariolog", DgvRegMov.CurrentCell.RowIndex).Value
             If unidadmed = "SOLES" Then
                 OptSoles.Checked = True
                 TxtTC.Text = 1
@@ -33,9 +33,10 @@ Partial Public Class FrmRegOC
             TxtSerie.Text = "" & DgvRegMov.Item("Serie", DgvRegMov.CurrentCell.RowIndex).Value
             lblestado.Text = "" & DgvRegMov.Item("estado", DgvRegMov.CurrentCell.RowIndex).Value
             lblformapago.Text = "" & DgvRegMov.Item("FormaPago", DgvRegMov.CurrentCell.RowIndex).Value
-            lblusuario.Text = "" & DgvRegMov.Item("UsuarioAutoriza", DgvRegMov.CurrentCell.RowIndex).Value
-            TxtCorreOC.Text = "" & DgvRegMov.Item("Nro Correlativo", DgvRegMov.CurrentCell.RowIndex).Value
+            If DgvRegMov.Columns.Contains("UsuarioAutoriza") Then lblusuario.Text = "" & DgvRegMov.Item("UsuarioAutoriza", DgvRegMov.CurrentCell.RowIndex).Value
+            If DgvRegMov.Columns.Contains("Nro Correlativo") Then TxtCorreOC.Text = "" & DgvRegMov.Item("Nro Correlativo", DgvRegMov.CurrentCell.RowIndex).Value
         Catch ex As Exception
+            If DgvRegMov.CurrentCell IsNot Nothing Then MsgBox(ex.Message, MsgBoxStyle.Critical, "Error al cargar la Orden")
         End Try
     End Sub
     Private Sub cargardgvdetpedido()
@@ -132,6 +133,7 @@ Partial Public Class FrmRegOC
             excel = Nothing
             Me.Cursor = Cursors.Default
         Catch ex As Exception
+            Me.Cursor = Cursors.Default
             MsgBox(ex.Message, MsgBoxStyle.Critical, "Error al exportar a Excel")
         End Try
     End Sub
@@ -139,9 +141,9 @@ Partial Public Class FrmRegOC
     Private Sub TxtTC_LostFocus(sender As Object, e As EventArgs) Handles TxtTC.LostFocus
         Dim tc As Double
         tc = Val(TxtTC.Text)
-        ' Val reads only a period as decimal separator, so "3,75" becomes 3. Any rate of 1 or
-        ' less, including 1, is rejected.
-        If tc <= 1 Then MsgBox("Registre Ingrese Tipo de Cambio", MsgBoxStyle.Information, "Tipo de Cambio") : TxtTC.Focus() Else CboFormaPago.Focus()
+        ' Val reads only a period as decimal separator, so "3,75" becomes 3. Any rate below 1 is
+        ' rejected, and a rate of 1 is accepted only for soles.
+        If tc < 1 OrElse (tc = 1 AndAlso Not OptSoles.Checked) Then MsgBox("Registre Ingrese Tipo de Cambio", MsgBoxStyle.Information, "Tipo de Cambio") : TxtTC.Focus() Else CboFormaPago.Focus()
     End Sub
 
     Private Sub TxtNroCuotas_LostFocus(sender As Object, e As EventArgs) Handles TxtNroCuotas.LostFocus
