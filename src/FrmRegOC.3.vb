@@ -397,6 +397,7 @@ Partial Public Class FrmRegOC
         BtnCredito.BackColor = SystemColors.Control
         BtnTodos.BackColor = SystemColors.Control
         BtnAnulado.BackColor = SystemColors.Control
+        BtnLetras.BackColor = SystemColors.Control
     End Sub
 
     Private Sub CboFormaPago_SelectedValueChanged(sender As Object, e As EventArgs) Handles CboFormaPago.SelectedValueChanged

@@ -50,6 +50,8 @@ Partial Public Class FrmRegOC
             Case "TODOS"
                 cad = "Select   Correlativo as 'Nro Correlativo',FechaOrden as 'Fecha Orden' ,ccostos as Cliente ,unidad as Unidad,placa as Placa ,Proveedor,nomtaller as 'Taller / Almacen', FormaPago, DTFormapago,NroCuotas,LocalAutoriza as 'Cot_Prov',estado,Monto,TC,LocalLog, importancia, RucProv,Tipomoneda,NroOrden  as 'Nro Oc',NroPedido as 'Nro Pedido',Serie,Factura,Guia,FechaAbono,Caja from v_ComprasMov Where FechaOrden BETWEEN cast('" & Desde & "' as datetime ) AND cast('" & hasta & "' as datetime ) AND PLACA='" & placa & "' order by Correlativo desc"
                 cad1 = "Select  Serie +'-'+ CAST(Correlativo AS varchar ) as 'Nro Correlativo',NroPedido as 'Nro Pedido',FechaAutoriza as 'Fecha Autorización' ,ccostos as Cliente ,unidad as Unidad,placa as Placa ,RucProv,Proveedor,Monto, Tipomoneda,nomtaller as 'Taller / Almacen', FormaPago, DTFormapago,NroCuotas,LocalAutoriza as 'Cot_Prov',Factura,Guia,FechaAbono,Cantidad,Articulo,Precio from v_ComprasMovDet Where FechaOrden BETWEEN cast('" & Desde & "' as datetime ) AND cast('" & hasta & "' as datetime ) AND PLACA='" & placa & "' order by Correlativo desc"
+            Case Else
+                Return
         End Select
         ' cad1 fills the detail grid that the Excel export reads. cad fills the header grid.
         cls.LLenarGridview(DgvRegMovDet, cad1)
@@ -88,10 +90,8 @@ Partial Public Class FrmRegOC
             Next
 
             For i = 1 To 10000
-                Dim cunidadinv1 As String = CStr(ws.Range("N1").Offset(i, 0).Value)
-                ' A detail row with an empty NroCuotas ends the formatting early, and the rows
-                ' below it keep the general format.
-                If cunidadinv1 = "" Then
+                ' Formatting stops after the last exported detail row.
+                If i > filas Then
                     Exit For
                 Else
                     ' Accounting format with two decimals. Negatives show in parentheses and zero
@@ -116,7 +116,7 @@ Partial Public Class FrmRegOC
 
     ''' <summary>
     ''' An edit to any cell writes the current row's Factura and Guia. The target order is taken
-    ''' from TxtNroC, not from the edited row, so TxtNroC must hold that order's id.
+    ''' from the current row's Nro Oc cell.
     ''' </summary>
     Private Sub DgvRegMov_CellValueChanged(sender As Object, e As DataGridViewCellEventArgs) Handles DgvRegMov.CellValueChanged
 
@@ -125,9 +125,9 @@ Partial Public Class FrmRegOC
         ' stores ''.
         Dim xfactura As String = "" & DgvRegMov.Rows(DgvRegMov.CurrentRow.Index).Cells("Factura").Value
         Dim xGuia As String = "" & DgvRegMov.Rows(DgvRegMov.CurrentRow.Index).Cells("Guia").Value
-        ' Implicit conversion: text in TxtNroC that is empty or non-numeric throws here, before
-        ' any update runs.
-        Dim ocid As Integer = TxtNroC.Text
+        ' A row whose order number does not parse is not updated.
+        Dim ocid As Integer
+        If Not Integer.TryParse(("" & DgvRegMov.Rows(DgvRegMov.CurrentRow.Index).Cells("Nro Oc").Value).Trim(), ocid) Then Return
         cad = "UPDATE COMPRAS SET Oc_guia='" & xGuia.Replace("'", "''") & "', Oc_factura='" & xfactura.Replace("'", "''") & "' where oc_id=" & ocid
         cls.actualizaDato(cad)
     End Sub
@@ -138,7 +138,7 @@ Partial Public Class FrmRegOC
         xestado = "LETRAS"
         verpedidoexam("LETRAS")
         pintarimportancia()
-        BtnCredito.BackColor = SystemColors.ActiveCaption
+        BtnLetras.BackColor = SystemColors.ActiveCaption
     End Sub
 
     Private Sub DgvRegMov_DoubleClick(sender As Object, e As EventArgs) Handles DgvRegMov.DoubleClick
@@ -203,15 +203,17 @@ Partial Public Class FrmRegOC
             Dim formapay As String = "" & DgvProPagos.Rows(DgvProPagos.CurrentRow.Index).Cells("FormaPago").Value
             Dim fecha As String = "" & DgvProPagos.Rows(DgvProPagos.CurrentRow.Index).Cells("FechaVcto").Value
             ' Any failure in this block, such as an id that does not convert or an update that
-            ' errors, is caught, and nothing is reported.
+            ' errors, is caught and shown to the user.
             Dim xid As Long = DgvProPagos.Rows(DgvProPagos.CurrentRow.Index).Cells("id").Value
             cad = "UPDATE ProvisionPagos Set prov_FormaPago='" & formapay.Replace("'", "''") & "', prov_fechavence='" & fecha.Replace("'", "''") & "' WHERE PROV_ID= " & xid
             cls.actualizaDato(cad)
         Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "Error al guardar")
         End Try
     End Sub
 
     Private Sub DgvProPagos_SelectionChanged(sender As Object, e As EventArgs) Handles DgvProPagos.SelectionChanged
+        If DgvProPagos.CurrentCell Is Nothing Then Return
         LblProveedor.Text = "" & DgvProPagos.Item("Proveedor", DgvProPagos.CurrentCell.RowIndex).Value
     End Sub
 
