@@ -103,6 +103,7 @@ Partial Public Class FrmRegOC2
             calculartotal()
             limpiarticulos()
         Catch ex As Exception
+            MsgBox(ex.Message, vbCritical, "ERROR DE DATOS")
         End Try
     End Sub
     Private Sub calculartotal()
@@ -249,7 +250,7 @@ Partial Public Class FrmRegOC2
             ElseIf rows.Cells("Importancia").Value = "Alto" Then
                 rows.DefaultCellStyle.ForeColor = Color.Red
             End If
-            If rows.Cells(8).Value = "Servicio" Then
+            If rows.Cells(9).Value = "Servicio" Then
                 rows.DefaultCellStyle.BackColor = Color.LightCyan
             Else
                 rows.DefaultCellStyle.BackColor = Color.White
@@ -386,7 +387,7 @@ Partial Public Class FrmRegOC2
             End If
             Dim estadoped As String = DgvPedidos.Item(7, DgvPedidos.CurrentCell.RowIndex).Value
             If UCase(estadoped) = "OC" Or UCase(estadoped) = "AUTORIZADO" Then
-                TxtNroC.Text = DgvPedidos.Item(1, DgvPedidos.CurrentCell.RowIndex).Value
+                TxtNroC.Text = cls.buscarDato("Select ped_NroCompra from pedidostaller where ped_id=" & Val(LblpedID.Text))
             Else
                 TxtNroC.Text = "(Automático)"
             End If
