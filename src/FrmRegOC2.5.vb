@@ -232,8 +232,9 @@ Partial Public Class FrmRegOC2
 
     Private Sub btnmodifica_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnmodifica.Click
         If DgvCompras.Rows.Count = 0 Then Exit Sub
+        Dim ocid As Long = Val(LblcomID.Text.Trim)
+        If ocid = 0 Then Exit Sub
         grpOC.Visible = True
-        Dim ocid As Long = LblcomID.Text.Trim
         ' Fields come back joined by '|' in a fixed order: request number, RUC, supplier,
         ' currency; data(0) to data(3) rely on that order.
         cad = "Select Cast(NroPedido as Varchar)+ '|' + RucProv + '|' + Proveedor + '|' + Tipomoneda from V_ComprasProv where Oc_id=" & ocid
@@ -423,9 +424,9 @@ Partial Public Class FrmRegOC2
         psi = Val(TxtPSinIgv.Text)
         ' Tax is added on top of the base price: pci = psi * (1 + igv).
         pci = psi + (psi * igv)
-        ' Four decimals with digit grouping; a blank or non-numeric box reads as 0 and shows
+        ' Four decimals without digit grouping; a blank or non-numeric box reads as 0 and shows
         ' 0.0000.
-        TxtPrecios.Text = FormatNumber(pci, 4, TriState.True, TriState.True)
+        TxtPrecios.Text = FormatNumber(pci, 4, TriState.True, TriState.True, TriState.False)
     End Sub
     ''' <summary>
     ''' Inverse of precioconigv: with igv at 0.18, 118 gives 100.0000. Removing the tax needs a
@@ -436,7 +437,7 @@ Partial Public Class FrmRegOC2
         Dim pci As Double
         pci = Val(TxtPrecios.Text)
         psi = pci / (1 + igv)
-        TxtPSinIgv.Text = FormatNumber(psi, 4, TriState.True, TriState.True)
+        TxtPSinIgv.Text = FormatNumber(psi, 4, TriState.True, TriState.True, TriState.False)
     End Sub
     Private Sub TxtPrecios__LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtPrecios.LostFocus
         preciosinigv()
