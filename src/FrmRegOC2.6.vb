@@ -70,6 +70,12 @@ Partial Public Class FrmRegOC2
             libroexcel = Nothing
             Cursor = Cursors.Default
         Catch ex As Exception
+            Cursor = Cursors.Default
+            If libroexcel IsNot Nothing Then
+                libroexcel.DisplayAlerts = False
+                libroexcel.Quit()
+                libroexcel = Nothing
+            End If
             MsgBox(ex.Message, MsgBoxStyle.Critical, "Error al exportar a Excel")
         End Try
     End Sub
