@@ -69,6 +69,7 @@ Partial Public Class FrmRegOC3
     ''' This fills the same fields as a click but leaves the panels and detail grids untouched.
     ''' </summary>
     Private Sub DgvCompras_SelectionChanged(sender As Object, e As EventArgs) Handles DgvCompras.SelectionChanged
+        If Me.DgvCompras.CurrentCell Is Nothing Then Exit Sub
         Me.LblcomID.Text = Me.DgvCompras.Item("oc_id", Me.DgvCompras.CurrentCell.RowIndex).Value
         Me.LblpedID.Text = Me.DgvCompras.Item("NroPedido", Me.DgvCompras.CurrentCell.RowIndex).Value
         Me.TxtObservOC.Text = "" & Me.DgvCompras.Item("DescribeOC", Me.DgvCompras.CurrentCell.RowIndex).Value
@@ -85,6 +86,7 @@ Partial Public Class FrmRegOC3
         Me.TxtPrecios.Text = Me.DgvDetPedidos.Item(4, Me.DgvDetPedidos.CurrentCell.RowIndex).Value
     End Sub
     Private Sub DgvDetPedidos_DoubleClick(sender As Object, e As EventArgs) Handles DgvDetPedidos.DoubleClick
+        If Me.DgvDetPedidos.CurrentCell Is Nothing Then Exit Sub
         Dim rpt As String = MsgBox("Desea Eliminar Articulo de la OC?... El Articulo retornará al Pedido", vbQuestion + vbYesNo, "Eliminar Articulo")
         If rpt = vbYes Then
             Dim pdt As Long = Me.DgvDetPedidos.Item("dtp_id", Me.DgvDetPedidos.CurrentCell.RowIndex).Value
@@ -160,6 +162,8 @@ Partial Public Class FrmRegOC3
             Me.TxtObservOC.Text = ""
             cargardgvdetpedido()
         Catch ex As Exception
+            Me.PnlDetalle1.Visible = False
+            MsgBox("No se pudo cargar el detalle del pedido: " & ex.Message, MsgBoxStyle.Critical + vbOKOnly, "ERROR")
 
         End Try
     End Sub
