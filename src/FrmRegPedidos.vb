@@ -161,11 +161,16 @@ Partial Public Class FrmRegPedidos
             '-----------------cargar datos
             Dim cp As Long
             If DgvPedidos.Rows.Count > 0 Then
-                ' cp stays 0 when the grid was empty. It restores the previous row position, not
-                ' the request just saved, because the reload is sorted by fechasol descending.
+                ' cp starts at the previous row position (0 when the grid was empty) and moves to
+                ' the row of the request just saved once the list is reloaded.
                 cp = DgvPedidos.CurrentRow.Index
             End If
             cargardata1(xestado)
+            For i As Integer = 0 To DgvPedidos.Rows.Count - 1
+                If CLng(DgvPedidos.Item(0, i).Value) = cod Then
+                    cp = i
+                End If
+            Next
             DgvPedidos.Rows(cp).Selected = True
             DgvPedidos.CurrentCell = DgvPedidos.Rows(cp).Cells(0)
             DgvPedidos.Rows(cp).Selected = True
@@ -274,6 +279,9 @@ Partial Public Class FrmRegPedidos
             End If
         End If
         Dim dato As String
+        If DgvPedidos.CurrentCell Is Nothing Then
+            Return
+        End If
         dato = DgvPedidos.Item("Estado", DgvPedidos.CurrentCell.RowIndex).Value
         If UCase(dato) = "PREPEDIDO" Or UCase(dato) = "SOLICITA" Then
             GrpDatos.Enabled = True
@@ -294,6 +302,10 @@ Partial Public Class FrmRegPedidos
             Dim pedido, codigo As Long
             Dim precio, cantidad, kardinf As Double
             pedido = DgvPedidos.Item(0, DgvPedidos.CurrentCell.RowIndex).Value
+            If Not IsNumeric(TxtCodigo.Text) Or Not IsNumeric(TxtPrecio.Text) Then
+                MsgBox("Datos Incompletos", MsgBoxStyle.Critical, "ERROR")
+                Return
+            End If
             codigo = TxtCodigo.Text
             precio = TxtPrecio.Text
             cantidad = Val(TxtCantidad.Text)
@@ -368,8 +380,8 @@ Partial Public Class FrmRegPedidos
             dgv = DgvCompras
             Static g As Integer
             g = dgv.FirstDisplayedScrollingRowIndex
-            ' Only a grid already showing rows is refilled here. An empty one is filled only
-            ' through the Catch.
+            ' A grid already showing rows keeps its selection and scroll position. An empty one
+            ' is filled in the Else.
             If g <> -1 Then
                 posicion = DgvCompras.CurrentRow.Index
                 cls.LLenarGridview(DgvCompras, cad)
@@ -378,6 +390,7 @@ Partial Public Class FrmRegPedidos
                 dgv.FirstDisplayedScrollingRowIndex = g
                 dgv = Nothing
             Else
+                cls.LLenarGridview(DgvCompras, cad)
             End If
         Catch ex As Exception
             cls.LLenarGridview(DgvCompras, cad)
