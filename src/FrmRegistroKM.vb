@@ -13,13 +13,14 @@ Public Class FrmRegistroKM
     Private Sub btnImportar_Click(sender As Object, e As EventArgs) Handles btnImportar.Click
         Dim OFD As New OpenFileDialog
         Dim exApp As New Excel.Application
-        Dim exLibro As Excel.Workbook
+        Dim exLibro As Excel.Workbook = Nothing
         Dim exHoja As Excel.Worksheet
         Dim i As Integer
         Dim ruta As String
         Dim valor1, placa1 As String
         Dim valor4 As Double
 
+        Try
         With OFD
             .Title = "Seleccionar archivos"
             .Filter = "Archivos Excel(*.xls;*.xlsx)|*.xls;*xlsx|Todos los archivos(*.*)|*.*"
@@ -70,6 +71,11 @@ Public Class FrmRegistroKM
             End If
         End With
         exApp.Quit()
+        Catch ex As Exception
+            If exLibro IsNot Nothing Then exLibro.Close(False)
+            exApp.Quit()
+            Throw
+        End Try
     End Sub
 
     Private Sub DgvRegKM_CellEndEdit(sender As Object, e As DataGridViewCellEventArgs) Handles DgvRegKM.CellEndEdit
@@ -99,8 +105,8 @@ Public Class FrmRegistroKM
             Dim index As Integer = Me.DgvRegKM.CurrentRow.Index
             Dim col As Integer = e.ColumnIndex
             Dim valor As String = Me.DgvRegKM.CurrentCell.EditedFormattedValue
-            ' Entering a plate stores its busid and kmanterior in fields. A later KM Actual edit
-            ' uses those fields, so each plate must be entered before its reading.
+            ' Entering a plate stores its busid and kmanterior in fields. A KM Actual edit looks
+            ' them up again from the plate in its own row.
             If col = 0 Then
                 cad = "select bus_id from T_BUSES where bus_placa='" & Replace(valor, "'", "''") & "'"
                 busid = cls.buscarCodigo(cad)
@@ -124,6 +130,11 @@ Public Class FrmRegistroKM
             End If
             If col = 1 Then
                 LstPlaca.Location() = New Point(380, 495)
+                Dim placa As String = Me.DgvRegKM(0, index).Value
+                cad = "select bus_id from T_BUSES where bus_placa='" & Replace(placa, "'", "''") & "'"
+                busid = cls.buscarCodigo(cad)
+                cad = "Select mAX(ckm_km) from ControlKM where ckm_bus_id=" & busid
+                kmanterior = cls.buscarDato(cad)
                 Dim kml As Double = Me.DgvRegKM(1, index).Value
                 ' The reading must be strictly greater than the previous maximum, so an equal
                 ' reading is rejected.
@@ -145,7 +156,7 @@ Public Class FrmRegistroKM
             End If
 
         Catch ex As Exception
-
+            MsgBox(ex.Message, MsgBoxStyle.Critical, "Error en Registro de KM")
         End Try
     End Sub
 
@@ -228,9 +239,9 @@ Public Class FrmRegistroKM
     End Sub
 
     Private Sub cellTextBox_KeyPress(ByVal sender As Object, ByVal e As KeyPressEventArgs) Handles cellTextBox.KeyPress
-        ' KeyPress fires before the typed character reaches Text, so the search uses the text
-        ' without the latest key.
-        muestraplaca()
+        ' KeyPress fires before the typed character reaches Text, so the search is queued to run
+        ' after the key has been applied.
+        Me.BeginInvoke(New MethodInvoker(AddressOf muestraplaca))
     End Sub
     Sub muestraplaca()
         Dim index As Integer = Me.DgvRegKM.CurrentRow.Index
@@ -327,6 +338,7 @@ Public Class FrmRegistroKM
             exApp = Nothing
             Me.Cursor = Cursors.Default
         Catch ex As Exception
+            Me.Cursor = Cursors.Default
             MsgBox(ex.Message, MsgBoxStyle.Critical, "Error al exportar a Excel")
 
         End Try
