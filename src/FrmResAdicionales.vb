@@ -34,6 +34,10 @@ Public Class FrmResAdicionales
         TextBox1.Text = FormatNumber(Suma, 2, , TriState.True, TriState.True)
     End Sub
 
+    Private Function FechaSql(f As Date) As String
+        Return f.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture)
+    End Function
+
     ''' <summary>
     ''' CheckedChanged fires on the button being cleared as well as the one being set, so the
     ''' Checked test makes each choice run its query once.
@@ -45,9 +49,9 @@ Public Class FrmResAdicionales
             DgvAdicionales.DataSource = Nothing
             ' Users below level 6 only see their own site, which is held in local.
             If xnivel < 6 Then
-                cad = "Select SerAdd_sede as Sede,Format(Sum(SerAdd_importe), 'G', 'en-us') as Importe from V_ServicioAdicional Where SerAdd_Fecha Between '" & desde & " ' and '" & hasta & "' and SerAdd_sede= '" & local & "' Group by SerAdd_sede order by SerAdd_sede"
+                cad = "Select SerAdd_sede as Sede,Format(Sum(SerAdd_importe), 'G', 'en-us') as Importe from V_ServicioAdicional Where SerAdd_Fecha Between '" & FechaSql(desde) & " ' and '" & FechaSql(hasta) & "' and SerAdd_sede= '" & local & "' Group by SerAdd_sede order by SerAdd_sede"
             Else
-                cad = "Select SerAdd_sede as Sede,Format(Sum(SerAdd_importe), 'G', 'en-us') as Importe from V_ServicioAdicional Where SerAdd_Fecha Between '" & desde & " ' and '" & hasta & "' Group by SerAdd_sede order by SerAdd_sede"
+                cad = "Select SerAdd_sede as Sede,Format(Sum(SerAdd_importe), 'G', 'en-us') as Importe from V_ServicioAdicional Where SerAdd_Fecha Between '" & FechaSql(desde) & " ' and '" & FechaSql(hasta) & "' Group by SerAdd_sede order by SerAdd_sede"
             End If
             cls.LLenarGridview(DgvAdicionales, cad)
             DgvAdicionales.AutoResizeColumns(DataGridViewAutoSizeColumnsMode.AllCells)
@@ -58,9 +62,9 @@ Public Class FrmResAdicionales
         If RdBCliente.Checked.Equals(True) Then
             DgvAdicionales.DataSource = Nothing
             If xnivel < 6 Then
-                cad = "Select clicorp_nombre as Cliente,Format(Sum(SerAdd_importe), 'G', 'en-us') as Importe from V_ServicioAdicional Where SerAdd_Fecha Between '" & desde & " ' and '" & hasta & "' and SerAdd_sede= '" & local & "' Group by clicorp_nombre order by clicorp_nombre"
+                cad = "Select clicorp_nombre as Cliente,Format(Sum(SerAdd_importe), 'G', 'en-us') as Importe from V_ServicioAdicional Where SerAdd_Fecha Between '" & FechaSql(desde) & " ' and '" & FechaSql(hasta) & "' and SerAdd_sede= '" & local & "' Group by clicorp_nombre order by clicorp_nombre"
             Else
-                cad = "Select clicorp_nombre as Cliente,Format(Sum(SerAdd_importe), 'G', 'en-us') as Importe from V_ServicioAdicional Where SerAdd_Fecha Between '" & desde & " ' and '" & hasta & "' Group by clicorp_nombre order by clicorp_nombre"
+                cad = "Select clicorp_nombre as Cliente,Format(Sum(SerAdd_importe), 'G', 'en-us') as Importe from V_ServicioAdicional Where SerAdd_Fecha Between '" & FechaSql(desde) & " ' and '" & FechaSql(hasta) & "' Group by clicorp_nombre order by clicorp_nombre"
             End If
             cls.LLenarGridview(DgvAdicionales, cad)
             DgvAdicionales.AutoResizeColumns(DataGridViewAutoSizeColumnsMode.AllCells)
@@ -71,9 +75,9 @@ Public Class FrmResAdicionales
         If RdBSeCli.Checked.Equals(True) Then
             DgvAdicionales.DataSource = Nothing
             If xnivel < 6 Then
-                cad = "Select SerAdd_sede as Sede, clicorp_nombre as Cliente, Format(Sum(SerAdd_importe), 'G', 'en-us') as Importe from V_ServicioAdicional Where SerAdd_Fecha Between '" & desde & " ' and '" & hasta & "' and SerAdd_sede= '" & local & "' Group by SerAdd_sede,clicorp_nombre Order by SerAdd_sede,clicorp_nombre"
+                cad = "Select SerAdd_sede as Sede, clicorp_nombre as Cliente, Format(Sum(SerAdd_importe), 'G', 'en-us') as Importe from V_ServicioAdicional Where SerAdd_Fecha Between '" & FechaSql(desde) & " ' and '" & FechaSql(hasta) & "' and SerAdd_sede= '" & local & "' Group by SerAdd_sede,clicorp_nombre Order by SerAdd_sede,clicorp_nombre"
             Else
-                cad = "Select SerAdd_sede as Sede, clicorp_nombre as Cliente, Format(Sum(SerAdd_importe), 'G', 'en-us') as Importe from V_ServicioAdicional Where SerAdd_Fecha Between '" & desde & " ' and '" & hasta & "' Group by SerAdd_sede,clicorp_nombre Order by SerAdd_sede,clicorp_nombre"
+                cad = "Select SerAdd_sede as Sede, clicorp_nombre as Cliente, Format(Sum(SerAdd_importe), 'G', 'en-us') as Importe from V_ServicioAdicional Where SerAdd_Fecha Between '" & FechaSql(desde) & " ' and '" & FechaSql(hasta) & "' Group by SerAdd_sede,clicorp_nombre Order by SerAdd_sede,clicorp_nombre"
             End If
             cls.LLenarGridview(DgvAdicionales, cad)
             DgvAdicionales.AutoResizeColumns(DataGridViewAutoSizeColumnsMode.AllCells)
@@ -84,9 +88,9 @@ Public Class FrmResAdicionales
         If RdBPersona.Checked.Equals(True) Then
             DgvAdicionales.DataSource = Nothing
             If xnivel < 6 Then
-                cad = "Select Emp_Datos as Personal,Format(Sum(SerAdd_importe), 'G', 'en-us') as Importe from V_ServicioAdicional Where SerAdd_Fecha Between '" & desde & " ' and '" & hasta & "' and SerAdd_sede= '" & local & "' Group by Emp_Datos order by Emp_datos"
+                cad = "Select Emp_Datos as Personal,Format(Sum(SerAdd_importe), 'G', 'en-us') as Importe from V_ServicioAdicional Where SerAdd_Fecha Between '" & FechaSql(desde) & " ' and '" & FechaSql(hasta) & "' and SerAdd_sede= '" & local & "' Group by Emp_Datos order by Emp_datos"
             Else
-                cad = "Select Emp_Datos as Personal,Format(Sum(SerAdd_importe), 'G', 'en-us') as Importe from V_ServicioAdicional Where SerAdd_Fecha Between '" & desde & " ' and '" & hasta & "' Group by Emp_Datos order by Emp_datos"
+                cad = "Select Emp_Datos as Personal,Format(Sum(SerAdd_importe), 'G', 'en-us') as Importe from V_ServicioAdicional Where SerAdd_Fecha Between '" & FechaSql(desde) & " ' and '" & FechaSql(hasta) & "' Group by Emp_Datos order by Emp_datos"
             End If
             cls.LLenarGridview(DgvAdicionales, cad)
             DgvAdicionales.AutoResizeColumns(DataGridViewAutoSizeColumnsMode.AllCells)
@@ -97,9 +101,9 @@ Public Class FrmResAdicionales
         If RdBCliPer.Checked.Equals(True) Then
             DgvAdicionales.DataSource = Nothing
             If xnivel < 6 Then
-                cad = "Select clicorp_nombre as Cliente,Emp_Datos as Personal,Format(Sum(SerAdd_importe), 'G', 'en-us') as Importe from V_ServicioAdicional Where SerAdd_Fecha Between '" & desde & " ' and '" & hasta & "' and SerAdd_sede= '" & local & "' Group by clicorp_nombre,Emp_Datos order by clicorp_nombre"
+                cad = "Select clicorp_nombre as Cliente,Emp_Datos as Personal,Format(Sum(SerAdd_importe), 'G', 'en-us') as Importe from V_ServicioAdicional Where SerAdd_Fecha Between '" & FechaSql(desde) & " ' and '" & FechaSql(hasta) & "' and SerAdd_sede= '" & local & "' Group by clicorp_nombre,Emp_Datos order by clicorp_nombre"
             Else
-                cad = "Select clicorp_nombre as Cliente,Emp_Datos as Personal,Format(Sum(SerAdd_importe), 'G', 'en-us') as Importe from V_ServicioAdicional Where SerAdd_Fecha Between '" & desde & " ' and '" & hasta & "' Group by clicorp_nombre,Emp_Datos order by clicorp_nombre"
+                cad = "Select clicorp_nombre as Cliente,Emp_Datos as Personal,Format(Sum(SerAdd_importe), 'G', 'en-us') as Importe from V_ServicioAdicional Where SerAdd_Fecha Between '" & FechaSql(desde) & " ' and '" & FechaSql(hasta) & "' Group by clicorp_nombre,Emp_Datos order by clicorp_nombre"
             End If
             cls.LLenarGridview(DgvAdicionales, cad)
             DgvAdicionales.AutoResizeColumns(DataGridViewAutoSizeColumnsMode.AllCells)
@@ -110,9 +114,9 @@ Public Class FrmResAdicionales
         If RdBSePer.Checked.Equals(True) Then
             DgvAdicionales.DataSource = Nothing
             If xnivel < 6 Then
-                cad = "Select SerAdd_sede as Sede,Emp_Datos as Personal,Format(Sum(SerAdd_importe), 'G', 'en-us') as Importe from V_ServicioAdicional Where SerAdd_Fecha Between '" & desde & " ' and '" & hasta & "' and SerAdd_sede= '" & local & "' Group by  SerAdd_sede,Emp_Datos order by SerAdd_sede"
+                cad = "Select SerAdd_sede as Sede,Emp_Datos as Personal,Format(Sum(SerAdd_importe), 'G', 'en-us') as Importe from V_ServicioAdicional Where SerAdd_Fecha Between '" & FechaSql(desde) & " ' and '" & FechaSql(hasta) & "' and SerAdd_sede= '" & local & "' Group by  SerAdd_sede,Emp_Datos order by SerAdd_sede"
             Else
-                cad = "Select SerAdd_sede as Sede,Emp_Datos as Personal,Format(Sum(SerAdd_importe), 'G', 'en-us') as Importe from V_ServicioAdicional Where SerAdd_Fecha Between '" & desde & " ' and '" & hasta & "' Group by  SerAdd_sede,Emp_Datos order by SerAdd_sede"
+                cad = "Select SerAdd_sede as Sede,Emp_Datos as Personal,Format(Sum(SerAdd_importe), 'G', 'en-us') as Importe from V_ServicioAdicional Where SerAdd_Fecha Between '" & FechaSql(desde) & " ' and '" & FechaSql(hasta) & "' Group by  SerAdd_sede,Emp_Datos order by SerAdd_sede"
             End If
             cls.LLenarGridview(DgvAdicionales, cad)
             DgvAdicionales.AutoResizeColumns(DataGridViewAutoSizeColumnsMode.AllCells)
@@ -123,9 +127,9 @@ Public Class FrmResAdicionales
         If RdbSeCliPer.Checked.Equals(True) Then
             DgvAdicionales.DataSource = Nothing
             If xnivel < 6 Then
-                cad = "Select SerAdd_sede as Sede,clicorp_nombre as Cliente,Emp_Datos as Personal,Format(Sum(SerAdd_importe), 'G', 'en-us') as Importe from V_ServicioAdicional Where SerAdd_Fecha Between '" & desde & " ' and '" & hasta & "' and SerAdd_sede= '" & local & "' Group by  SerAdd_sede,clicorp_nombre,Emp_Datos"
+                cad = "Select SerAdd_sede as Sede,clicorp_nombre as Cliente,Emp_Datos as Personal,Format(Sum(SerAdd_importe), 'G', 'en-us') as Importe from V_ServicioAdicional Where SerAdd_Fecha Between '" & FechaSql(desde) & " ' and '" & FechaSql(hasta) & "' and SerAdd_sede= '" & local & "' Group by  SerAdd_sede,clicorp_nombre,Emp_Datos"
             Else
-                cad = "Select SerAdd_sede as Sede,clicorp_nombre as Cliente,Emp_Datos as Personal,Format(Sum(SerAdd_importe), 'G', 'en-us') as Importe from V_ServicioAdicional Where SerAdd_Fecha Between '" & desde & " ' and '" & hasta & "' Group by  SerAdd_sede,clicorp_nombre,Emp_Datos"
+                cad = "Select SerAdd_sede as Sede,clicorp_nombre as Cliente,Emp_Datos as Personal,Format(Sum(SerAdd_importe), 'G', 'en-us') as Importe from V_ServicioAdicional Where SerAdd_Fecha Between '" & FechaSql(desde) & " ' and '" & FechaSql(hasta) & "' Group by  SerAdd_sede,clicorp_nombre,Emp_Datos"
             End If
             cls.LLenarGridview(DgvAdicionales, cad)
             DgvAdicionales.AutoResizeColumns(DataGridViewAutoSizeColumnsMode.AllCells)
@@ -137,9 +141,9 @@ Public Class FrmResAdicionales
         If RdBDetalle.Checked.Equals(True) Then
             DgvAdicionales.DataSource = Nothing
             If xnivel < 6 Then
-                cad = "Select SerAdd_sede as Sede,clicorp_nombre as Cliente,Emp_Datos as Personal,Format(Sum(SerAdd_importe), 'G', 'en-us') as Importe ,SerAdd_fecha as Fecha  from V_ServicioAdicional Where SerAdd_Fecha Between '" & desde & " ' and '" & hasta & "' and SerAdd_sede= '" & local & "' Group by  SerAdd_sede,clicorp_nombre,Emp_Datos,SerAdd_fecha"
+                cad = "Select SerAdd_sede as Sede,clicorp_nombre as Cliente,Emp_Datos as Personal,Format(Sum(SerAdd_importe), 'G', 'en-us') as Importe ,SerAdd_fecha as Fecha  from V_ServicioAdicional Where SerAdd_Fecha Between '" & FechaSql(desde) & " ' and '" & FechaSql(hasta) & "' and SerAdd_sede= '" & local & "' Group by  SerAdd_sede,clicorp_nombre,Emp_Datos,SerAdd_fecha"
             Else
-                cad = "Select SerAdd_sede as Sede,clicorp_nombre as Cliente,Emp_Datos as Personal,Format(Sum(SerAdd_importe), 'G', 'en-us') as Importe ,SerAdd_fecha as Fecha  from V_ServicioAdicional Where SerAdd_Fecha Between '" & desde & " ' and '" & hasta & "' Group by  SerAdd_sede,clicorp_nombre,Emp_Datos,SerAdd_fecha"
+                cad = "Select SerAdd_sede as Sede,clicorp_nombre as Cliente,Emp_Datos as Personal,Format(Sum(SerAdd_importe), 'G', 'en-us') as Importe ,SerAdd_fecha as Fecha  from V_ServicioAdicional Where SerAdd_Fecha Between '" & FechaSql(desde) & " ' and '" & FechaSql(hasta) & "' Group by  SerAdd_sede,clicorp_nombre,Emp_Datos,SerAdd_fecha"
             End If
             cls.LLenarGridview(DgvAdicionales, cad)
             DgvAdicionales.AutoResizeColumns(DataGridViewAutoSizeColumnsMode.AllCells)
@@ -168,7 +172,7 @@ Public Class FrmResAdicionales
             cad = "Select Nomlocal from V_Empleados where emp_id=" & codigo
             local = Replace(cls.buscarDatostr(cad), "'", "''")
             DgvAdicionales.DataSource = Nothing
-            cad = "Select SerAdd_sede as Sede,Format(Sum(SerAdd_importe), 'G', 'en-us') as Importe from V_ServicioAdicional Where  SerAdd_Fecha Between '" & desde & " ' and '" & hasta & "' and SerAdd_sede= '" & local & "' Group by SerAdd_sede order by SerAdd_sede"
+            cad = "Select SerAdd_sede as Sede,Format(Sum(SerAdd_importe), 'G', 'en-us') as Importe from V_ServicioAdicional Where  SerAdd_Fecha Between '" & FechaSql(desde) & " ' and '" & FechaSql(hasta) & "' and SerAdd_sede= '" & local & "' Group by SerAdd_sede order by SerAdd_sede"
             cls.LLenarGridview(DgvAdicionales, cad)
             DgvAdicionales.AutoResizeColumns(DataGridViewAutoSizeColumnsMode.AllCells)
             Calcular()
@@ -194,19 +198,19 @@ Public Class FrmResAdicionales
         Dim fila As String = Replace(CStr(DgvAdicionales.CurrentCell.Value), "'", "''")
         If celda = "Sede" Then
             DgvAdicionales.DataSource = Nothing
-            cad = "Select clicorp_nombre as Cliente,Format(Sum(SerAdd_importe), 'G', 'en-us') as Importe from V_ServicioAdicional Where SerAdd_sede ='" & fila & "' and SerAdd_Fecha Between '" & desde & " ' and '" & hasta & "' Group by clicorp_nombre order by clicorp_nombre"
+            cad = "Select clicorp_nombre as Cliente,Format(Sum(SerAdd_importe), 'G', 'en-us') as Importe from V_ServicioAdicional Where SerAdd_sede ='" & fila & "' and SerAdd_Fecha Between '" & FechaSql(desde) & " ' and '" & FechaSql(hasta) & "' Group by clicorp_nombre order by clicorp_nombre"
             cls.LLenarGridview(DgvAdicionales, cad)
             DgvAdicionales.AutoResizeColumns(DataGridViewAutoSizeColumnsMode.AllCells)
         End If
         If celda = "Cliente" Then
             DgvAdicionales.DataSource = Nothing
-            cad = "Select clicorp_nombre as Cliente,Emp_Datos as Personal,Format(Sum(SerAdd_importe), 'G', 'en-us') as Importe from V_ServicioAdicional Where clicorp_nombre='" & fila & "' and SerAdd_Fecha Between '" & desde & " ' and '" & hasta & "' Group by clicorp_nombre,Emp_Datos order by clicorp_nombre"
+            cad = "Select clicorp_nombre as Cliente,Emp_Datos as Personal,Format(Sum(SerAdd_importe), 'G', 'en-us') as Importe from V_ServicioAdicional Where clicorp_nombre='" & fila & "'" & If(xnivel < 6, " and SerAdd_sede= '" & local & "'", "") & " and SerAdd_Fecha Between '" & FechaSql(desde) & " ' and '" & FechaSql(hasta) & "' Group by clicorp_nombre,Emp_Datos order by clicorp_nombre"
             cls.LLenarGridview(DgvAdicionales, cad)
             DgvAdicionales.AutoResizeColumns(DataGridViewAutoSizeColumnsMode.AllCells)
         End If
         If celda = "Personal" Then
             DgvAdicionales.DataSource = Nothing
-            cad = "Select SerAdd_sede as Sede,clicorp_nombre as Cliente,Emp_Datos as Personal,Format(Sum(SerAdd_importe), 'G', 'en-us') as Importe ,SerAdd_fecha as Fecha  from V_ServicioAdicional Where  Emp_Datos='" & fila & "' and  SerAdd_Fecha Between '" & desde & " ' and '" & hasta & "' Group by  SerAdd_sede,clicorp_nombre,Emp_Datos,SerAdd_fecha"
+            cad = "Select SerAdd_sede as Sede,clicorp_nombre as Cliente,Emp_Datos as Personal,Format(Sum(SerAdd_importe), 'G', 'en-us') as Importe ,SerAdd_fecha as Fecha  from V_ServicioAdicional Where  Emp_Datos='" & fila & "'" & If(xnivel < 6, " and SerAdd_sede= '" & local & "'", "") & " and  SerAdd_Fecha Between '" & FechaSql(desde) & " ' and '" & FechaSql(hasta) & "' Group by  SerAdd_sede,clicorp_nombre,Emp_Datos,SerAdd_fecha"
             cls.LLenarGridview(DgvAdicionales, cad)
             DgvAdicionales.AutoResizeColumns(DataGridViewAutoSizeColumnsMode.AllCells)
         End If
@@ -292,7 +296,12 @@ Public Class FrmResAdicionales
 
         Catch ex As Exception
 
+            Me.Cursor = Cursors.Default
             MsgBox(ex.Message, vbCritical, "Error al exportar a Excel")
+            If exApp IsNot Nothing Then
+                exApp.DisplayAlerts = False
+                exApp.Quit()
+            End If
         End Try
 
     End Sub
