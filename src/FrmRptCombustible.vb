@@ -129,6 +129,12 @@ Public Class FrmRptCombustible
             Cursor = Cursors.Default
 
         Catch ex As Exception
+            Cursor = Cursors.Default
+            If App IsNot Nothing Then
+                App.DisplayAlerts = False
+                App.Quit()
+                App = Nothing
+            End If
             MsgBox(ex.Message, MsgBoxStyle.Critical, "Error al exportar a Excel")
         End Try
 
