@@ -42,7 +42,7 @@ Public Class FrmSalidaxPedido
         Dim cos As Integer = cls.buscarCodigo(cad)
 
         ' Each checked row is posted in its own call, so a row that fails to convert or insert is
-        ' skipped silently, and rows already posted stay posted.
+        ' skipped and reported to the user, and rows already posted stay posted.
         For Each fr As DataGridViewRow In dgvdetallepedido.Rows
             Try
                 If Convert.ToBoolean(fr.Cells(0).Value) = True Then
@@ -57,6 +57,7 @@ Public Class FrmSalidaxPedido
                     cls.actualizaDato("spInventario_Insert " & cad)
                 End If
             Catch ex As Exception
+                MessageBox.Show("No se pudo registrar el artículo " & Convert.ToString(fr.Cells(2).Value) & ": " & ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
             End Try
         Next
         ' Refreshes the dispatch guide so the new issues show there.
