@@ -4,7 +4,7 @@ Public Class FrmTipoCambio
     Dim cad As String
     Dim cls As New clsBd
     Private Sub BtnConsultar_Click(sender As Object, e As EventArgs) Handles BtnConsultar.Click
-        cad = "Select tc_fecha,tc_compra,tc_venta From TipoCambio Where tc_fecha Between '" & DtpDesde.Value.Date & "' and '" & DtpHasta.Value.Date & "' Order by tc_fecha desc"
+        cad = "Select tc_fecha,tc_compra,tc_venta From TipoCambio Where tc_fecha Between '" & Format(DtpDesde.Value.Date, "yyyyMMdd") & "' and '" & Format(DtpHasta.Value.Date, "yyyyMMdd") & "' Order by tc_fecha desc"
         cls.LLenarGridview(DgvTc, cad)
     End Sub
 
@@ -28,11 +28,11 @@ Public Class FrmTipoCambio
         ' than 3,75 and fits as a numeric literal in the insert.
         compra = resultObject("compra").Value(Of Decimal)().ToString(Globalization.CultureInfo.InvariantCulture)
         venta = resultObject("venta").Value(Of Decimal)().ToString(Globalization.CultureInfo.InvariantCulture)
-        ' The inserted date is the one the service returns, while the duplicate check below uses
-        ' the picker's date.
+        ' The inserted date is the one the service returns, and the duplicate check below uses
+        ' the same date.
         fecGet = resultObject("fecha").ToString
 
-        cad = "select count(tc_id ) from TipoCambio where tc_fecha='" & Format(DtpFechaGetTc.Value, "yyyyMMdd") & "'"
+        cad = "select count(tc_id ) from TipoCambio where tc_fecha='" & Replace(fecGet, "'", "''") & "'"
 
         Dim tc As Integer = cls.buscarCodigo(cad)
         ' The grid is reloaded with all stored rates whether or not a row was inserted.
