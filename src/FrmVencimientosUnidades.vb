@@ -78,7 +78,10 @@ Public Class FrmVencimientosUnidades
     End Sub
 
     Private Sub btnEditar_Click(sender As Object, e As EventArgs) Handles btnEditar.Click
+        If DataBuses.CurrentCell Is Nothing Then Exit Sub
         GrupoNuevo.Visible = True
+        txtobservacion.Text = ""
+        txtcosto.Text = "" & DataBuses.Item(7, DataBuses.CurrentCell.RowIndex).Value
 
         lblregistro.Text = DataBuses.Item(0, DataBuses.CurrentCell.RowIndex).Value
         lblPlaca.Text = DataBuses.Item(2, DataBuses.CurrentCell.RowIndex).Value
@@ -86,6 +89,8 @@ Public Class FrmVencimientosUnidades
 
         dtfechaini.Value = CDate(DataBuses.Item(4, DataBuses.CurrentCell.RowIndex).Value)
         dtFechafin.Value = CDate(DataBuses.Item(5, DataBuses.CurrentCell.RowIndex).Value)
+
+        If Val(lblregistro.Text) > 0 Then txtobservacion.Text = ctrl.buscarDatostr("Select Docs_Observacion from Docs_Buses Where Docs_Id=" & CStr(Val(lblregistro.Text)))
     End Sub
 
     Private Sub btnguardar_Click(sender As Object, e As EventArgs) Handles btnguardar.Click
