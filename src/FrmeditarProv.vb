@@ -25,7 +25,7 @@ Public Class FrmeditarProv
                 '1000 / 100 = 10
                 tdo = Val(LblImpOC.Text) * (DgvDetProv.CurrentCell.Value / 100)
                 ' The amount is the order total times the percentage, e.g. 1000 at 25 gives 250.
-                cad = "UPDATE provisionpagos set prov_monto=" & tdo & " where prov_id=" & Val(LblProv.Text)
+                cad = "UPDATE provisionpagos set prov_monto=" & tdo.ToString(System.Globalization.CultureInfo.InvariantCulture) & " where prov_id=" & Val(LblProv.Text)
                 cls.actualizaDato(cad)
                 'Actualiza la grilla
                 DgvDetProv.Item("Monto", DgvDetProv.CurrentCell.RowIndex).Value = tdo
@@ -40,7 +40,7 @@ Public Class FrmeditarProv
                 cls.actualizaDato(cad)
             End If
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
 
     End Sub
