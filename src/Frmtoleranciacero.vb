@@ -25,6 +25,7 @@ Public Class Frmtoleranciacero
         ' The "000" placeholder set by Agregar gives 0 here.
         nregistro = CInt(Val(lblregistro.Text))
         ' A control type must be selected in the list, or SelectedItem is Nothing.
+        If lstCtrlMtc.SelectedItem Is Nothing Then Exit Sub
         controlMtc = lstCtrlMtc.SelectedItem.ToString
 
         ' The yyyyMMdd form keeps the date text independent of the PC's regional settings.
@@ -39,7 +40,7 @@ Public Class Frmtoleranciacero
         ' Argument order must match spDocBuses_insert: registro, bus id, control id, start,
         ' expiry, cost, note, then status fixed as 'Activo'. Example:
         ' "0,12,3,'…','…',150,'x','Activo'".
-        Idreg = nregistro & "," & idBus & "," & idCtrlMtc & ",'" & fechaini & "','" & fechafin & "'," & costo & ",'" & Replace(observacion, "'", "''") & "','Activo'"
+        Idreg = nregistro & "," & idBus & "," & idCtrlMtc & ",'" & fechaini & "','" & fechafin & "'," & costo.ToString(System.Globalization.CultureInfo.InvariantCulture) & ",'" & Replace(observacion, "'", "''") & "','Activo'"
         ' The value returned by the procedure becomes the displayed record number.
         lblregistro.Text = ctrl.actualizaDato2("spDocBuses_insert " & Idreg)
         GrupoNuevo.Visible = False
