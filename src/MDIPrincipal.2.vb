@@ -48,7 +48,7 @@ Partial Class MDIPrincipal
             End If
 
         End If
-        ' A failure in either query ends the method here without an error message, leaving the
+        ' A failure in either query ends the method here with an error message, leaving the
         ' alert button text as it was.
         Try
             If DgvOts.Rows.Count > 0 Then
@@ -63,12 +63,15 @@ Partial Class MDIPrincipal
             cantalertas = CInt(Val(Bd.buscarDato(cad)))
 
             BtnAlertas.Text = "Control Mantenimiento Alertas:(" & CStr(cantalertas) & ")"
-            ' Only counts above 1 turn the button red. Nothing in this method sets the colour
-            ' back, so it stays red after later refreshes with fewer alerts.
+            ' Only counts above 1 turn the button red. Otherwise it is set back to its designer
+            ' colour, SteelBlue, on each refresh.
             If cantalertas > 1 Then
                 BtnAlertas.BackColor = Color.Red
+            Else
+                BtnAlertas.BackColor = Color.SteelBlue
             End If
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
     End Sub
     ''' <summary>
