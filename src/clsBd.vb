@@ -296,29 +296,42 @@ Public Class clsBd
             End If
         Catch ex As Exception
             MsgBox(ex.Message)
+        Finally
+            cn.Close()
         End Try
     End Sub
 
     Public Sub actualizaDato(ByVal sql As String)
         Dim cn As New SqlConnection(cadserver)
         If cn.State = 0 Then cn.Open()
-        Dim comando As New SqlCommand(sql, cn)
-        comando.ExecuteNonQuery()
-        cn.Close()
+        Try
+            Dim comando As New SqlCommand(sql, cn)
+            comando.ExecuteNonQuery()
+        Finally
+            cn.Close()
+        End Try
     End Sub
 
     Public Function actualizaDatos2(ByVal sql As String) As String
         If Cn.State = ConnectionState.Closed Then Cn.Open()
         Dim dato As String
         Dim comando As New SqlCommand(sql, Cn)
-        dato = comando.ExecuteScalar
+        Try
+            dato = comando.ExecuteScalar
+        Finally
+            Cn.Close()
+        End Try
         Return dato
     End Function
     Public Function actualizaDato2(ByVal sql As String)
         If Cn.State = ConnectionState.Closed Then Cn.Open()
         Dim dato As String
         Dim comando As New SqlCommand(sql, Cn)
-        dato = comando.ExecuteScalar
+        Try
+            dato = comando.ExecuteScalar
+        Finally
+            Cn.Close()
+        End Try
         Return dato
     End Function
     Public Function buscarDato(ByVal cadsql As String) As Double
