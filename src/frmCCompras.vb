@@ -126,7 +126,7 @@ Public Class frmCCompras
         Dim moneda As String = Me.CboTipoMoneda.Text
         Select Case moneda
             Case "DOLAR"
-                Me.LblTc.Text = ctrl.buscarDato("Select tc_venta From TipoCambio Where tc_fecha='" & fecha & "'")
+                Me.LblTc.Text = ctrl.buscarDato("Select tc_venta From TipoCambio Where tc_fecha='" & Format(fecha, "yyyyMMdd") & "'")
             Case Else
                 ' Any currency other than DOLAR, including an empty selection, gets a rate of 1.
                 Me.LblTc.Text = 1
