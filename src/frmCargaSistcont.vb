@@ -30,9 +30,9 @@ Public Class frmCargaSistcont
             ctrl.LlenarLST(listctaDebe, Sql)
             For k = 0 To listctaDebe.Items.Count - 1
                 ctadebe = listctaDebe.Items(k).ToString()
-                Sql = "Select sum(PrecioSal) as Precio from V_SistContable Where fecha Between '" & fecha1 & "' and '" & fecha2 & "' and Clas_ctaHaber='" & ctahaber & "' And clas_ctaDebe='" & ctadebe & "'"
-                ' This total filters only by date and account pair, not by Loc_id, so it covers
-                ' every warehouse while the cost-centre rows above it cover only the chosen one.
+                Sql = "Select sum(PrecioSal) as Precio from V_SistContable Where Loc_id=" & Codigo & " and fecha Between '" & fecha1 & "' and '" & fecha2 & "' and Clas_ctaHaber='" & ctahaber & "' And clas_ctaDebe='" & ctadebe & "'"
+                ' This total filters by date, account pair and Loc_id, so it covers the same
+                ' warehouse as the cost-centre rows above it.
                 Precio = ctrl.buscarDato(Sql)
                 Sql = "Select top 1 NombreClase from V_SistContable Where " & _
                         " fecha Between '" & fecha1 & "' and '" & fecha2 & "' and Clas_ctaHaber='" & ctahaber & "' And clas_ctaDebe='" & ctadebe & "'"
