@@ -79,6 +79,12 @@ Public Class frmConsultaCompras
             Exapp = Nothing
             Me.Cursor = Cursors.Default
         Catch ex As Exception
+            Me.Cursor = Cursors.Default
+            If Exapp IsNot Nothing Then
+                Exapp.DisplayAlerts = False
+                Exapp.Quit()
+                Exapp = Nothing
+            End If
             MsgBox(ex.Message, MsgBoxStyle.Critical, "Error al exportar a Excel")
         End Try
     End Sub
