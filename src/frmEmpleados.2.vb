@@ -294,7 +294,8 @@ Partial Public Class frmEmpleados
         Dim produccion = Val(txtProductividad.Text)
         Dim condicion = Val(TxtAdePantado.Text)
 
-        Sql = "UPDATE T_EMPLEADOS SET emp_bancuenta_id=" & bancuenta_id & ",emp_nrocuenta='" & nrocuenta.Replace("'", "''") & "',emp_bancts_id=" & bancts_id & ",emp_nrocts='" & nrocts.Replace("'", "''") & "',emp_sistPensionario='" & sistPensionario.Replace("'", "''") & "',emp_afp_id=" & afp_id & ",emp_tpcomiafp_id=" & tpcomiAfp_id & ",emp_montocomiafp=" & montocomi & ",emp_codigodocafp='" & codigoDocAfp.Replace("'", "''") & "',emp_sueldoPactado=" & sueldopactado & ",emp_sueldobasico=" & sueldobasico & ",emp_Movilidad=" & movilidad & ",emp_refrigerio=" & refrigerio & ",emp_produccion=" & produccion & ",emp_codntrabajo=" & condicion & " Where emp_id=" & emp_id
+        Dim inv As System.Globalization.CultureInfo = System.Globalization.CultureInfo.InvariantCulture
+        Sql = "UPDATE T_EMPLEADOS SET emp_bancuenta_id=" & bancuenta_id & ",emp_nrocuenta='" & nrocuenta.Replace("'", "''") & "',emp_bancts_id=" & bancts_id & ",emp_nrocts='" & nrocts.Replace("'", "''") & "',emp_sistPensionario='" & sistPensionario.Replace("'", "''") & "',emp_afp_id=" & afp_id & ",emp_tpcomiafp_id=" & tpcomiAfp_id & ",emp_montocomiafp=" & Convert.ToString(montocomi, inv) & ",emp_codigodocafp='" & codigoDocAfp.Replace("'", "''") & "',emp_sueldoPactado=" & Convert.ToString(sueldopactado, inv) & ",emp_sueldobasico=" & Convert.ToString(sueldobasico, inv) & ",emp_Movilidad=" & Convert.ToString(movilidad, inv) & ",emp_refrigerio=" & Convert.ToString(refrigerio, inv) & ",emp_produccion=" & Convert.ToString(produccion, inv) & ",emp_codntrabajo=" & Convert.ToString(condicion, inv) & " Where emp_id=" & emp_id
         ctrl.GuardarDatos(Sql)
     End Sub
 
