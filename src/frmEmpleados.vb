@@ -77,6 +77,7 @@ Partial Public Class frmEmpleados
         If OpenFileDialog1.ShowDialog = Windows.Forms.DialogResult.OK Then
             fil = New FileStream(OpenFileDialog1.FileName, FileMode.Open, FileAccess.Read, FileShare.Read)
             mifoto = fil.Length
+            fil.Close()
             ' 204800 bytes is 200 × 1024. The check uses the file size on disk, and a file of
             ' exactly 204800 bytes is accepted.
             If mifoto > 204800 Then
