@@ -19,14 +19,14 @@ Public Class frmHistoricoBus
             ' With the date filter on, a blank plate drops the plate condition and lists every
             ' unit's OTs in the range.
             If placa.Trim = "" Then
-                ' DtFI is a Date, so concatenation renders it in the current culture's short date
-                ' format, and the server must read that format. The 00:00 and 23:59 suffixes
+                ' The dates are written as yyyyMMdd, which the server reads the same way whatever
+                ' the machine's culture. The 00:00 and 23:59 suffixes
                 ' stretch the range over whole days.
-                sSql = sSql & " Where FechaIng Between '" & DtFI & " 00:00' and '" & DtFF & " 23:59'  Order by NroOT"
+                sSql = sSql & " Where FechaIng Between '" & Format(DtFI, "yyyyMMdd") & " 00:00' and '" & Format(DtFF, "yyyyMMdd") & " 23:59'  Order by NroOT"
             Else
                 ' Doubling single quotes keeps the plate inside the SQL literal, e.g. AB'12
                 ' becomes 'AB''12'.
-                sSql = sSql & " Where placa='" & placa.Replace("'", "''") & "' and FechaIng Between '" & DtFI & " 00:00' and '" & DtFF & " 23:59'  Order by NroOT"
+                sSql = sSql & " Where placa='" & placa.Replace("'", "''") & "' and FechaIng Between '" & Format(DtFI, "yyyyMMdd") & " 00:00' and '" & Format(DtFF, "yyyyMMdd") & " 23:59'  Order by NroOT"
             End If
         Else
             ' Without the date filter the plate condition always applies, so a blank plate matches
@@ -56,7 +56,7 @@ Public Class frmHistoricoBus
     End Sub
 
     Private Sub BtnExport_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnExport.Click
-        ' The export always reads DataOts, even when DgvActividad is the grid on screen.
+        ' The export reads whichever of DataOts and DgvActividad is on screen.
         ExportaExcel()
     End Sub
 
@@ -77,15 +77,16 @@ Public Class frmHistoricoBus
             Dim fecha As String
             ''-----------------
 
-            Columnas = DataOts.ColumnCount
-            Renglones = DataOts.RowCount
+            Dim GridExport As DataGridView = If(DgvActividad.Visible, DgvActividad, DataOts)
+            Columnas = GridExport.ColumnCount
+            Renglones = GridExport.RowCount
 
             Me.Cursor = Cursors.WaitCursor
 
             For i = 1 To Columnas
                 ' Headers use the column Name, not HeaderText, e.g. NroOt rather than Nº OT. Excel
                 ' cells are 1-based and grid columns 0-based, hence i - 1.
-                hoja_trabajo.Cells(1, i) = DataOts.Columns(i - 1).Name.ToString()
+                hoja_trabajo.Cells(1, i) = GridExport.Columns(i - 1).Name.ToString()
                 hoja_trabajo.Cells(1, i).Font.Bold = 1
                 hoja_trabajo.Cells(1, i).HorizontalAlignment = 3
             Next i
@@ -94,7 +95,7 @@ Public Class frmHistoricoBus
                 For x = 0 To Columnas - 1
                     ' Grid row JJ goes to sheet row JJ + 2 because row 1 holds headers. A1 offset
                     ' by (JJ + 1, x) is the same cell, e.g. JJ = 0, x = 0 gives A2.
-                    hoja_trabajo.Cells(JJ + 2, x + 1) = DataOts.Rows(JJ).Cells(x).Value
+                    hoja_trabajo.Cells(JJ + 2, x + 1) = GridExport.Rows(JJ).Cells(x).Value
                     hoja_trabajo.Range("A1").Offset(JJ + 1, x).BorderAround2(1, 2)
                 Next
                 RW = JJ
