@@ -51,15 +51,16 @@ Public Class frmRutatramos
 
             xid = ctrl.generarCodigo("Select max(tram_id) From Tramos")
             datos = xid & ",'" & xcodigo & "','" & xnombre & "'," & xorigen & "," & xdestino & "," &
-                    xkms & ",'" & xlocorigen & "','" & xobserva & "','" & xestado & "'"
+                    xkms.ToString(System.Globalization.CultureInfo.InvariantCulture) & ",'" & xlocorigen & "','" & xobserva & "','" & xestado & "'"
 
             ctrl.actualizaDato("spTramos_Insert " & datos)
             txtid.Text = xid
+            xnew = False
 
         Else
-            xid = CInt(txtid.Text)
+            If Not Integer.TryParse(txtid.Text, xid) Then Exit Sub
             datos = xid & ",'" & xcodigo & "','" & xnombre & "'," & xorigen & "," & xdestino & "," &
-                    xkms & ",'" & xlocorigen & "','" & xobserva & "','" & xestado & "'"
+                    xkms.ToString(System.Globalization.CultureInfo.InvariantCulture) & ",'" & xlocorigen & "','" & xobserva & "','" & xestado & "'"
             ctrl.actualizaDato("spTramos_Update " & datos)
         End If
         VerDatos()
@@ -75,15 +76,15 @@ Public Class frmRutatramos
 
     Private Sub dgvDatos_SelectionChanged(sender As Object, e As EventArgs) Handles dgvDatos.SelectionChanged
         Try
-            txtid.Text = dgvDatos.Item(0, dgvDatos.CurrentCell.RowIndex).Value
-            txtcodigo.Text = dgvDatos.Item(1, dgvDatos.CurrentCell.RowIndex).Value
-            txtnombre.Text = dgvDatos.Item(2, dgvDatos.CurrentCell.RowIndex).Value
-            cboorigen.Text = dgvDatos.Item(3, dgvDatos.CurrentCell.RowIndex).Value
-            cbodestino.Text = dgvDatos.Item(4, dgvDatos.CurrentCell.RowIndex).Value
-            txtkms.Text = dgvDatos.Item(5, dgvDatos.CurrentCell.RowIndex).Value
-            cbolocorigen.Text = dgvDatos.Item(6, dgvDatos.CurrentCell.RowIndex).Value
-            txtobserva.Text = dgvDatos.Item(7, dgvDatos.CurrentCell.RowIndex).Value
-            cboEstado.Text = dgvDatos.Item(8, dgvDatos.CurrentCell.RowIndex).Value
+            txtid.Text = Convert.ToString(dgvDatos.Item(0, dgvDatos.CurrentCell.RowIndex).Value)
+            txtcodigo.Text = Convert.ToString(dgvDatos.Item(1, dgvDatos.CurrentCell.RowIndex).Value)
+            txtnombre.Text = Convert.ToString(dgvDatos.Item(2, dgvDatos.CurrentCell.RowIndex).Value)
+            cboorigen.Text = Convert.ToString(dgvDatos.Item(3, dgvDatos.CurrentCell.RowIndex).Value)
+            cbodestino.Text = Convert.ToString(dgvDatos.Item(4, dgvDatos.CurrentCell.RowIndex).Value)
+            txtkms.Text = Convert.ToString(dgvDatos.Item(5, dgvDatos.CurrentCell.RowIndex).Value)
+            cbolocorigen.Text = Convert.ToString(dgvDatos.Item(6, dgvDatos.CurrentCell.RowIndex).Value)
+            txtobserva.Text = Convert.ToString(dgvDatos.Item(7, dgvDatos.CurrentCell.RowIndex).Value)
+            cboEstado.Text = Convert.ToString(dgvDatos.Item(8, dgvDatos.CurrentCell.RowIndex).Value)
 
 
         Catch ex As Exception
