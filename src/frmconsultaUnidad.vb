@@ -2,7 +2,7 @@ Public Class frmconsultaUnidad
     Dim Ctrl As New clsBd
     Private Sub btnMenu_Click(sender As Object, e As EventArgs) Handles btnMenu.Click
         ' Each toggle drops the filter controls, so a filter button must rebuild them.
-        grupoFiltro.Controls.Clear()
+        LimpiarFiltro()
         ' The button caption doubles as the expanded/collapsed state flag.
         If btnMenu.Text = ">>" Then
             btnMenu.Text = "<<"
@@ -42,6 +42,7 @@ Public Class frmconsultaUnidad
         GrupoControl.Height = 62
         grupoFiltro.Visible = True
         btnMenu.Text = ">>"
+        LimpiarFiltro()
 
         Dim btn As New Button
         Dim txt As New TextBox
@@ -71,6 +72,12 @@ Public Class frmconsultaUnidad
         GrupoControl.Height = 62
         btnMenu.Text = ">>"
         Ctrl.LLenarGridview(dgvUnidad, Sql)
+    End Sub
+
+    Private Sub LimpiarFiltro()
+        Do While grupoFiltro.Controls.Count > 0
+            grupoFiltro.Controls(0).Dispose()
+        Loop
     End Sub
 
     Private Sub btncerrar_Click(sender As Object, e As EventArgs) Handles btncerrar.Click
