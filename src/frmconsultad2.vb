@@ -81,6 +81,11 @@ Public Class frmconsultad2
         Catch ex As Exception
             'Excepción
             MsgBox(ex.Message, MsgBoxStyle.Critical, "Error al exportar a Excel")
+            If xlsApp IsNot Nothing Then
+                xlsApp.DisplayAlerts = False
+                xlsApp.Quit()
+                xlsApp = Nothing
+            End If
         End Try
     End Sub
 End Class
