@@ -26,7 +26,7 @@ Public Class FrmSalidaxPedido
 
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
         Dim uig As Long
-        uig = cls.buscarCodigo("Select loc_id from Locales where loc_TipoArea  ='Almacen'")
+        uig = cls.buscarCodigo("Select loc_id from Locales where loc_TipoArea  ='Almacen' And loc_nombre='" & Replace(FrmGuiaDespacho.Cboalmacen.Text, "'", "''") & "'")
         Dim igar As Long
         ' Val returns 0 when the guide label holds no number.
         igar = Val(FrmGuiaDespacho.lblid.Text)
