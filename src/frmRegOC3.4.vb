@@ -39,7 +39,7 @@ Partial Public Class FrmRegOC3
 
             End If
 
-            If r.Cells(8).Value = "Servicio" Then
+            If r.Cells(9).Value = "Servicio" Then
                 r.DefaultCellStyle.BackColor = Color.LightCyan
 
             Else
@@ -85,7 +85,7 @@ Partial Public Class FrmRegOC3
 
             Dim estado As String = DgvPedidos.Item(7, DgvPedidos.CurrentCell.RowIndex).Value
             If UCase(estado) = "OC" Or UCase(estado) = "AUTORIZADO" Then
-                TxtNroC.Text = DgvPedidos.Item(1, DgvPedidos.CurrentCell.RowIndex).Value
+                TxtNroC.Text = cls.buscarDato("Select ped_NroCompra from pedidostaller where ped_id=" & Val(LblpedID.Text))
             Else
                 TxtNroC.Text = "(Automático)"
             End If
@@ -175,8 +175,9 @@ Partial Public Class FrmRegOC3
 
     Private Sub btnmodifica_Click(sender As Object, e As EventArgs) Handles btnmodifica.Click
         If DgvCompras.Rows.Count = 0 Then Exit Sub
+        Dim ocid As Long = Val(LblcomID.Text.Trim)
+        If ocid = 0 Then Exit Sub
         grpOC.Visible = True
-        Dim ocid As Long = LblcomID.Text.Trim
 
         ' The header comes back as one string split on '|', so four fields are expected. A '|'
         ' inside the supplier name would shift the fields.
