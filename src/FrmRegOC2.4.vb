@@ -25,7 +25,7 @@ Partial Public Class FrmRegOC2
         Dim dato As String = CboProveedor.Text
         Dim array() As String = dato.Split("'")
         If array.Length > 3 Then
-            dato = array(0) & "''" & array(1) & "''" & array(2) & "''" & array(3)
+            dato = dato.Replace("'", "''")
         ElseIf array.Length > 2 Then
             dato = array(0) & "''" & array(1) & "''" & array(2)
         ElseIf array.Length > 1 Then
