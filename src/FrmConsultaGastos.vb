@@ -107,6 +107,8 @@ Public Class FrmConsultaGastos
         Catch ex As Exception
             ' 16 shows the critical-error icon.
             Me.Cursor = Cursors.Default
+            xlsX.DisplayAlerts = False
+            xlsX.Quit()
             MsgBox(ex.Message, 16, "Error al exportar a Excel")
         End Try
     End Sub

@@ -109,6 +109,9 @@ Public Class FrmConsultaLocales
             aplicacion = Nothing
             Me.Cursor = Cursors.Default
         Catch ex As Exception
+            Me.Cursor = Cursors.Default
+            aplicacion.DisplayAlerts = False
+            aplicacion.Quit()
             MsgBox(ex.Message, MsgBoxStyle.Critical, "Error al exportar a Excel")
         End Try
     End Sub

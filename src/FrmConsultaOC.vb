@@ -491,6 +491,9 @@ Public Class FrmConsultaOC
             aplic = Nothing
             Me.Cursor = Cursors.Default
         Catch ex As Exception
+            Me.Cursor = Cursors.Default
+            aplic.DisplayAlerts = False
+            aplic.Quit()
             MsgBox(ex.Message, MsgBoxStyle.Critical, "Error al exportar a Excel")
         End Try
     End Sub

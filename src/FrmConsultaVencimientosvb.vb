@@ -79,6 +79,8 @@ Public Class FrmConsultaVencimientosvb
             Excel = Nothing
         Catch ex As Exception
 
+            Excel.DisplayAlerts = False
+            Excel.Quit()
             MsgBox(ex.Message, MsgBoxStyle.Critical, "Error al exportar a Excel")
         End Try
     End Sub

@@ -205,6 +205,9 @@ Public Class FrmKardex
             ObjetoExcel = Nothing
             Cursor = Cursors.Default
         Catch ex As Exception
+            Cursor = Cursors.Default
+            ObjetoExcel.DisplayAlerts = False
+            ObjetoExcel.Quit()
             MsgBox(ex.Message, MsgBoxStyle.Critical, "Error al exportar a Excel")
         End Try
     End Sub

@@ -345,6 +345,9 @@ Public Class FrmProveedor
             appExcel = Nothing
             Me.Cursor = Cursors.Default
         Catch ex As Exception
+            Me.Cursor = Cursors.Default
+            appExcel.DisplayAlerts = False
+            appExcel.Quit()
             MsgBox(ex.Message, vbOKOnly + vbCritical, "Error al exportar a Excel")
         End Try
     End Sub

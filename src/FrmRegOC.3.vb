@@ -282,6 +282,10 @@ Partial Public Class FrmRegOC
 
 
         Catch ex As Exception
+            If xapplication IsNot Nothing Then
+                xapplication.DisplayAlerts = False
+                xapplication.Quit()
+            End If
             MsgBox(ex.Message, MsgBoxStyle.Critical, "Error al exportar a Excel")
         End Try
 

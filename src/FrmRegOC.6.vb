@@ -110,6 +110,9 @@ Partial Public Class FrmRegOC
             app = Nothing
             Me.Cursor = Cursors.Default
         Catch ex As Exception
+            Me.Cursor = Cursors.Default
+            app.DisplayAlerts = False
+            app.Quit()
             MsgBox(ex.Message, MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "Error al exportar a Excel")
         End Try
     End Sub

@@ -310,6 +310,9 @@ Partial Public Class FrmRegPedidos
             xlApp = Nothing
             Me.Cursor = Cursors.Default
         Catch ex As Exception
+            Me.Cursor = Cursors.Default
+            xlApp.DisplayAlerts = False
+            xlApp.Quit()
             MsgBox(ex.Message, MsgBoxStyle.Critical, "Error al exportar a Excel")
         End Try
     End Sub

@@ -233,6 +233,9 @@ Public Class FrmRegUnidades
             ExApp = Nothing
             Me.Cursor = Cursors.Arrow
         Catch ex As Exception
+            Me.Cursor = Cursors.Default
+            ExApp.DisplayAlerts = False
+            ExApp.Quit()
             MsgBox(ex.Message, vbCritical, "Error al exportar a Excel")
         End Try
     End Sub

@@ -339,6 +339,8 @@ Public Class FrmRegistroKM
             Me.Cursor = Cursors.Default
         Catch ex As Exception
             Me.Cursor = Cursors.Default
+            exApp.DisplayAlerts = False
+            exApp.Quit()
             MsgBox(ex.Message, MsgBoxStyle.Critical, "Error al exportar a Excel")
 
         End Try

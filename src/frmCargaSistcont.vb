@@ -109,6 +109,9 @@ Public Class frmCargaSistcont
             excel = Nothing
             Me.Cursor = Cursors.Default
         Catch ex As Exception
+            Me.Cursor = Cursors.Default
+            excel.DisplayAlerts = False
+            excel.Quit()
             MsgBox(ex.Message, MsgBoxStyle.Critical, "Error al exportar a Excel")
         End Try
     End Sub

@@ -231,6 +231,9 @@ Public Class frmControlD2
 
 
         Catch ex As Exception
+            Cursor = Cursors.Default
+            oExcel.DisplayAlerts = False
+            oExcel.Quit()
             MsgBox(ex.Message, MsgBoxStyle.Critical, "Error al exportar a Excel")
         End Try
 

@@ -124,6 +124,9 @@ Public Class frmHistoricoBus
             Me.Cursor = Cursors.Default
 
         Catch ex As Exception
+            Me.Cursor = Cursors.Default
+            NroHoja.DisplayAlerts = False
+            NroHoja.Quit()
             MsgBox(ex.Message, MsgBoxStyle.Critical, "Error al exportar a Excel")
         End Try
     End Sub
@@ -326,6 +329,9 @@ Public Class frmHistoricoBus
             Me.Cursor = Cursors.Default
 
         Catch ex As Exception
+            Me.Cursor = Cursors.Default
+            NroHoja.DisplayAlerts = False
+            NroHoja.Quit()
             MsgBox(ex.Message, MsgBoxStyle.Critical, "Error al exportar a Excel")
         End Try
 
