@@ -143,7 +143,7 @@ Public Class FrmAsignacionArticulos
             ' the code box as it is.
             Dim xprecio As Double = CDbl(txtcosto.Text)
             Dim xtotal As Double = CDbl(txtcosto.Text) * Val(TxtCantidad.Text)
-            cad = xalmacen & "," & Xnumero & ",'" & Xfecha & "'," & xtipo_mov_id & "," & xart & "," & xcant & "," & xprecio & "," & area_id & "," & area_in_id
+            cad = xalmacen & "," & Xnumero & ",'" & Xfecha & "'," & xtipo_mov_id & "," & xart & "," & xcant.ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & xprecio.ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & area_id & "," & area_in_id
             cls.actualizaDato("spInventario_Insert " & cad)
             verDatos()
             renewdtped()

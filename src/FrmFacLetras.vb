@@ -192,7 +192,7 @@ Public Class FrmFacLetras
         vest = "GENERADA"
         ''---------inserta encabezados-------------------------------------
 
-        cad = "UPDATE LETRAS SET Let_Importe=" & impLet & ", Let_Moneda='" & Replace(monLet, "'", "''") & "' , Let_FecVence='" & VenLet & "', Let_Estado='" & vest & "', Let_Sede='" & Replace(sedeLet, "'", "''") & "' Where Let_id=" & idLet
+        cad = "UPDATE LETRAS SET Let_Importe=" & impLet.ToString(System.Globalization.CultureInfo.InvariantCulture) & ", Let_Moneda='" & Replace(monLet, "'", "''") & "' , Let_FecVence='" & VenLet & "', Let_Estado='" & vest & "', Let_Sede='" & Replace(sedeLet, "'", "''") & "' Where Let_id=" & idLet
         cls.actualizaDato(cad)
 
         '------------DETALLE COMPRAS A LETRAS --------------------------
@@ -211,7 +211,7 @@ Public Class FrmFacLetras
                 ImpDetalle = DgvFac.Rows(j).Cells("Monto").Value
 
                 idDetalle = cls.generarCodigo("Select isnull(max(OcLet_id),1) from DetalleOcLetras")
-                cad = "INSERT INTO DetalleOcLetras (OcLet_Id,OCLet_LetId,OcLet_OcId,OcLet_Importe) Values (" & idDetalle & "," & idLet & "," & IdOc & "," & ImpDetalle & ")"
+                cad = "INSERT INTO DetalleOcLetras (OcLet_Id,OCLet_LetId,OcLet_OcId,OcLet_Importe) Values (" & idDetalle & "," & idLet & "," & IdOc & "," & ImpDetalle.ToString(System.Globalization.CultureInfo.InvariantCulture) & ")"
                 cls.actualizaDato(cad)
             End If
         Next

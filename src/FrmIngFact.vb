@@ -181,10 +181,10 @@ Public Class FrmIngFact
     End Sub
 
     ''' <summary>
-    ''' The Date arrives as a String, so the lookup key follows the thread culture.
+    ''' The Date arrives as culture text, so it is read back and looked up as yyyyMMdd.
     ''' </summary>
     Private Sub ObtenerTC(ByVal Fecha As String)
-        cad = "Select tc_venta From TipoCambio Where tc_fecha='" & Fecha & "'"
+        cad = "Select tc_venta From TipoCambio Where tc_fecha='" & Format(CDate(Fecha), "yyyyMMdd") & "'"
         tcdoc = cls.buscarDato(cad)
     End Sub
 

@@ -90,7 +90,7 @@ Public Class FrmLetras
             Importe -= importe1
             cad = "DELETE DetalleOcLetras where OcLet_id=" & ID
             cls.actualizaDato(cad)
-            cad = "UPDATE LETRAS SET Let_Importe=" & Importe & " where Let_id= " & IdLet
+            cad = "UPDATE LETRAS SET Let_Importe=" & Importe.ToString(System.Globalization.CultureInfo.InvariantCulture) & " where Let_id= " & IdLet
             cls.actualizaDato(cad)
             FrmFacLetras.BtnMostrar_Click(sender, e)
         End If

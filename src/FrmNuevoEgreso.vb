@@ -79,7 +79,7 @@ Public Class FrmNuevoEgreso
 
         ' Values must stay in the positional order spEgresos_insert expects. Text values have
         ' single quotes doubled and are wrapped in quotes; numbers go in unquoted.
-        sql = xid & ",'" & xfecha & "'," & xccostos & "," & refdoc & "," & xtpegr & "," & xtpdoc & ",'" & Replace(Serie, "'", "''") & "','" & Replace(nrodoc, "'", "''") & "','" & Replace(descrip, "'", "''") & "'," & xmonto & "," & Xdetraccion & "," & XRetencion & ",'" & Replace(xloc, "'", "''") & "','" & Replace(xUsuario, "'", "''") & "'"
+        sql = xid & ",'" & xfecha & "'," & xccostos & "," & refdoc & "," & xtpegr & "," & xtpdoc & ",'" & Replace(Serie, "'", "''") & "','" & Replace(nrodoc, "'", "''") & "','" & Replace(descrip, "'", "''") & "'," & xmonto.ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & Xdetraccion.ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & XRetencion.ToString(System.Globalization.CultureInfo.InvariantCulture) & ",'" & Replace(xloc, "'", "''") & "','" & Replace(xUsuario, "'", "''") & "'"
 
         ' The procedure's result replaces the shown expense number. lbl_id starts as "000", so xid
         ' is 0 unless the caller sets the label first.

@@ -90,7 +90,7 @@ Partial Public Class FrmRegOC
         idproveedor = cls.buscarid("Select prov_id From Proveedores where prov_doc='" & Replace(xruc, "'", "''") & "'")
         cad = "UPDATE COMPRAS SET Oc_fechaorden='" & fechaorden & "',Oc_prov_id=" & idproveedor & ",Oc_tipomoneda='" &
             xtipomoneda & "', Oc_formapago_id=" & xid_fpago & ", Oc_dtformapago='" & Replace(xdetfpago, "'", "''") & "', Oc_nropagos=" & nnrocot &
-            ", Oc_NroCotProv='" & Replace(ncotizaprv, "'", "''") & "', Oc_tc=" & ntc & " ,Oc_estado='OC', Oc_Serie='" & xano & "' where oc_id=" & nroc
+            ", Oc_NroCotProv='" & Replace(ncotizaprv, "'", "''") & "', Oc_tc=" & ntc.ToString(System.Globalization.CultureInfo.InvariantCulture) & " ,Oc_estado='OC', Oc_Serie='" & xano & "' where oc_id=" & nroc
         cls.actualizaDato(cad)
         ' Actualizar pedidostaller
         Dim xped As Long
@@ -166,7 +166,7 @@ Partial Public Class FrmRegOC
                 ' form.
                 cad = "INSERT ProvisionPagos vALUES (" & p & " , '" & xfecha & "' , " & ncc &
                       " , '" & nroc & "' , " & idproveedor & " , " & xmontoadelantado & " ,'', '" & textdias &
-                      "' , '" & xfechaact & "' , '" & xtipomoneda & "' , " & nimpcuota & ", '" & estado &
+                      "' , '" & xfechaact & "' , '" & xtipomoneda & "' , " & nimpcuota.ToString(System.Globalization.CultureInfo.InvariantCulture) & ", '" & estado &
                       "' , " & norden & " ,'" & pedido & "','PENDIENTE'," & i & ",'" & Replace(xFpago, "'", "''") & "','" & Replace(xtipoped, "'", "''") & "',0)"
                 cls.actualizaDato(cad)
             End If
@@ -226,7 +226,7 @@ Partial Public Class FrmRegOC
         Dim vec As Long
         vec = cls.generarCodigo(cad)
         cad = "INSERT ProvisionPagos vALUES (" & vec & " , '" & xfecha & "' , " & nid & " , '" & npedido &
-              "' , " & nprov & " , " & xmontoadelantado & " ,'', '" & Replace(xModoPago, "'", "''") & "' , '" & xfechaact & "' , '" & estadopago & "' , " & monto & ", '" & estado & "' , " & norden & " ,'" & pedido & "','PENDIENTE',0,'','" & Replace(xtab.Rows(0).Item(4) & "", "'", "''") & "',0)"
+              "' , " & nprov & " , " & xmontoadelantado & " ,'', '" & Replace(xModoPago, "'", "''") & "' , '" & xfechaact & "' , '" & estadopago & "' , " & monto.ToString(System.Globalization.CultureInfo.InvariantCulture) & ", '" & estado & "' , " & norden & " ,'" & pedido & "','PENDIENTE',0,'','" & Replace(xtab.Rows(0).Item(4) & "", "'", "''") & "',0)"
         cls.actualizaDato(cad)
 
     End Sub

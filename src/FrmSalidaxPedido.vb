@@ -52,7 +52,7 @@ Public Class FrmSalidaxPedido
                     Precio = CDbl(fr.Cells(4).Value)
                     ' Positional arguments for spInventario_Insert; this order must match the
                     ' procedure's parameter order.
-                    cad = uig & "," & igar & ",'" & fec & "'," & cosing & "," & cantot & "," & cantplo & "," & Precio & "," & Area & "," & cos
+                    cad = uig & "," & igar & ",'" & fec & "'," & cosing & "," & cantot & "," & cantplo & "," & Precio.ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & Area & "," & cos
 
                     cls.actualizaDato("spInventario_Insert " & cad)
                 End If

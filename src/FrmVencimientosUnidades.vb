@@ -118,7 +118,7 @@ Public Class FrmVencimientosUnidades
         observacion = txtobservacion.Text.Replace("'", "''")
         ' The argument order must match spDocBuses_insert: id, vehicle id, control type id, start,
         ' expiry, cost, note and the fixed status 'Activo'.
-        cadena = Id & "," & m_UnidadTrans & "," & m_controlMtc & ",'" & fechaini & "','" & fechafin & "'," & costo & ",'" & observacion & "','Activo'"
+        cadena = Id & "," & m_UnidadTrans & "," & m_controlMtc & ",'" & fechaini & "','" & fechafin & "'," & costo.ToString(System.Globalization.CultureInfo.InvariantCulture) & ",'" & observacion & "','Activo'"
         ssql = "spDocBuses_insert " & cadena
         ' The procedure's return value is shown as the record id, and the grid is then reloaded so
         ' the colours are applied again.
