@@ -333,6 +333,17 @@ Public Class MovimientosTests
         Assert.Equal(15.0, StockArticulo(art))
         Assert.Equal({"Devolucion P9-IN1 Taller-Lurin Torres Vega Maria"}, mov.DgvGuiaSalida.Rows.Cast(Of DataGridViewRow).Where(Function(r) r.Cells("NumDoc").Value = "P9-IN1").Select(Function(r) String.Join(" ", {2, 3, 5, 6}.Select(Function(c) r.Cells(c).Value))))
         Assert.Equal({"15.00 6.00"}, FilasSql("Select CantTotal,PrecioProm From V_Kardex Where art_id=" & art & " And Descripcion='Compras'"))
+        ' The lines go to the warehouse chosen in the header, also when it is not the first one.
+        BdAlm.actualizaDato("Insert Locales Values (960,'Almacen Prueba','Almacen','Almacen','Activo','','','Logistica',1)")
+        ConDialogo(Of FrmAsignacionArticulos)(Sub() mov.btnagregarinput.PerformClick(),
+            Sub(f)
+                Cabecera(f, "Devolucion", "P9-IN2")
+                f.Cboalmacen.Text = "Almacen Prueba"
+                f.BtnGuardar.PerformClick()
+                Linea(f.Txtart_id, f.txtcosto, f.TxtCantidad, f.BtnAdd, "8", "2")
+                f.BtnCerrar.PerformClick()
+            End Sub)
+        Assert.Equal({"Almacen Central 15.00", "Almacen Prueba 2.00"}, FilasSql("Select Almacen,Stock From V_ArticuloAlmacen Where art_id=" & art & " Order by loc_id"))
     End Sub
 
     <Fact>
@@ -353,6 +364,7 @@ Public Class MovimientosTests
             End Sub)
         Assert.Equal(6.0, StockArticulo(art))
         Assert.Equal({"Asignacion a Personal 0 Torres Vega Maria"}, FilasSql("Select Motivo,NroOt,observa From V_MovInventario Where Numdoc Like 'P9-%'"))
+        Assert.Equal(BdAlm.buscarDato("Select emp_id From v_empleados Where emp_datos='Torres Vega Maria'"), BdAlm.buscarDato("Select movinv_emp_id From MovInventario Where movinv_numdoc='P9-OUT1'"))
         Assert.Equal({"4.00 5.00 6.00"}, FilasSql("Select CantSal,PrecioSal,CantTotal From V_Kardex Where art_id=" & art & " And Descripcion='Ventas'"))
     End Sub
 

@@ -55,6 +55,7 @@ Public Class EgresosTests
         Dim f = AbrirEgresos()
         ConDialogo(Of FrmNuevoEgreso)(Sub() f.btnNuevo.PerformClick(), Sub(n)
                                                                           Llenar(n, "100", "10")
+                                                                          Assert.Equal("90", n.lblNeto.Text)
                                                                           n.btnguardar.PerformClick()
                                                                       End Sub)
         Assert.Equal({"Caja Chica 123 100.00 90.00"}, Filas(f))
@@ -278,6 +279,8 @@ Public Class LetrasTests
         l.TxtLGiro.Text = "Lima"
         l.DtpFGiro.Value = #4/1/2025 9:15:00 AM#
         l.DtpFVence.Value = #5/15/2025#
+        Assert.Equal({"Desea Programar el Documento para su Pago?"}, ConMensajes(Sub() l.BtnGuarda.PerformClick(), DialogResult.Cancel))
+        Assert.Equal(0, cls.buscarDato("Select count(*) From ProvisionPagos Where prov_formapago='Letras' And prov_prov_id=900"))
         Assert.Equal({"Desea Programar el Documento para su Pago?", "Se Programo el Documento para su Pago"}, ConMensajes(Sub() l.BtnGuarda.PerformClick()))
         Assert.Equal("PROVISION L-001 15/05/2025", cls.buscarDatostr("Select Let_Estado+' '+Let_Numero+' '+Convert(varchar(10),Let_FecVence,103) From Letras Where Let_id=" & idLet))
         Assert.Equal("1500.00 15/05/2025", cls.buscarDatostr("Select Cast(IPago as varchar(20))+' '+Convert(varchar(10),FPago,103) From V_Letras Where Id=" & idLet))
@@ -312,6 +315,7 @@ Public Class LetrasTests
     Public Sub SinFacturaMarcadaNoSeGeneraLetra()
         Dim f = AbrirMarzo()
         Assert.Equal({"SELECCIONE POR LO MENOS UNA FACTURA"}, ConMensajes(Sub() f.BtnGenLetra.PerformClick()))
+        Assert.Equal(0, cls.buscarDato("Select count(*) From Letras Where Let_Prov_id=900"))
         f.BtnCancelar.PerformClick()
         Assert.Equal(0, cls.buscarDato("Select count(*) From Letras Where Let_Prov_id=900"))
         f.Close()

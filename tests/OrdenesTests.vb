@@ -183,6 +183,11 @@ Public Class ActividadesOtTests
         f.DgvDatos.CurrentCell = f.DgvDatos.Rows(1).Cells(1)
         Assert.Equal({"Desea Elminar Actividad Seleccionada?", "Actividad Eliminada"}, ConMensajes(Sub() f.BtnEliminar.PerformClick(), DialogResult.Yes))
         Assert.Equal({"Frenos prueba"}, Columna(f.DgvDatos, "Actividad"))
+        ' With no activity listed, Eliminar deletes none that is hidden.
+        f.RdbProceso.Checked = True
+        Assert.Empty(ConMensajes(Sub() f.BtnEliminar.PerformClick(), DialogResult.Yes))
+        f.RdbPendiente.Checked = True
+        Assert.Equal({"Frenos prueba"}, Columna(f.DgvDatos, "Actividad"))
     End Sub
 
     <Fact>

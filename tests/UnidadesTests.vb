@@ -166,6 +166,11 @@ Public Class UnidadesTests
         f.grupoFiltro.Controls(1).Text = "U900"
         CType(f.grupoFiltro.Controls(0), Button).PerformClick()
         Assert.Equal({"ZZ9-900"}, Columna(f.dgvUnidad, "Placa"))
+        f.btntodos.PerformClick()
+        f.btnCodigo.PerformClick()
+        f.grupoFiltro.Controls.OfType(Of TextBox).Single().Text = "U900"
+        f.grupoFiltro.Controls.OfType(Of Button).Single(Function(b) b.Text = "Mostrar").PerformClick()
+        Assert.Equal({"ZZ9-900"}, Columna(f.dgvUnidad, "Placa"))
     End Sub
 
     <Fact>
@@ -252,8 +257,8 @@ Public Class KilometrajeTests
         EjecutarSql("Insert Into ControlKM (ckm_bus_id,ckm_fecha,ckm_km,ckm_us_id) Values (900,'20260110 08:00',1000,1)")
     End Sub
 
-    Private Shared Sub Editar(dgv As DataGridView, col As Integer, valor As String)
-        dgv.CurrentCell = dgv(col, 0)
+    Private Shared Sub Editar(dgv As DataGridView, col As Integer, valor As String, Optional fila As Integer = 0)
+        dgv.CurrentCell = dgv(col, fila)
         dgv.BeginEdit(True)
         dgv.EditingControl.Text = valor
         dgv.EndEdit()
@@ -265,6 +270,8 @@ Public Class KilometrajeTests
         Dim f = Formas.FrmRegistroKM
         Editar(f.DgvRegKM, 0, "ZZ9-900")
         Assert.Equal({"Lima", "Minera Norte", "1000"}, {"" & f.DgvRegKM(2, 0).Value, "" & f.DgvRegKM(3, 0).Value, "" & f.DgvRegKM(4, 0).Value})
+        ' A plate in the next row does not change the bus of the first row's reading.
+        Editar(f.DgvRegKM, 0, "C5A-951", 1)
         Assert.Equal({"Revisar KM es menor que el anteior registrado"}, ConMensajes(Sub() Editar(f.DgvRegKM, 1, "900")))
         Assert.Empty(ConMensajes(Sub() Editar(f.DgvRegKM, 1, "1500")))
         Assert.Equal({"1000.00", "1500.00"}, LlenarTabla("Select ckm_km From ControlKM Where ckm_bus_id=900 Order by ckm_km").Rows.Cast(Of DataRow).Select(Function(r) CStr("" & r(0))))
@@ -438,6 +445,10 @@ Public Class RutasTests
         f.txtkms.Text = "300" : f.cbolocorigen.Text = "Terminal Lima" : f.cboEstado.Text = "Activo"
         f.btnguardar.PerformClick()
         Assert.Equal("ICA-LIM|Ica|Lima|300.00", EjecutarSql("Select codigo + '|' + Origen + '|' + destino + '|' + cast(distanciakms as varchar) From V_Tramos Where Nombre='Prueba Ica - Lima'"))
+        ' Saving again updates the record shown instead of inserting another.
+        Dim tramos = EjecutarSql("Select count(*) From Tramos")
+        f.btnguardar.PerformClick()
+        Assert.Equal(tramos, EjecutarSql("Select count(*) From Tramos"))
         f.btncancelar.PerformClick()
         Elegir(f.dgvDatos, "tramo", "Prueba Ica - Lima")
         f.txtkms.Text = "305" : f.cboEstado.Text = "Inactivo"
