@@ -1,4 +1,4 @@
-' J39-J53: articles, receipts, invoices, stock moves, dispatches and the kardex.
+' Articles, receipts, invoices, stock moves, dispatches and the kardex.
 Friend Module DatosAlmacen
     Function BdAlm() As clsBd
         Return New clsBd
@@ -51,7 +51,7 @@ Friend Module DatosAlmacen
     End Function
 End Module
 
-' J39 articles and their per-warehouse rows, J40 article classes.
+' Articles and their per-warehouse rows, article classes.
 Public Class ArticulosTests
     Implements IDisposable
 
@@ -147,7 +147,7 @@ Public Class ArticulosTests
     End Sub
 End Class
 
-' J41 receive goods with the supplier's guide, J42 its invoice and returns, J43 an OC substantiated by several documents.
+' Receive goods with the supplier's guide, its invoice and returns, an OC substantiated by several documents.
 Public Class RecepcionTests
     Implements IDisposable
     Private ReadOnly arts As Integer()
@@ -273,7 +273,7 @@ Public Class RecepcionTests
     End Sub
 End Class
 
-' J44 stock entries and exits, J45 dispatch to an OT, J46 transfer between warehouses.
+' Stock entries and exits, dispatch to an OT, transfer between warehouses.
 Public Class MovimientosTests
     Implements IDisposable
     Private ReadOnly art As Integer
@@ -447,7 +447,7 @@ Public Class MovimientosTests
     End Sub
 End Class
 
-' J47-J53: the valued kardex, its corrections, balances, cost of sales, parts per plate, accounting outputs and historic purchases.
+' The valued kardex, its corrections, balances, cost of sales, parts per plate, accounting outputs and historic purchases.
 Public Class KardexTests
     Implements IDisposable
     Private ReadOnly art As Integer

@@ -1,6 +1,6 @@
 Imports System.IO
 
-' J27-J38: requisitions, quotations, purchase orders, instalments, printing, authorization, suppliers and purchases.
+' Requisitions, quotations, purchase orders, instalments, printing, authorization, suppliers and purchases.
 Public Module DatosCompras
     Public Sub LimpiarCompras(cls As clsBd)
         cls.actualizaDato("Delete ProvisionPagos Where prov_id>=900 Or prov_origen_id In (Select cast(oc_id as varchar) From Compras Where oc_id>=900 Or oc_ped_id>=900)")
@@ -42,7 +42,7 @@ Public Module DatosCompras
     End Function
 End Module
 
-' J27 requisitions, J28 their status report, J29 tracking them by state.
+' Requisitions, their status report, tracking them by state.
 Public Class PedidosTests
     Implements IDisposable
 
@@ -250,7 +250,7 @@ Public Class PedidosTests
     End Sub
 End Class
 
-' J30 quoting requisitions (FrmRegOC2).
+' Quoting requisitions (FrmRegOC2).
 Public Class CotizacionTests
     Implements IDisposable
 
@@ -367,7 +367,7 @@ Public Class CotizacionTests
     End Sub
 End Class
 
-' J31 direct purchase orders on one's own requisitions (FrmRegOC3).
+' Direct purchase orders on one's own requisitions (FrmRegOC3).
 Public Class OrdenDirectaTests
     Implements IDisposable
 
@@ -420,7 +420,7 @@ Public Class OrdenDirectaTests
     End Sub
 End Class
 
-' J32 OC conditions, J33 payment instalments, J34 printing an OC (FrmRegOC, FrmeditarProv, frmRepOC).
+' OC conditions, payment instalments, printing an OC (FrmRegOC, FrmeditarProv, frmRepOC).
 Public Class OrdenCompraTests
     Implements IDisposable
 
@@ -656,7 +656,7 @@ Public Class OrdenCompraTests
     End Sub
 End Class
 
-' J35 authorizing, verifying, annulling and recovering OCs, with the site check and the fuel panel (FrmConsultaOC).
+' Authorizing, verifying, annulling and recovering OCs, with the site check and the fuel panel (FrmConsultaOC).
 Public Class AutorizacionTests
     Implements IDisposable
 
@@ -758,7 +758,7 @@ Public Class AutorizacionTests
     End Sub
 End Class
 
-' J36 suppliers and their bank accounts (FrmProveedor, frmCuentaproveedor).
+' Suppliers and their bank accounts (FrmProveedor, frmCuentaproveedor).
 Public Class ProveedoresTests
     Implements IDisposable
 
@@ -839,7 +839,7 @@ Public Class ProveedoresTests
     End Sub
 End Class
 
-' J37 purchases by date and warehouse (frmConsultaCompras, FrmCompras, FrmNuevoCompra), J38 correcting purchase documents (frmCCompras).
+' Purchases by date and warehouse (frmConsultaCompras, FrmCompras, FrmNuevoCompra), correcting purchase documents (frmCCompras).
 Public Class ConsultaComprasTests
     Implements IDisposable
 

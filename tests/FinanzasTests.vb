@@ -1,4 +1,4 @@
-' J59-J60: expenses (FrmEgresos, FrmNuevoEgreso, Frmcompraxpagar) and their report.
+' Expenses (FrmEgresos, FrmNuevoEgreso, Frmcompraxpagar) and their report.
 Public Class EgresosTests
     Implements IDisposable
 
@@ -135,7 +135,7 @@ Public Class EgresosTests
     End Sub
 End Class
 
-' J61: agency cash settlements (FrmLiquidaciones, FrmRegLiquidacion, FrmLocales).
+' Agency cash settlements (FrmLiquidaciones, FrmRegLiquidacion, FrmLocales).
 Public Class LiquidacionesTests
     Implements IDisposable
 
@@ -213,7 +213,7 @@ Public Class LiquidacionesTests
     End Sub
 End Class
 
-' J62: invoices grouped into bills of exchange (FrmFacLetras, FrmLetras).
+' Invoices grouped into bills of exchange (FrmFacLetras, FrmLetras).
 Public Class LetrasTests
     Implements IDisposable
 

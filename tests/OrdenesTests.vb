@@ -1,4 +1,4 @@
-' J03-J14 and the OT's parts: work orders, their activities, report, alerts, statistics and history.
+' Work orders, their activities, report and parts, alerts, statistics and history.
 Friend Module DatosOt
     Friend ReadOnly Property cls As clsBd
         Get
@@ -55,7 +55,7 @@ Friend Module DatosOt
     End Function
 End Module
 
-' J03 open an OT, J04 edit and conclude it.
+' Open an OT, edit and conclude it.
 Public Class OrdenTrabajoTests
     Implements IDisposable
 
@@ -126,7 +126,7 @@ Public Class OrdenTrabajoTests
     End Sub
 End Class
 
-' J05 plan an OT's activities (FrmOTActividad, FrmBuscarActividad, FrmOTdetalleAct, FrmCronometroActividad).
+' Plan an OT's activities (FrmOTActividad, FrmBuscarActividad, FrmOTdetalleAct, FrmCronometroActividad).
 Public Class ActividadesOtTests
     Implements IDisposable
 
@@ -216,7 +216,7 @@ Public Class ActividadesOtTests
     End Sub
 End Class
 
-' J06 activity concepts, J07 program a corrective maintenance.
+' Activity concepts, program a corrective maintenance.
 Public Class ConceptosYProgramacionTests
     Implements IDisposable
 
@@ -283,7 +283,7 @@ Public Class ConceptosYProgramacionTests
     End Sub
 End Class
 
-' J08 print the preliminary OT, and the parts issued to it (BtnRepuestos).
+' Print the preliminary OT, and the parts issued to it (BtnRepuestos).
 Public Class ReporteYRepuestosTests
     Implements IDisposable
 
@@ -334,7 +334,7 @@ Public Class ReporteYRepuestosTests
     End Sub
 End Class
 
-' J09 activities in process, J10 km alerts, J11 predictive alerts, J12 plan due dates by km.
+' Activities in process, km alerts, predictive alerts, plan due dates by km.
 Public Class AlertasTests
     Implements IDisposable
 
@@ -423,7 +423,7 @@ Public Class AlertasTests
     End Sub
 End Class
 
-' J13 maintenance statistics, J14 a unit's history.
+' Maintenance statistics, a unit's history.
 Public Class EstadisticasEHistoricoTests
     Implements IDisposable
 

@@ -1,7 +1,7 @@
 Imports System.IO
 Imports System.Reflection
 
-' J64-J70: employees, their documents, attendance, extra services, clients and sites.
+' Employees, their documents, attendance, extra services, clients and sites.
 Public Class EmpleadosTests
     Implements IDisposable
 
@@ -146,7 +146,7 @@ Public Class EmpleadosTests
     End Sub
 End Class
 
-' J66-J67: attendance of a site on 12/03/2030 (Tuesday), with its staff, rates and a client.
+' Attendance of a site on 12/03/2030 (Tuesday), with its staff, rates and a client.
 Public Class AsistenciaTests
     Implements IDisposable
 
@@ -277,7 +277,7 @@ Public Class AsistenciaTests
     End Sub
 End Class
 
-' J68: the extra services of March 2030 summed by site, client and person.
+' The extra services of March 2030 summed by site, client and person.
 Public Class AdicionalesTests
     Implements IDisposable
 
@@ -348,7 +348,7 @@ Public Class AdicionalesTests
     End Sub
 End Class
 
-' J69: clients by RUC or DNI.
+' Clients by RUC or DNI.
 Public Class ClientesTests
     Implements IDisposable
 
@@ -401,7 +401,7 @@ Public Class ClientesTests
     End Sub
 End Class
 
-' J70: sites and areas, listed, added, edited, annulled and exported.
+' Sites and areas, listed, added, edited, annulled and exported.
 Public Class LocalesTests
     Implements IDisposable
 

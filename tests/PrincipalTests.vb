@@ -1,4 +1,4 @@
-' J01 log in and J02 the OT board of the main window, with the users form.
+' Log in and the OT board of the main window, with the users form.
 Public Class PrincipalTests
     Implements IDisposable
 

@@ -1,6 +1,6 @@
 Imports System.IO
 
-' J54-J58: reports of purchases and spare-part issues per unit, daily issues per warehouse, dispatches and monthly spend.
+' Reports of purchases and spare-part issues per unit, daily issues per warehouse, dispatches and monthly spend.
 Public Class ReportesTests
     Implements IDisposable
 

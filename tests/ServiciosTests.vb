@@ -1,7 +1,7 @@
 Imports System.Configuration
 Imports System.Reflection
 
-' J63 exchange rates (FrmTipoCambio, ActualizarTC at the start) against the exchange-rate stand-in.
+' Exchange rates (FrmTipoCambio, ActualizarTC at the start) against the exchange-rate stand-in.
 Public Class TipoCambioTests
     Implements IDisposable
 
@@ -80,7 +80,7 @@ Public Class TipoCambioTests
     End Sub
 End Class
 
-' J21 diesel control: spCtrlD2, route sheets and fuel, GPS kilometres from the tracking stand-in, Excel export.
+' Diesel control: spCtrlD2, route sheets and fuel, GPS kilometres from the tracking stand-in, Excel export.
 Public Class ControlD2Tests
     Implements IDisposable
 

@@ -1,7 +1,7 @@
 Imports System.IO
 Imports Excel = Microsoft.Office.Interop.Excel
 
-' J15-J26, J71: units, their catalogues, documents, mileage, fuel and routes. Test data: buses 900+ (U9xx, ZZ9-9xx), names "Prueba ...".
+' Units, their catalogues, documents, mileage, fuel and routes. Test data: buses 900+ (U9xx, ZZ9-9xx), names "Prueba ...".
 Public MustInherit Class PruebaDeUnidades
     Implements IDisposable
 
