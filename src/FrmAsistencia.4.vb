@@ -215,9 +215,9 @@ Partial Friend Class FrmAsistencia
         DgvAsistencias.AlternatingRowsDefaultCellStyle.BackColor = Color.White
     End Sub
     Private Sub ExportaExcel()
-        Dim repotdoexc As New Microsoft.Office.Interop.Excel.Application
+        Dim aplicacion As New Microsoft.Office.Interop.Excel.Application
         Try
-            Dim libro As Microsoft.Office.Interop.Excel.Workbook = repotdoexc.Workbooks.Add
+            Dim libro As Microsoft.Office.Interop.Excel.Workbook = aplicacion.Workbooks.Add
             Dim hoja As Microsoft.Office.Interop.Excel.Worksheet
             hoja = libro.Worksheets.Add()
             Dim colum, fil As Integer
@@ -250,17 +250,17 @@ Partial Friend Class FrmAsistencia
             hoja.Columns.AutoFit()
             ' The workbook is left open for the user. Dropping the references does not close
             ' Excel.
-            repotdoexc.Application.Visible = True
+            aplicacion.Application.Visible = True
             hoja = Nothing
             libro = Nothing
-            repotdoexc = Nothing
+            aplicacion = Nothing
             Me.Cursor = Cursors.Default
         Catch ex As Exception
             Me.Cursor = Cursors.Default
-            If repotdoexc IsNot Nothing Then
-                repotdoexc.DisplayAlerts = False
-                repotdoexc.Quit()
-                repotdoexc = Nothing
+            If aplicacion IsNot Nothing Then
+                aplicacion.DisplayAlerts = False
+                aplicacion.Quit()
+                aplicacion = Nothing
             End If
             MsgBox(ex.Message, 16, "Error al exportar a Excel")
         End Try

@@ -18,10 +18,10 @@ Partial Public Class FrmRegOC2
             Exit Sub
         End If
 
-        Dim libroexcel As Excel.Application = New Excel.Application
+        Dim excelaplicacion As Excel.Application = New Excel.Application
         Try
 
-            Dim excellibro As Excel.Workbook = libroexcel.Workbooks.Add()
+            Dim excellibro As Excel.Workbook = excelaplicacion.Workbooks.Add()
             Dim excelhoja As Excel.Worksheet = excellibro.Worksheets.Add
 
             Dim filas As Integer
@@ -64,17 +64,17 @@ Partial Public Class FrmRegOC2
             Next
             excelhoja.Columns.AutoFit()
             ' The workbook is shown to the user and not saved; saving is left to them.
-            libroexcel.Application.Visible = True
+            excelaplicacion.Application.Visible = True
             excelhoja = Nothing
             excellibro = Nothing
-            libroexcel = Nothing
+            excelaplicacion = Nothing
             Cursor = Cursors.Default
         Catch ex As Exception
             Cursor = Cursors.Default
-            If libroexcel IsNot Nothing Then
-                libroexcel.DisplayAlerts = False
-                libroexcel.Quit()
-                libroexcel = Nothing
+            If excelaplicacion IsNot Nothing Then
+                excelaplicacion.DisplayAlerts = False
+                excelaplicacion.Quit()
+                excelaplicacion = Nothing
             End If
             MsgBox(ex.Message, MsgBoxStyle.Critical, "Error al exportar a Excel")
         End Try

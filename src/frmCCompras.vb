@@ -211,9 +211,9 @@ Public Class frmCCompras
 
     Private Sub ExportaExcel()
         Dim a As Integer
-        Dim x As Microsoft.Office.Interop.Excel.Application = New Microsoft.Office.Interop.Excel.Application()
+        Dim aplicacion As Microsoft.Office.Interop.Excel.Application = New Microsoft.Office.Interop.Excel.Application()
         Try
-            Dim book As Microsoft.Office.Interop.Excel.Workbook = x.Workbooks.Add
+            Dim book As Microsoft.Office.Interop.Excel.Workbook = aplicacion.Workbooks.Add
             Dim hoja As Microsoft.Office.Interop.Excel.Worksheet = book.Worksheets.Add
             ' exportar nombre de columnas 
             Dim iColCount As Integer = dgvDatos.ColumnCount
@@ -250,15 +250,15 @@ Public Class frmCCompras
             Loop Until a > 10000
             hoja.Columns.AutoFit()
             ' The workbook is left open and unsaved in a visible Excel window.
-            x.Application.Visible = True
+            aplicacion.Application.Visible = True
             hoja = Nothing
             book = Nothing
-            x = Nothing
+            aplicacion = Nothing
             Me.Cursor = Cursors.Default
         Catch ex As Exception
             Me.Cursor = Cursors.Default
-            x.DisplayAlerts = False
-            x.Quit()
+            aplicacion.DisplayAlerts = False
+            aplicacion.Quit()
             MsgBox(ex.Message, MsgBoxStyle.Critical, "Error al exportar a Excel")
         End Try
     End Sub

@@ -62,10 +62,10 @@ Public Class frmHistoricoBus
 
     Private Sub ExportaExcel()
         Dim i As Integer
-        Dim NroHoja As Microsoft.Office.Interop.Excel.Application = New Microsoft.Office.Interop.Excel.Application()
+        Dim aplicacion_excel As Microsoft.Office.Interop.Excel.Application = New Microsoft.Office.Interop.Excel.Application()
 
         Try
-            Dim libros_trabajo As Microsoft.Office.Interop.Excel.Workbook = NroHoja.Workbooks.Add
+            Dim libros_trabajo As Microsoft.Office.Interop.Excel.Workbook = aplicacion_excel.Workbooks.Add
             Dim hoja_trabajo As Microsoft.Office.Interop.Excel.Worksheet = libros_trabajo.Worksheets.Add()
             Dim JJ As Integer
             Dim Columnas As Integer
@@ -115,18 +115,18 @@ Public Class frmHistoricoBus
             hoja_trabajo.Columns.AutoFit()
             ' Making Excel visible hands the workbook to the user. Clearing the variables below
             ' only drops this form's references and leaves Excel open.
-            NroHoja.Application.Visible = True
+            aplicacion_excel.Application.Visible = True
 
             hoja_trabajo = Nothing
             libros_trabajo = Nothing
-            NroHoja = Nothing
+            aplicacion_excel = Nothing
 
             Me.Cursor = Cursors.Default
 
         Catch ex As Exception
             Me.Cursor = Cursors.Default
-            NroHoja.DisplayAlerts = False
-            NroHoja.Quit()
+            aplicacion_excel.DisplayAlerts = False
+            aplicacion_excel.Quit()
             MsgBox(ex.Message, MsgBoxStyle.Critical, "Error al exportar a Excel")
         End Try
     End Sub
@@ -276,10 +276,10 @@ Public Class frmHistoricoBus
 
     Private Sub btnexportarH_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnexportarH.Click
         Dim i As Integer
-        Dim NroHoja As Microsoft.Office.Interop.Excel.Application = New Microsoft.Office.Interop.Excel.Application()
+        Dim aplicacion_excel As Microsoft.Office.Interop.Excel.Application = New Microsoft.Office.Interop.Excel.Application()
 
         Try
-            Dim libros_trabajo As Microsoft.Office.Interop.Excel.Workbook = NroHoja.Workbooks.Add
+            Dim libros_trabajo As Microsoft.Office.Interop.Excel.Workbook = aplicacion_excel.Workbooks.Add
             Dim hoja_trabajo As Microsoft.Office.Interop.Excel.Worksheet = libros_trabajo.Worksheets.Add()
             Dim JJ As Integer
             Dim Columnas As Integer
@@ -320,18 +320,18 @@ Public Class frmHistoricoBus
             Next
 
             hoja_trabajo.Columns.AutoFit()
-            NroHoja.Application.Visible = True
+            aplicacion_excel.Application.Visible = True
 
             hoja_trabajo = Nothing
             libros_trabajo = Nothing
-            NroHoja = Nothing
+            aplicacion_excel = Nothing
 
             Me.Cursor = Cursors.Default
 
         Catch ex As Exception
             Me.Cursor = Cursors.Default
-            NroHoja.DisplayAlerts = False
-            NroHoja.Quit()
+            aplicacion_excel.DisplayAlerts = False
+            aplicacion_excel.Quit()
             MsgBox(ex.Message, MsgBoxStyle.Critical, "Error al exportar a Excel")
         End Try
 
