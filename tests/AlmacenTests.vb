@@ -572,6 +572,10 @@ Public Class KardexTests
 
     <Fact>
     Public Sub SalidasPorCuentaContable()
+        ' An exit from another warehouse in the period stays out of Almacen Central's entry.
+        BdAlm.actualizaDato("Insert Locales Values (960,'Almacen Prueba','Almacen','Almacen','Activo','','','Logistica',1)")
+        BdAlm.actualizaDato("spInventario_Insert 960,0,'20261110',1," & art & ",5,8,0,0")
+        BdAlm.actualizaDato("spInventario_Insert 960,0,'20261111',2," & art & ",2,0,0,1")
         Formas.MDIPrincipal.CuentasSistContableToolStripMenuItem.PerformClick()
         Dim f = Formas.frmCargaSistcont
         f.CboAlmacen.Text = "Almacen Central"

@@ -801,6 +801,8 @@ Public Class ProveedoresTests
                           f.CboDiaPago.Text = "Viernes"
                           f.btnguardar.PerformClick()
                           Assert.Equal("Prueba Ferreteria O'Higgins S.A.C.|20600000099|Rosa Paz|Av. Pachacutec 100|014000099|rosa@example.com|Activo|2|6", Proveedor())
+                          f.DataGridView1.CurrentCell = f.DataGridView1.Rows(0).Cells(2)
+                          Assert.Equal("Viernes", f.CboDiaPago.Text)
                           f.txtdato.Text = "Prueba"
                           Assert.Equal(1, f.DataGridView1.RowCount)
                           f.DataGridView1.CurrentCell = f.DataGridView1.Rows(0).Cells(2)

@@ -345,6 +345,11 @@ Public Class AdicionalesTests
         f.DtpHasta.Value = New Date(2030, 4, 30)
         f.RdBPersona.Checked = True
         Assert.Equal({"Diaz Eva|35.50"}, Filas(f.DgvAdicionales))
+        ' A client's detail keeps to the user's site too.
+        f.RdBCliente.Checked = True
+        f.DgvAdicionales.CurrentCell = f.DgvAdicionales.Rows(1).Cells(0)
+        Disparar(f.DgvAdicionales, "OnDoubleClick", EventArgs.Empty)
+        Assert.Equal({"Cliente Sur|Diaz Eva|20.50"}, Filas(f.DgvAdicionales))
     End Sub
 End Class
 
