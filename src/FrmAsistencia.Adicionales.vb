@@ -260,7 +260,6 @@ Partial Friend Class FrmAsistencia
             If aplicacion IsNot Nothing Then
                 aplicacion.DisplayAlerts = False
                 aplicacion.Quit()
-                aplicacion = Nothing
             End If
             MsgBox(ex.Message, 16, "Error al exportar a Excel")
         End Try

@@ -366,7 +366,6 @@ Public Class FrmFacLetras
             Me.Cursor = Cursors.Default
             If excel IsNot Nothing Then
                 excel.Quit()
-                excel = Nothing
             End If
             MsgBox(ex.Message, MsgBoxStyle.Critical, "Error al exportar a Excel")
         End Try

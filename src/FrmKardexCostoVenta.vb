@@ -90,7 +90,6 @@ Public Class FrmKardexCostoVenta
             If xApp IsNot Nothing Then
                 xApp.DisplayAlerts = False
                 xApp.Quit()
-                xHoja = Nothing : xLibro = Nothing : xApp = Nothing
             End If
             MsgBox(ex.Message, MsgBoxStyle.Critical, "Error al exportar a Excel")
         Finally

@@ -74,7 +74,6 @@ Partial Public Class FrmRegOC2
             If excelaplicacion IsNot Nothing Then
                 excelaplicacion.DisplayAlerts = False
                 excelaplicacion.Quit()
-                excelaplicacion = Nothing
             End If
             MsgBox(ex.Message, MsgBoxStyle.Critical, "Error al exportar a Excel")
         End Try

@@ -164,11 +164,8 @@ Public Class FrmReportCC
         Catch ex As Exception
             Me.Cursor = Cursors.Default
             If Excel IsNot Nothing Then
-                Hoja = Nothing
-                Libro = Nothing
                 Excel.DisplayAlerts = False
                 Excel.Quit()
-                Excel = Nothing
             End If
             MsgBox(ex.Message, MsgBoxStyle.Critical, "Error al exportar a Excel")
         End Try

@@ -133,7 +133,6 @@ Public Class FrmRptCombustible
             If App IsNot Nothing Then
                 App.DisplayAlerts = False
                 App.Quit()
-                App = Nothing
             End If
             MsgBox(ex.Message, MsgBoxStyle.Critical, "Error al exportar a Excel")
         End Try

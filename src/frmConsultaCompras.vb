@@ -83,7 +83,6 @@ Public Class frmConsultaCompras
             If Exapp IsNot Nothing Then
                 Exapp.DisplayAlerts = False
                 Exapp.Quit()
-                Exapp = Nothing
             End If
             MsgBox(ex.Message, MsgBoxStyle.Critical, "Error al exportar a Excel")
         End Try

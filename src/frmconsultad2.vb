@@ -84,7 +84,6 @@ Public Class frmconsultad2
             If xlsApp IsNot Nothing Then
                 xlsApp.DisplayAlerts = False
                 xlsApp.Quit()
-                xlsApp = Nothing
             End If
         End Try
     End Sub
