@@ -324,15 +324,7 @@ Public Class clsBd
         Return dato
     End Function
     Public Function actualizaDato2(ByVal sql As String)
-        If Cn.State = ConnectionState.Closed Then Cn.Open()
-        Dim dato As String
-        Dim comando As New SqlCommand(sql, Cn)
-        Try
-            dato = comando.ExecuteScalar
-        Finally
-            Cn.Close()
-        End Try
-        Return dato
+        Return actualizaDatos2(sql)
     End Function
     Public Function buscarDato(ByVal cadsql As String) As Double
         Dim adp As New SqlDataAdapter(cadsql, cadserver)
