@@ -44,33 +44,12 @@ Public Class FrmProveedor
         Dim xnomprov As String = txtNombre.Text
         ' Apostrophes are doubled so the text can sit inside a quoted SQL literal, e.g. O'Brien
         ' becomes O''Brien.
-        Dim xarray() As String = xnomprov.Split("'")
-        If xarray.Length > 3 Then
-            xnomprov = xnomprov.Replace("'", "''")
-        ElseIf xarray.Length > 2 Then
-            xnomprov = xarray(0) + "''" + xarray(1) + "''" + xarray(2)
-        ElseIf xarray.Length > 1 Then
-            xnomprov = xarray(0) + "''" + xarray(1)
-        End If
+        xnomprov = xnomprov.Replace("'", "''")
         Dim xdoc As String = txtdoc.Text.Replace("'", "''")
         Dim xcontprov As String = txtcontacto.Text
-        Dim xarray1() As String = xcontprov.Split("'")
-        If xarray1.Length > 3 Then
-            xcontprov = xcontprov.Replace("'", "''")
-        ElseIf xarray1.Length > 2 Then
-            xcontprov = xarray1(0) + "''" + xarray1(1) + "''" + xarray1(2)
-        ElseIf xarray1.Length > 1 Then
-            xcontprov = xarray1(0) + "''" + xarray1(1)
-        End If
+        xcontprov = xcontprov.Replace("'", "''")
         Dim xdirprov As String = txtdireccion.Text
-        Dim xarray2() As String = xdirprov.Split("'")
-        If xarray2.Length > 3 Then
-            xdirprov = xdirprov.Replace("'", "''")
-        ElseIf xarray2.Length > 2 Then
-            xdirprov = xarray2(0) + "''" + xarray2(1) + "''" + xarray2(2)
-        ElseIf xarray2.Length > 1 Then
-            xdirprov = xarray2(0) + "''" + xarray2(1)
-        End If
+        xdirprov = xdirprov.Replace("'", "''")
         Dim xtelfprov As String = txttelefono.Text.Replace("'", "''")
         Dim xcorreoprov As String = txtcorreo.Text.Replace("'", "''")
         Dim xestado As String = cboestado.Text.Replace("'", "''")
@@ -159,14 +138,7 @@ Public Class FrmProveedor
 
     Private Sub txtdato_TextChanged(sender As Object, e As EventArgs) Handles txtdato.TextChanged
         Dim xnomprov As String = txtdato.Text
-        Dim xarray() As String = xnomprov.Split("'")
-        If xarray.Length > 3 Then
-            xnomprov = xnomprov.Replace("'", "''")
-        ElseIf xarray.Length > 2 Then
-            xnomprov = xarray(0) + "''" + xarray(1) + "''" + xarray(2)
-        ElseIf xarray.Length > 1 Then
-            xnomprov = xarray(0) + "''" + xarray(1)
-        End If
+        xnomprov = xnomprov.Replace("'", "''")
         Dim sql As String
         sql = "select top 100 Prov_id as Id,nROrUC,proveedor,Contacto,Direccion,"
         ' Prefix match on the supplier name, limited to 100 rows.

@@ -15,13 +15,7 @@ Partial Public Class FrmRegOC
     Private Sub CboProveedor_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CboProveedor.SelectedIndexChanged
         Dim Para As String
         Para = CboProveedor.Text
-        If Para.Split("'").Length > 3 Then
-            Para = Para.Replace("'", "''")
-        ElseIf Para.Split("'").Length > 2 Then
-            Para = Para.Split("'")(0) + "''" + Para.Split("'")(1) + "''" + Para.Split("'")(2)
-        ElseIf Para.Split("'").Length > 1 Then
-            Para = Para.Split("'")(0) + "''" + Para.Split("'")(1)
-        End If
+        Para = Para.Replace("'", "''")
         cad = "Select prov_doc from Proveedores where prov_nombre='" + Para + "'"
         TxtRuc.Text = cls.buscarDatostr(cad)
 

@@ -23,14 +23,7 @@ Partial Public Class FrmRegOC2
 
     Private Sub CboProveedor_SelectedIndexChanged(sender As Object, e As EventArgs) Handles CboProveedor.SelectedIndexChanged
         Dim dato As String = CboProveedor.Text
-        Dim array() As String = dato.Split("'")
-        If array.Length > 3 Then
-            dato = dato.Replace("'", "''")
-        ElseIf array.Length > 2 Then
-            dato = array(0) & "''" & array(1) & "''" & array(2)
-        ElseIf array.Length > 1 Then
-            dato = array(0) & "''" & array(1)
-        End If
+        dato = dato.Replace("'", "''")
         cad = "Select prov_doc from Proveedores where prov_nombre='" & dato & "'"
         TxtRuc.Text = cls.buscarDatostr(cad)
     End Sub
