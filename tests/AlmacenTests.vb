@@ -16,6 +16,11 @@ Friend Module DatosAlmacen
         Next
     End Sub
 
+    ''' <summary>A second warehouse, 960 "Almacen Prueba", after Almacen Central.</summary>
+    Sub AlmacenPrueba()
+        BdAlm.actualizaDato("Insert Locales Values (960,'Almacen Prueba','Almacen','Almacen','Activo','','','Logistica',1)")
+    End Sub
+
     ''' <summary>A new article through spArticulo_insert; returns its id.</summary>
     Function NuevoArticulo(nombre As String) As Integer
         Return BdAlm.actualizaDato2("spArticulo_insert '9','Prueba9 " & nombre & "',1,4,1,1,0,1,0,1,0,0,'Activo',1,'','',''")
@@ -58,7 +63,7 @@ Public Class ArticulosTests
     Public Sub New()
         Entrar()
         LimpiarAlmacen()
-        BdAlm.actualizaDato("Insert Locales Values (960,'Almacen Prueba','Almacen','Almacen','Activo','','','Logistica',1)")
+        AlmacenPrueba()
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
@@ -334,7 +339,7 @@ Public Class MovimientosTests
         Assert.Equal({"Devolucion P9-IN1 Taller-Lurin Torres Vega Maria"}, mov.DgvGuiaSalida.Rows.Cast(Of DataGridViewRow).Where(Function(r) r.Cells("NumDoc").Value = "P9-IN1").Select(Function(r) String.Join(" ", {2, 3, 5, 6}.Select(Function(c) r.Cells(c).Value))))
         Assert.Equal({"15.00 6.00"}, FilasSql("Select CantTotal,PrecioProm From V_Kardex Where art_id=" & art & " And Descripcion='Compras'"))
         ' The lines go to the warehouse chosen in the header, also when it is not the first one.
-        BdAlm.actualizaDato("Insert Locales Values (960,'Almacen Prueba','Almacen','Almacen','Activo','','','Logistica',1)")
+        AlmacenPrueba()
         ConDialogo(Of FrmAsignacionArticulos)(Sub() mov.btnagregarinput.PerformClick(),
             Sub(f)
                 Cabecera(f, "Devolucion", "P9-IN2")
@@ -420,7 +425,7 @@ Public Class MovimientosTests
 
     <Fact>
     Public Sub UnaGuiaDeTrasladoGuardaSuCabecera()
-        BdAlm.actualizaDato("Insert Locales Values (960,'Almacen Prueba','Almacen','Almacen','Activo','','','Logistica',1)")
+        AlmacenPrueba()
         Dim arts = {art, NuevoArticulo("Faja")}
         BdAlm.actualizaDato("spInventario_Insert 8,0,'20261101',16," & arts(1) & ",6,12,0,0")
         ' The articles' prices, which value the transfer.
@@ -573,7 +578,7 @@ Public Class KardexTests
     <Fact>
     Public Sub SalidasPorCuentaContable()
         ' An exit from another warehouse in the period stays out of Almacen Central's entry.
-        BdAlm.actualizaDato("Insert Locales Values (960,'Almacen Prueba','Almacen','Almacen','Activo','','','Logistica',1)")
+        AlmacenPrueba()
         BdAlm.actualizaDato("spInventario_Insert 960,0,'20261110',1," & art & ",5,8,0,0")
         BdAlm.actualizaDato("spInventario_Insert 960,0,'20261111',2," & art & ",2,0,0,1")
         Formas.MDIPrincipal.CuentasSistContableToolStripMenuItem.PerformClick()
