@@ -20,7 +20,11 @@ Public Class FrmNuevoEgreso
 
         sql = "select usuario FRom V_Usuarios Where Estado='Activo' and Coperaciones='Administracion' order by 1"
         Call ctrl.LlenarCBO(cboUsuario, sql)
-
+        ' Users below level 3 save their expenses under their own user only.
+        If modgen.xnivel < 3 Then
+            cboUsuario.Text = Xus
+            cboUsuario.Enabled = False
+        End If
 
     End Sub
 
@@ -43,7 +47,7 @@ Public Class FrmNuevoEgreso
         xloc = cboLocal.Text
         xUsuario = cboUsuario.Text
 
-        ' xUsuario was already read, so this does not change the user being saved.
+        ' The combo was already locked at load, so xUsuario is the user's own.
         If modgen.xnivel < 3 Then
 
             cboUsuario.Enabled = False

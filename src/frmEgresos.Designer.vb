@@ -382,7 +382,7 @@ Partial Class FrmEgresos
         '
         'ColumnHeader15
         '
-        Me.ColumnHeader15.Text = "docReferencia"
+        Me.ColumnHeader15.Text = "Estado"
         '
         'Label2
         '

@@ -58,6 +58,7 @@ Public Class FrmEgresos
                     Datos.SubItems.Add(dt.Rows(i)(11))
                     Datos.SubItems.Add(dt.Rows(i)(12))
                     Datos.SubItems.Add(dt.Rows(i)(13))
+                    Datos.SubItems.Add(dt.Rows(i)(14))
                 Next i
             End If
         Catch ex As Exception

@@ -72,7 +72,19 @@ Public Class EgresosTests
         Dim m = ConMensajes(Sub() Disparar(f.ListDatos, "OnDoubleClick", EventArgs.Empty), DialogResult.Yes)
         Assert.StartsWith("Se eliminara el Registro de Pago", Assert.Single(m))
         Assert.Equal("Anulado", cls.buscarDatostr("Select Estado From V_Egresos Where Nlocal='Taller Prueba'"))
+        Assert.Equal("Anulado", f.ListDatos.Items(0).SubItems(14).Text)
         f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub DebajoDelNivel3ElGastoEsDelPropioUsuario()
+        Entrar("adicionales", "2222", "Operaciones")
+        Formas.MDIPrincipal.RegistrosDeGastosToolStripMenuItem.PerformClick()
+        ConDialogo(Of FrmNuevoEgreso)(Sub() Formas.FrmEgresos.btnNuevo.PerformClick(), Sub(n)
+                                                                                         Assert.Equal({"adicionales", "False"}, {n.cboUsuario.Text, CStr(n.cboUsuario.Enabled)})
+                                                                                         n.Close()
+                                                                                     End Sub)
+        Formas.FrmEgresos.Close()
     End Sub
 
     <Fact>
