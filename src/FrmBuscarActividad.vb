@@ -51,6 +51,11 @@ Public Class FrmBuscarActividad
         Dim otact_est_id As String = "PROGRAMADO"
         Dim otact_otact_kmTermino As Long = cls.buscarDato("Select ot_km from OrdenTrabajo where ot_id=" & otid)
 
+        ' MC and MCP need a current row, which the grid has only once it is filled.
+        If (tipoplan = "MC" Or tipoplan = "MCP") And DgvActividades.CurrentRow Is Nothing Then
+            MsgBox("Seleccione una Actividad", MsgBoxStyle.Information, "Actividades")
+            Exit Sub
+        End If
         ' MC and MCP add only the current row; any other plan adds every row in the grid, whatever
         ' the selection.
         If tipoplan = "MC" Then

@@ -105,7 +105,7 @@ Public Class FrmGeneraOT
             Observa = ""
             xuser = xus
             ' Blank or non-numeric km text fails the conversion to Double. The handler then leaves
-            ' through the Catch and nothing is saved.
+            ' through the Catch, which shows the error, and nothing is saved.
             xkmserv = TxtKm.Text
             ' Val gives 0 for blank or non-numeric text, so an empty horometer saves as 0.
             xhoro = 0 + Val(TxtHoro.Text)
@@ -202,6 +202,7 @@ Public Class FrmGeneraOT
             ChkResponsables.Checked = False
             MDIPrincipal.VEROTS("")
         Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical, "Error al Guardar")
         End Try
     End Sub
 
@@ -216,8 +217,8 @@ Public Class FrmGeneraOT
         Dim buscaot, totalR As Long
         buscaot = Val(TxtIDOT.Text)
         ' The fields are read by position, so the column order of this select must match the reads
-        ' below. Horometer and client are not loaded.
-        cad = "Select id,NroBus, FApertura, TManten, Conductor, Mecanico, Taller, Km, Comenta, FCierre, Estado From V_OrdenTrabajo WHERE ID=" & buscaot
+        ' below.
+        cad = "Select id,NroBus, FApertura, TManten, Conductor, Mecanico, Taller, Km, Comenta, FCierre, Estado, Horometro, Cliente From V_OrdenTrabajo WHERE ID=" & buscaot
         Dim ta As New DataTable
         ta = cls.LlenarDT(cad)
         totalR = ta.Rows.Count
@@ -235,6 +236,8 @@ Public Class FrmGeneraOT
         TxtObserv.Text = ta.Rows(0).Item(8)
         DtPCierre.Value = ta.Rows(0).Item(9)
         CboEstado.Text = ta.Rows(0).Item(10)
+        TxtHoro.Text = "" & ta.Rows(0).Item(11)
+        CboCliente.Text = "" & ta.Rows(0).Item(12)
         BtnModificar.Enabled = True
         BtnEliminar.Enabled = True
     End Sub

@@ -103,11 +103,17 @@ Public Class OrdenTrabajoTests
         f.CboMantenimiento.Text = "Correctivo"
         f.TxtKm.Text = "1000"
         Assert.Equal({"Unidad no Registrada Verifique"}, ConMensajes(Sub() f.BtnGuardar.PerformClick()))
+        f.CboUnidad.Text = "901"
+        f.CboConductor.Text = "Conductor Prueba"
+        f.CboMecanico.Text = "Mecanico Prueba"
+        f.TxtKm.Text = ""
+        Assert.Single(ConMensajes(Sub() f.BtnGuardar.PerformClick()))
         Assert.Equal(0, cls.buscarDato("Select count(*) From OrdenTrabajo Where ot_id>900"))
     End Sub
 
     <Fact>
     Public Sub ConcluirEsperaQueTodasLasActividadesEstenFinalizadas()
+        cls.actualizaDato("Update OrdenTrabajo Set ot_horomet=1200, ot_cliente='Minera Norte' Where ot_id=900")
         Dim mdi = Tablero(900)
         mdi.btnEditarOT.PerformClick()
         Dim f = Formas.FrmGeneraOT
@@ -121,6 +127,7 @@ Public Class OrdenTrabajoTests
         f.TxtKm.Text = "150300"
         f.BtnGuardar.PerformClick()
         Assert.Equal("OT Concluida", cls.buscarDatostr("Select ot_estado From OrdenTrabajo Where ot_id=900"))
+        Assert.Equal({"1200.00", "Minera Norte"}, cls.LlenarDT("Select ot_horomet,ot_cliente From OrdenTrabajo Where ot_id=900").Rows(0).ItemArray.Select(Function(x) CStr(x)))
         Assert.Equal(150300, cls.buscarDato("Select hm_km From historicoMant Where hm_ot_id=900 And hm_pm_id=1"))
         Assert.Empty(OtsDelTablero())
     End Sub
@@ -173,6 +180,7 @@ Public Class ActividadesOtTests
         f.btnagregar.PerformClick()
         Dim b = Formas.FrmBuscarActividad
         b.CboPlan.Text = "MC"
+        Assert.Equal({"Seleccione una Actividad"}, ConMensajes(Sub() b.BtnAgregar.PerformClick()))
         b.BtnLlenarActividad.PerformClick()
         Assert.True(b.TxtBusca.Visible)
         b.TxtBusca.Text = "frenos pr"
