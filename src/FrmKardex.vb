@@ -65,8 +65,8 @@ Public Class FrmKardex
         Dim saldoinic, costoini, CostoTotini As Double
         Dim miDataTable1 As New DataTable
         fecini = Format(dtfecha1.Value, "yyyyMMdd")
-        ' One day is added because Between is inclusive, so rows with a time part on the end date
-        ' still fall inside. For example, an end on the 31st sends the 1st of the next month.
+        ' One day is added and kept out of the range, so rows with a time part on the end date
+        ' still fall inside. For example, an end on the 31st reads up to the 1st of the next month.
         fecfin = Format(dtfecha2.Value.AddDays(1), "yyyyMMdd")
 
         Dim fecInicio As String = Format(dtfecha1.Value.AddDays(-1), "dd/MM/yyyy")
@@ -86,7 +86,7 @@ Public Class FrmKardex
         ' The aliases must match the grid columns' DataPropertyName, and the column order must
         ' stay fixed because editing works by column index.
         cad = "Select top 1 0 as nro,'" & fecInicio & "' AS fecha ,'' AS tpdocSunat,'' as Documento,'' as tpOperacion,'Saldo al: " & fecInicio & "' as Descripcion,0 as CantE,0 as PrecioUe,0 as TotalEnt,0 as CantSal,0 as PrecioSal,0 as TotalSal," & saldoinic & " as CantTotal," & costoini & " as PrecioProm," & CostoTotini & " as TotalProm,kard_id,TipoMov from V_Kardex UNION "
-        cad = cad & " Select ROW_NUMBER() OVER (Order by art_id) as nro,Fecha,tpdocSunat,Documento,tpOperacion ,Descripcion,CantE,PrecioUe,TotalEnt,CantSal,PrecioSal,TotalSal,CantTotal,PrecioProm,TotalProm,kard_id,TipoMov from V_Kardex where art_id=" & ArtId & "and Fecha Between '" & fecini & "' and '" & fecfin & "' and Loc_id=" & almId & " Order by Fecha"
+        cad = cad & " Select ROW_NUMBER() OVER (Order by art_id) as nro,Fecha,tpdocSunat,Documento,tpOperacion ,Descripcion,CantE,PrecioUe,TotalEnt,CantSal,PrecioSal,TotalSal,CantTotal,PrecioProm,TotalProm,kard_id,TipoMov from V_Kardex where art_id=" & ArtId & "and Fecha >= '" & fecini & "' and Fecha < '" & fecfin & "' and Loc_id=" & almId & " Order by Fecha"
         cls.LLenarGridview(dgvKardex, cad)
         dgvKardex.RowsDefaultCellStyle.BackColor = Color.Lavender
         dgvKardex.AlternatingRowsDefaultCellStyle.BackColor = Color.White
@@ -290,9 +290,9 @@ Public Class FrmKardex
             fila += 13
 
             cad = "Select top 1 0 as nro,Fecha,'','','','Saldo Inical',0,0,0,0,0,0,CantTotal,PrecioProm,TotalProm from V_Kardex   where art_id=" & artId & "and Fecha='" & Format(dtfecha1.Value.AddDays(-1), "yyyyMMdd") & "' UNION "
-            ' As on screen, the end bound is one day past dtfecha2 and only the chosen warehouse
-            ' is read.
-            cad = "Select ROW_NUMBER() OVER (Order by art_id) as nro,Fecha,tpdocSunat,Documento,tpOperacion ,Descripcion,CantE,PrecioUe,TotalEnt,CantSal,PrecioSal,TotalSal,CantTotal,PrecioProm,TotalProm from V_Kardex where art_id=" & artId & " and Fecha Between '" & fecInicio & "' and '" & fecfin & "' and Loc_id=" & almId
+            ' As on screen, the end bound is one day past dtfecha2, kept out of the range, and only
+            ' the chosen warehouse is read.
+            cad = cad & "Select ROW_NUMBER() OVER (Order by art_id) as nro,Fecha,tpdocSunat,Documento,tpOperacion ,Descripcion,CantE,PrecioUe,TotalEnt,CantSal,PrecioSal,TotalSal,CantTotal,PrecioProm,TotalProm from V_Kardex where art_id=" & artId & " and Fecha >= '" & fecInicio & "' and Fecha < '" & fecfin & "' and Loc_id=" & almId
             miDataTable2 = New DataTable
             miDataTable2 = cls.LlenarDT(cad)
             For u As Integer = 0 To miDataTable2.Rows.Count - 1
@@ -319,8 +319,8 @@ Public Class FrmKardex
 
     End Sub
 
-    Private Sub dgvKardex_CellContentClick(sender As Object, e As DataGridViewCellEventArgs) Handles dgvKardex.CellContentClick
-        ' Edits are saved only when xnivel exceeds 8.
+    Private Sub dgvKardex_CellContentClick(sender As Object, e As DataGridViewCellEventArgs)
+        ' Runs when an edit ends (CellEndEdit). Edits are saved only when xnivel exceeds 8.
         If xnivel > 8 Then
             Try
                 Dim currentRowIndex As Integer = dgvKardex.CurrentRow.Index
@@ -357,6 +357,7 @@ Public Class FrmKardex
                     MsgBox("No puede Editar Este Dato", vbOKCancel, "Mensaje")
                 End If
             Catch ex As Exception
+                MsgBox(ex.Message, MsgBoxStyle.Critical, "Error al Guardar")
             End Try
         End If
     End Sub
@@ -384,7 +385,7 @@ Public Class FrmKardex
 
     ''' <summary>
     ''' The invariant culture always writes a '.' decimal, whatever the Windows locale. Non-numeric
-    ''' input returns empty, which makes the update fail inside the caller's Try.
+    ''' input returns empty, which makes the update fail inside the caller's Try, which shows the error.
     ''' </summary>
     Private Function SqlNumero(valor As Object) As String
         If IsNumeric(valor) Then Return CDbl(valor).ToString(System.Globalization.CultureInfo.InvariantCulture)

@@ -63,7 +63,7 @@ Public Class FrmMovInventario
     Private Sub DgvGuiaSalida_DoubleClick(sender As Object, e As EventArgs) Handles DgvGuiaSalida.DoubleClick
         Dim c As String = ""
         ' Any failure here, including a grid with no current row or a date that won't convert, is
-        ' swallowed and the detail form does not open.
+        ' shown and the detail form does not open.
         Try
             ' Val("" & ...) turns an empty or null cell into 0 rather than throwing. Index 0 is
             ' the movinv_id column.
@@ -92,7 +92,7 @@ Public Class FrmMovInventario
             FrmAsignacionArticulos.ShowDialog()
             FrmAsignacionArticulos.Dispose()
         Catch ex As Exception
-
+            MsgBox(ex.Message, MsgBoxStyle.Critical, "Movimientos")
         End Try
     End Sub
 

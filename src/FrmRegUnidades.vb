@@ -60,6 +60,11 @@ Public Class FrmRegUnidades
     End Sub
 
     Private Sub BtnModificar_Click(sender As Object, e As EventArgs) Handles BtnModificar.Click
+        ' Guardar edits the unit whose id is shown, so one must be picked first.
+        If TxtID.Text = "" Then
+            MsgBox("Seleccione la Unidad a Modificar", MsgBoxStyle.Information, "Modificar")
+            Exit Sub
+        End If
         GroupBox1.Enabled = True
         xnew = False
         TxtCodigo.Focus()

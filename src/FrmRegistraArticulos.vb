@@ -169,6 +169,11 @@ Public Class FrmRegistraArticulos
 
 
     Private Sub btnmodificar_Click(sender As Object, e As EventArgs) Handles btnmodificar.Click
+        ' Guardar edits the article whose id is shown, so one must be picked first.
+        If txtid.Text = "" Then
+            MsgBox("Seleccione el Articulo a Modificar", MsgBoxStyle.Information, "Modificar")
+            Exit Sub
+        End If
         xnew = False
         GroupBox1.Enabled = True
         btnguardar.Enabled = True

@@ -65,7 +65,7 @@ Public Class FrmValidacionPedido
             cad = "INSERT INTO tmpCompras SELECT * FROM COMPRAS WHERE OC_ID=" & nrocom
             cls.actualizaDato(cad)
             codigo = cls.generarCodigo("Select max(Oc_id) from Compras")
-            cad = "UPDATE TMPCOMPRAS SET OC_prov_id=" & provid & ", OC_monto=" & monto & ", Oc_factura='" & notapedido.Replace("'", "''") & "', oc_estado='FACTURADO', Oc_Dependecia=" & nrocom & ",oc_id=" & codigo & " where oc_id=" & nrocom
+            cad = "UPDATE TMPCOMPRAS SET OC_prov_id=" & provid & ", OC_monto=" & monto.ToString(System.Globalization.CultureInfo.InvariantCulture) & ", Oc_factura='" & notapedido.Replace("'", "''") & "', oc_estado='FACTURADO', Oc_Dependecia=" & nrocom & ",oc_id=" & codigo & " where oc_id=" & nrocom
             cls.actualizaDato(cad)
             cad = "INSERT INTO COMPRAS SELECT * FROM TMPCOMPRAS WHERE OC_ID=" & codigo
             cls.actualizaDato(cad)
@@ -128,7 +128,7 @@ Public Class FrmValidacionPedido
 
             If sel = True Then
                 ' The values are positional and must follow Inventario's column order.
-                cad = "INSERT INTO inventario VALUES (" & codigo & "," & idalm & "," & subcompra & ",'" & fecha & "'," & docid & "," & art_id & "," & cantidad & "," & precio & "," & monid & "," & cc & ",0,0,1,null)"
+                cad = "INSERT INTO inventario VALUES (" & codigo & "," & idalm & "," & subcompra & ",'" & fecha & "'," & docid & "," & art_id & "," & cantidad.ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & precio.ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & monid & "," & cc & ",0,0,1,null)"
                 cls.actualizaDato(cad)
                 actualizalmacen(idalm, art_id, cantidad)
                 cad = idped & "," & subcompra & ", 'REGISTRADO'"
@@ -150,7 +150,7 @@ Public Class FrmValidacionPedido
             cad = art_id & "," & alm_id
             id = cls.actualizaDato2("spArtAlm_insert " & cad)
         End If
-        cad = id & "," & stock
+        cad = id & "," & stock.ToString(System.Globalization.CultureInfo.InvariantCulture)
         cls.actualizaDato("spArtAlm_update " & cad)
     End Sub
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles FrmRegArt.Click

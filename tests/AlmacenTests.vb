@@ -93,6 +93,7 @@ Public Class ArticulosTests
         NuevoArticulo("Disco")
         ConDialogo(Of FrmRegistraArticulos)(Sub() Formas.MDIPrincipal.ArticulosToolStripMenuItem.PerformClick(),
             Sub(f)
+                Assert.Equal({"Seleccione el Articulo a Modificar"}, ConMensajes(Sub() f.btnmodificar.PerformClick()))
                 f.txtdato.Text = "Prueba9 Disco"
                 Assert.Equal("Activo", f.cboestado.Text)
                 f.btnmodificar.PerformClick()
@@ -259,18 +260,25 @@ Public Class RecepcionTests
         ConDialogo(Of FrmValidacionPedido)(Sub() hub.BtnSustentar.PerformClick(),
             Sub(f)
                 Assert.Equal({"FALTAN DATOS VERIFICAR NRO GUIA 0 ALMACEN"}, ConMensajes(Sub() f.BtnConfirma.PerformClick()))
-                For Each doc In {"NP-1 40", "NP-2 1200"}
-                    f.CboProveedor.Text = "Lubricantes del Sur S.A."
-                    f.CboAlmacen.Text = "Almacen Central"
-                    f.CboDocumento.Text = "Nota de Pedido"
-                    f.TxtNroDoc.Text = doc.Split(" "c)(0)
-                    f.DgvDetPedidos.Rows(0).Cells("check").Value = True
-                    f.TxtImporte.Text = doc.Split(" "c)(1)
-                    f.BtnConfirma.PerformClick()
-                Next
+                ' On a machine whose decimal separator is a comma.
+                Dim cultura = Threading.Thread.CurrentThread.CurrentCulture
+                Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("es-ES")
+                Try
+                    For Each doc In {"NP-1 40.5", "NP-2 1200"}
+                        f.CboProveedor.Text = "Lubricantes del Sur S.A."
+                        f.CboAlmacen.Text = "Almacen Central"
+                        f.CboDocumento.Text = "Nota de Pedido"
+                        f.TxtNroDoc.Text = doc.Split(" "c)(0)
+                        f.DgvDetPedidos.Rows(0).Cells("check").Value = True
+                        f.TxtImporte.Text = doc.Split(" "c)(1)
+                        f.BtnConfirma.PerformClick()
+                    Next
+                Finally
+                    Threading.Thread.CurrentThread.CurrentCulture = cultura
+                End Try
                 Assert.False(f.Visible)
             End Sub)
-        Assert.Equal({"960 SUSTENTADO 1240.00", "961 FACTURADO 40.00 NP-1 960 2", "962 FACTURADO 1200.00 NP-2 960 2"},
+        Assert.Equal({"960 SUSTENTADO 1240.00", "961 FACTURADO 40.50 NP-1 960 2", "962 FACTURADO 1200.00 NP-2 960 2"},
                      FilasSql("Select oc_id,oc_estado,oc_monto,Case When oc_id>960 Then oc_factura+' '+Cast(oc_dependecia As varchar)+' '+Cast(oc_prov_id As varchar) Else '' End From Compras Where oc_id>=960 Order by 1").Select(Function(x) x.Trim))
         Assert.Equal({"961 4.00 10.00", "962 2.00 600.00"}, FilasSql("Select inv_doc_id,inv_cantidad,inv_precio From Inventario Where inv_tipoinv_id=1 And inv_art_id In (" & arts(0) & "," & arts(1) & ") Order by 1"))
         Assert.Equal({4.0, 2.0}, arts.Select(Function(a) StockArticulo(a)))
@@ -512,6 +520,10 @@ Public Class KardexTests
         Dim todo = Exportado("Hoja1")
         Assert.Equal("FORMATO 13.1: REGISTRO DE INVENTARIO PERMANENTE VALORIZADO - DETALLE DEL INVENTARIO VALORIZADO", todo(1).Split(","c)(0))
         Assert.Contains(todo, Function(l) l.StartsWith("Descripcion,") And l.Contains("Prueba9 Kardex"))
+        Assert.Contains(todo, Function(l) l.Contains(",Saldo Inical,") And l.EndsWith(",15.00,6.00,90.00,"))
+        f.dtfecha2.Value = #11/5/2026#
+        f.btnObtenr.PerformClick()
+        Assert.Equal("Ventas 0.00 7.00 0.00", Saldos(f).Last())
     End Sub
 
     <Fact>
@@ -521,6 +533,8 @@ Public Class KardexTests
         Editar(f, 2, "PrecioUe", "11")
         Editar(f, 1, "PrecioProm", "8")
         Editar(f, 1, "TotalProm", "80")
+        f.dgvKardex.CurrentCell = f.dgvKardex.Rows(4).Cells("PrecioUe")
+        Disparar(f.dgvKardex, "OnCellContentClick", New DataGridViewCellEventArgs(f.dgvKardex.CurrentCell.ColumnIndex, 4))
         f.btnObtenr.PerformClick()
         Assert.Equal({"Saldo al: 31/10/2026 0.00 0.00 0.00", "Inventario Inicial 10.00 8.00 80.00", "Compras 15.00 9.00 135.00", "Ventas 9.00 9.00 81.00",
                       "Compras 12.00 9.25 111.00", "Ventas 0.00 9.25 0.00", "Compras 4.00 9.00 36.00"}, Saldos(f))

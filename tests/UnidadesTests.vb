@@ -51,6 +51,7 @@ Public Class UnidadesTests
     Public Sub UnaUnidadNuevaSeGuardaConSuCentroDeCostoYSeEdita()
         Formas.MDIPrincipal.ComponentesDeUnidadToolStripMenuItem.PerformClick()
         Dim f = Formas.FrmRegUnidades
+        Assert.Equal({"Seleccione la Unidad a Modificar"}, ConMensajes(Sub() f.BtnModificar.PerformClick()))
         f.BtnNuevo.PerformClick()
         f.TxtCodigo.Text = "U951" : f.TxtPlaca.Text = "ZZ9-951" : f.cbomarca.Text = "Volvo" : f.CboModelo.Text = "B420R"
         f.CboServicio.Text = "Turismo" : f.CboEstado.Text = "OPERATIVO" : f.CboCarroceria.Text = "Irizar i6" : f.TxtTUC.Text = "TUC-951"
