@@ -42,7 +42,8 @@ Partial Public Class FrmRegOC
                         "and UsuarioAutoriza is null " &
                         "order by NroPedido desc"
 
-            Case Is = "OC"
+            ' Direct orders list the same columns as OC, with their own estado.
+            Case Is = "OC", Is = "ORDENDIRECTA"
                 cad = "Select   " &
                     "NroPedido as 'Nro Pedido'," &
                     "FechaOrden as 'F. Genera OC' ," &
@@ -113,8 +114,9 @@ Partial Public Class FrmRegOC
                     "AND FechaOrden BETWEEN cast('" & fechad & "' as datetime ) AND cast('" & fechah & "' as datetime ) " &
                     " order by Correlativo desc"
 
-            ' Only authorized non-cash orders already marked FINALIZADO.
-            Case Is = "CREDITO"
+            ' Only authorized non-cash orders already marked FINALIZADO; LETRAS keeps to its own
+            ' payment form.
+            Case Is = "CREDITO", Is = "LETRAS"
                 cad = "Select   " &
                 "Correlativo as 'Nro Correlativo'," &
                 "FechaOrden as 'Fecha Orden' ," &
@@ -132,7 +134,7 @@ Partial Public Class FrmRegOC
                 ",Tipomoneda,NroOrden  as 'Nro Oc',NroPedido as 'Nro Pedido',Serie,Factura,Guia,FechaAbono,Caja,locallog,UsuarioAutoriza,usuariolog  " &
                 "from v_ComprasMov " &
                 "Where " &
-                "FormaPago<>'CONTADO' and estado='AUTORIZADO'  and UsuarioAutoriza='FINALIZADO' " &
+                "FormaPago" & If(xestado = "LETRAS", "='LETRAS'", "<>'CONTADO'") & " and estado='AUTORIZADO'  and UsuarioAutoriza='FINALIZADO' " &
                 "AND FechaOrden BETWEEN cast('" & fechad & "' as datetime ) AND cast('" & fechah & "' as datetime ) " &
                 "order by Correlativo desc"
 
@@ -157,7 +159,8 @@ Partial Public Class FrmRegOC
                     "estado='" & xestado & "' " &
                     "and FechaOrden BETWEEN cast('" & fechad & "' as datetime ) AND cast('" & fechah & "' as datetime ) " &
                     " order by Correlativo desc"
-            Case Is = "FACTURADO"
+            ' Annulled orders are sorted by order date, as in their list without dates.
+            Case Is = "FACTURADO", Is = "ANULADO OC"
                 cad = "Select   " &
                     "Correlativo as 'Nro Correlativo'," &
                     "FechaOrden as 'Fecha Orden' ," &
@@ -177,7 +180,7 @@ Partial Public Class FrmRegOC
                     "Where " &
                     "estado='" & xestado & "' " &
                     " and FechaOrden BETWEEN cast('" & fechad & "' as datetime ) AND cast('" & fechah & "' as datetime ) " &
-                    "order by Correlativo desc"
+                    If(xestado = "ANULADO OC", "order by FechaOrden desc", "order by Correlativo desc")
 
             ' Uses <> against the literal status value, so every row whose estado is not that text
             ' is returned, across all statuses.
@@ -286,17 +289,17 @@ Partial Public Class FrmRegOC
             cad = "UPDATE COMPRAS SET OC_CORRELATIVO = " + corre + " where oc_id=" & ioc
             cls.actualizaDato(cad)
 
-            ' Selection is restored by row position, not by id. A row must be current before the
-            ' save, and the reloaded list must still have a row at that index.
-            reg = DgvRegMov.CurrentRow.Index
-
             ' Reloads the current view without a date filter, using the row limit in TxtReg.
             verpedidoexam(xestado)
+            ' Selection is restored by the order's id, as the reload may list other rows.
+            reg = FilaDeOc(ioc)
 
-            DgvRegMov.Rows(reg).Selected = True
-            DgvRegMov.CurrentCell = DgvRegMov.Rows(reg).Cells(0)
-            ' Called directly so the selection handler runs for the restored row.
-            DgvRegMov_SelectionChanged(Me.Handle, e)
+            If reg >= 0 Then
+                DgvRegMov.Rows(reg).Selected = True
+                DgvRegMov.CurrentCell = DgvRegMov.Rows(reg).Cells(0)
+                ' Called directly so the selection handler runs for the restored row.
+                DgvRegMov_SelectionChanged(Me.Handle, e)
+            End If
         End If
 
     End Sub
@@ -313,16 +316,28 @@ Partial Public Class FrmRegOC
         ' is stored as typed.
         cad = "UPDATE COMPRAS SET Oc_NroCotProv='" + nrocotiza.Replace("'", "''") + "' where oc_id=" & ioc
         cls.actualizaDato(cad)
-        reg = DgvRegMov.CurrentRow.Index
         ' Whatever view was showing, the screen switches to the authorized list after the save.
-        ' The row at the same position is then selected in that list.
+        ' The order is then selected in that list when it is there.
         xestado = "AUTORIZADO"
         verpedidoexam("AUTORIZADO")
-        DgvRegMov.Rows(reg).Selected = True
-        DgvRegMov.CurrentCell = DgvRegMov.Rows(reg).Cells(0)
-        DgvRegMov_SelectionChanged(Me.Handle, e)
+        reg = FilaDeOc(ioc)
+        If reg >= 0 Then
+            DgvRegMov.Rows(reg).Selected = True
+            DgvRegMov.CurrentCell = DgvRegMov.Rows(reg).Cells(0)
+            DgvRegMov_SelectionChanged(Me.Handle, e)
+        End If
 
     End Sub
+
+    ''' <summary>
+    ''' The row of order ioc in the list, or -1 when the list does not hold it.
+    ''' </summary>
+    Private Function FilaDeOc(ioc As Long) As Integer
+        For Each fila As DataGridViewRow In DgvRegMov.Rows
+            If Val("" & fila.Cells("Nro Oc").Value) = ioc Then Return fila.Index
+        Next
+        Return -1
+    End Function
 
     ''' <summary>
     ''' The highlight is set after ColorBoton, so it is the last colour assigned to this button

@@ -4,9 +4,12 @@ Partial Public Class FrmRegPedidos
     Inherits System.Windows.Forms.Form
 
     Private Sub DgvDetPedidos_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles DgvDetPedidos.CellClick
-        If xnivel = 1 Then Exit Sub
+        ' A click on the row header gives column -1.
+        If xnivel = 1 Or e.ColumnIndex < 0 Then Exit Sub
         Dim xcampo As String = DgvDetPedidos.Columns(e.ColumnIndex).Name
         Dim xcod As String = DgvDetPedidos.Item(0, DgvDetPedidos.CurrentCell.RowIndex).Value
+        ' Only the two states below write; any other click leaves no statement to run.
+        cad = ""
         If xcampo = "confirm" Then
             Dim xestadord As String = DgvDetPedidos.Item("estadodetalle", DgvDetPedidos.CurrentCell.RowIndex).Value
             If xestadord = "Solicita" Then
@@ -20,7 +23,7 @@ Partial Public Class FrmRegPedidos
             With DgvDetPedidos
                 f = .FirstDisplayedScrollingRowIndex
                 Dim id_selected As Long = DgvDetPedidos.CurrentRow.Index
-                cls.actualizaDato(cad)
+                If cad <> "" Then cls.actualizaDato(cad)
                 cargardgvdetpedido()
                 DgvDetPedidos.Rows(id_selected).Selected = True
                 DgvDetPedidos.CurrentCell = DgvDetPedidos.Rows(id_selected).Cells(0)

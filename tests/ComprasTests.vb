@@ -100,6 +100,8 @@ Public Class PedidosTests
         f.DgvDetPedidos.CurrentCell = f.DgvDetPedidos.Rows(1).Cells("confirm")
         Disparar(f.DgvDetPedidos, "OnCellClick", New DataGridViewCellEventArgs(6, 1))
         Assert.Equal("Solicita", f.DgvDetPedidos.Rows(1).Cells("estadodetalle").Value)
+        ' A click on the row header: the Windows grid raises CellClick with column -1.
+        GetType(FrmRegPedidos).GetMethod("DgvDetPedidos_CellClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f, {f.DgvDetPedidos, New DataGridViewCellEventArgs(-1, 1)})
         f.DgvDetPedidos.CurrentCell = f.DgvDetPedidos.Rows(0).Cells(1)
         Disparar(f.DgvDetPedidos, "OnDoubleClick", EventArgs.Empty)
         Assert.Equal({"Aceite de motor 15W40"}, Columna(f.DgvDetPedidos, "articulo"))
@@ -563,7 +565,11 @@ Public Class OrdenCompraTests
 
     <Fact>
     Public Sub ElCorrelativoYaRegistradoSeCambiaSoloTrasConfirmar()
+        cls.actualizaDato("Update PedidosTaller Set ped_fechasol='20250105' Where ped_id=969")
         Dim f = Abrir()
+        f.DtpDesde.Value = #1/1/2026#
+        f.DtpHasta.Value = #1/31/2026#
+        f.BtnBuscaPed.PerformClick()
         ElegirFila(f.DgvRegMov, 0, 968)
         Assert.False(f.TxtCorreOC.Enabled)
         Assert.Equal({"Correlativo ya esta registrado desea modificarlo?"}, ConMensajes(Sub() f.BtnCorreOC.PerformClick(), DialogResult.No))
@@ -572,6 +578,10 @@ Public Class OrdenCompraTests
         f.TxtCorreOC.Text = "77"
         f.BtnCorreOC.PerformClick()
         Assert.Equal("77", Dato("Select oc_correlativo From Compras Where oc_id=968"))
+        Assert.Equal("968", f.TxtNroC.Text)
+        f.TxtCotizaProv.Text = "COT-8"
+        f.BtnNroCotiza.PerformClick()
+        Assert.Equal("COT-8", Dato("Select oc_nrocotprov From Compras Where oc_id=968"))
         f.BtnAutorizados.PerformClick()
         ElegirFila(f.DgvRegMov, "Nro Pedido", 970)
         Assert.Equal("5", f.TxtCorreOC.Text)
@@ -585,6 +595,13 @@ Public Class OrdenCompraTests
     Public Sub ConfirmarUnaOrdenDirectaAlContadoLaVuelveOc()
         Dim f = Abrir()
         f.BtnOCD.PerformClick()
+        f.DtpDesde.Value = #1/1/2025#
+        f.DtpHasta.Value = #1/31/2025#
+        f.BtnBuscaPed.PerformClick()
+        Assert.Equal(0, f.DgvRegMov.RowCount)
+        f.DtpDesde.Value = #1/1/2026#
+        f.DtpHasta.Value = #1/31/2026#
+        f.BtnBuscaPed.PerformClick()
         ElegirFila(f.DgvRegMov, 0, 972)
         Assert.Equal({"Confirmando Orden Directa" & vbCrLf & "Desea Continuar?"}, ConMensajes(Sub() Disparar(f.DgvRegMov, "OnDoubleClick", EventArgs.Empty), DialogResult.Yes))
         Assert.Equal("OC|OC|2026-PO-", Dato("Select oc_estado+'|'+ped_estado+'|'+oc_serie From Compras,PedidosTaller Where oc_id=972 And ped_id=972"))
