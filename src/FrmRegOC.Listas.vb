@@ -283,7 +283,7 @@ Partial Public Class FrmRegOC
             ' Val always yields a number, so only numeric text is concatenated into the UPDATE.
             ' Empty or non-numeric input stores 0 as the sequence number.
             Dim corre As String = Val(TxtCorreOC.Text)
-            Dim ioc As Long, reg As Long
+            Dim ioc As Long
             ' Empty or non-numeric text gives 0 here, so the UPDATE then targets oc_id = 0.
             ioc = Val(TxtNroC.Text.Trim)
             cad = "UPDATE COMPRAS SET OC_CORRELATIVO = " + corre + " where oc_id=" & ioc
@@ -292,14 +292,7 @@ Partial Public Class FrmRegOC
             ' Reloads the current view without a date filter, using the row limit in TxtReg.
             verpedidoexam(xestado)
             ' Selection is restored by the order's id, as the reload may list other rows.
-            reg = FilaDeOc(ioc)
-
-            If reg >= 0 Then
-                DgvRegMov.Rows(reg).Selected = True
-                DgvRegMov.CurrentCell = DgvRegMov.Rows(reg).Cells(0)
-                ' Called directly so the selection handler runs for the restored row.
-                DgvRegMov_SelectionChanged(Me.Handle, e)
-            End If
+            SeleccionarOc(ioc, e)
         End If
 
     End Sub
@@ -310,7 +303,7 @@ Partial Public Class FrmRegOC
     Private Sub BtnNroCotiza_Click(sender As Object, e As EventArgs) Handles BtnNroCotiza.Click
         Dim nrocotiza As String
         nrocotiza = TxtCotizaProv.Text
-        Dim ioc As Long, reg As Long
+        Dim ioc As Long
         ioc = Val(TxtNroC.Text.Trim)
         ' Single quotes are doubled for the SQL literal, so an apostrophe in the supplier's number
         ' is stored as typed.
@@ -320,24 +313,24 @@ Partial Public Class FrmRegOC
         ' The order is then selected in that list when it is there.
         xestado = "AUTORIZADO"
         verpedidoexam("AUTORIZADO")
-        reg = FilaDeOc(ioc)
-        If reg >= 0 Then
-            DgvRegMov.Rows(reg).Selected = True
-            DgvRegMov.CurrentCell = DgvRegMov.Rows(reg).Cells(0)
-            DgvRegMov_SelectionChanged(Me.Handle, e)
-        End If
+        SeleccionarOc(ioc, e)
 
     End Sub
 
     ''' <summary>
-    ''' The row of order ioc in the list, or -1 when the list does not hold it.
+    ''' Selects the row of order ioc when the list holds it; otherwise the selection stays.
     ''' </summary>
-    Private Function FilaDeOc(ioc As Long) As Integer
+    Private Sub SeleccionarOc(ioc As Long, e As EventArgs)
         For Each fila As DataGridViewRow In DgvRegMov.Rows
-            If Val("" & fila.Cells("Nro Oc").Value) = ioc Then Return fila.Index
+            If Val("" & fila.Cells("Nro Oc").Value) = ioc Then
+                fila.Selected = True
+                DgvRegMov.CurrentCell = fila.Cells(0)
+                ' Called directly so the selection handler runs for the restored row.
+                DgvRegMov_SelectionChanged(Me.Handle, e)
+                Exit Sub
+            End If
         Next
-        Return -1
-    End Function
+    End Sub
 
     ''' <summary>
     ''' The highlight is set after ColorBoton, so it is the last colour assigned to this button
