@@ -333,7 +333,7 @@ Partial Public Class FrmRegPedidos
     End Sub
 
     Private Sub CboRepSede_SelectedValueChanged(sender As Object, e As EventArgs) Handles CboRepSede.SelectedValueChanged
-        ChkTodos.Checked = False
+        If CboRepSede.SelectedIndex <> -1 Then ChkTodos.Checked = False
     End Sub
 
     Private Sub ChkTodos_CheckedChanged(sender As Object, e As EventArgs) Handles ChkTodos.CheckedChanged
@@ -349,7 +349,7 @@ Partial Public Class FrmRegPedidos
     End Sub
 
     Private Sub CboRPlaca_SelectedValueChanged(sender As Object, e As EventArgs) Handles CboRPlaca.SelectedValueChanged
-        ChkBuses.Checked = False
+        If CboRPlaca.SelectedIndex <> -1 Then ChkBuses.Checked = False
     End Sub
 
     Private Sub CboRPlaca_SelectedIndexChanged(sender As Object, e As EventArgs) Handles CboRPlaca.SelectedIndexChanged
