@@ -37,8 +37,9 @@ Public Class EmpleadosTests
     ' Types the file name into the photo's open dialog and presses its Open button, as a user does.
     Private Function SubirFoto(archivo As String) As List(Of String)
         Dim d = f.OpenFileDialog1, hecho = False
-        ' The dialog opens in a folder without pictures: Mono's dialog can hang closing while it draws thumbnails.
+        ' The dialog opens in a folder without pictures, not in the last one it remembers: Mono's dialog can hang closing while it draws thumbnails.
         d.InitialDirectory = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "vacia")).FullName
+        d.FileName = Path.Combine(d.InitialDirectory, Path.GetFileName(archivo))
         Dim campo = Function(n As String) GetType(FileDialog).GetField(n, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(d)
         Using t As New Timer With {.Interval = 50}
             AddHandler t.Tick, Sub()
